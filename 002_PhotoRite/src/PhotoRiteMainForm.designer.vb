@@ -1,0 +1,57 @@
+Partial Class PhotoRiteMainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents meiRedo_7 As System.Windows.Forms.MenuItem
+    Friend WithEvents meiRedo_8 As System.Windows.Forms.MenuItem
+    Friend WithEvents meiRedo_9 As System.Windows.Forms.MenuItem
+    Friend WithEvents meiRedo_10 As System.Windows.Forms.MenuItem
+    Friend WithEvents meiRedo_11 As System.Windows.Forms.MenuItem
+    Friend WithEvents meiRedo_12 As System.Windows.Forms.MenuItem
+    Friend WithEvents meiRedo_13 As System.Windows.Forms.MenuItem
+    Friend WithEvents meiRedo_14 As System.Windows.Forms.MenuItem
+    Friend WithEvents palExposure_TabButtons As System.Windows.Forms.Panel
+    Friend WithEvents palExposure_Main As System.Windows.Forms.Panel
+    Friend WithEvents grbExposure_AutoLevel As System.Windows.Forms.GroupBox
+    Friend WithEvents grbExposure_Brightness As System.Windows.Forms.GroupBox
+    Friend WithEvents lblExposure_AutoLevel As System.Windows.Forms.Label
+    Friend WithEvents btnExposure_AutoLevel As System.Windows.Forms.Button
+    Friend WithEvents tabExposure As System.Windows.Forms.TabControl
+    Friend WithEvents tabExposure_AutoLevel As System.Windows.Forms.TabPage
+    Friend WithEvents tabExposure_Brightness As System.Windows.Forms.TabPage
+    Friend WithEvents tabExposure_AutoUnderExpo As System.Windows.Forms.TabPage
+    Friend WithEvents palExposure_TabButtonBorder As System.Windows.Forms.Panel
+    Friend WithEvents lblExposure_BrightnessTitle As System.Windows.Forms.Label
+    Friend WithEvents lblExposure_Brightness As System.Windows.Forms.Label
+    Friend WithEvents trbTabExposure_Brightness As System.Windows.Forms.TrackBar
+    Friend WithEvents totGeneral As System.Windows.Forms.ToolTip
+    Friend WithEvents lblTabExposure_BrightnessHeader As System.Windows.Forms.Label
+    Friend WithEvents lblTabExposure_BrightnessZero As System.Windows.Forms.Label
+    Friend WithEvents lblTabExposure_BrightnessDummy2 As System.Windows.Forms.Label
+    Friend WithEvents lblTabExposure_BrightnessBright As System.Windows.Forms.Label
+    Friend WithEvents lblTabExposure_BrightnessDark As System.Windows.Forms.Label
+    Friend WithEvents lblTabExposure_BrightnessDummy1 As System.Windows.Forms.Label
+    Friend WithEvents tbbMain_FileList As System.Windows.Forms.ToolBarButton
+    Friend WithEvents lsvImageFile As ComLib.CustomControl.PhotoListView
+    Friend WithEvents palFileList_Top As System.Windows.Forms.Panel
+    Friend WithEvents ctmFileControl As System.Windows.Forms.ContextMenu
+    Friend WithEvents meiFileControl_Save As System.Windows.Forms.MenuItem
+    Friend WithEvents meiFileControl_SaveAs As System.Windows.Forms.MenuItem
+    Friend WithEvents meiFileControl_Close As System.Windows.Forms.MenuItem
+    Friend WithEvents meiFileControl_SortAsc As System.Windows.Forms.MenuItem
+    Friend WithEvents meiFileControl_Des As System.Windows.Forms.MenuItem
+    Friend WithEvents meiEdit_SortAsc_Filename As System.Windows.Forms.MenuItem
+    Friend WithEvents meiEdit_SortAsc_Size As System.Windows.Forms.MenuItem
+    Friend WithEvents meiEdit_SortAsc_Dimension As System.Windows.Forms.MenuItem
+    Friend WithEvents meiEdit_SortAsc_Date As System.Windows.Forms.MenuItem
+    Friend WithEvents meiEdit_SortDec_Filename As System.Windows.Forms.MenuItem
+    Friend WithEvents meiEdit_SortDec_Size As System.Windows.Forms.MenuItem
+    Friend WithEvents meiEdit_SortDec_Dimension As System.Windows.Forms.MenuItem
+    Friend WithEvents meiEdit_SortDec_Date As System.Windows.Forms.MenuItem
+    Friend WithEvents meiFileControl_Sep2 As System.Windows.Forms.MenuItem
+    Friend WithEvents meiFileControl_SelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents meiFileControl_Sep1 As System.Windows.Forms.MenuItem
+    Friend WithEvents palLeftMain_EditMode_Color As System.Windows.Forms.Panel
+    Friend WithEvents tabColor As System.Windows.Forms.TabControl
+    Friend WithEvents lblColor_TopTitle As System.Windows.Forms.Label
+    Friend WithEvents palColor_Main As System.Windows.Forms.Panel
+End Class

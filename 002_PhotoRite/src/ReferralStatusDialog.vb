@@ -1,0 +1,167 @@
+Imports ComLib.Common.GlobalFunction
+Imports System.Net
+Imports System.IO
+Imports System.Threading
+
+Public Class ReferralStatusDialog
+    Private refererID As String
+    Private stringSeperator As String
+    Private parentRef As Form
+    Private Sub ReferralStatusDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Timer1.Enabled = True
+        Timer1.Start()
+    End Sub
+
+    Public Sub Init(ByRef parent As Object)
+        parentRef = parent
+        Dim currentVersion As String = System.Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString()
+        Dim regField As String = Multilingual.GetResourcesString("dataFieldName") + currentVersion.Substring(0, currentVersion.IndexOf("."))
+        Dim myPrivateKey As String = Multilingual.GetResourcesString("dataSign")
+        Dim encrypt As New ComLib.Crypto.SymmCrypto
+        Dim myQueryStatus As Object = True
+        Dim valueData As String
+        Try
+            valueData = AccessRegistryDataFile("Read", regField, Nothing)
+        Catch ex As Exception
+            myQueryStatus = False
+        End Try
+        If myQueryStatus = False Or valueData Is Nothing Then
+            Call ErrorMessage(Me, Multilingual.GetResourcesString("ML_ReferralResult_InvalidReg"), Multilingual.GetResourcesString("ML_ReferralResult_Title"))
+            Exit Sub
+        Else
+            Try
+                valueData = encrypt.Decrypting(valueData, myPrivateKey)
+            Catch ex As Exception
+                Call ErrorMessage(Me, Multilingual.GetResourcesString("ML_ReferralResult_InvalidReg"), Multilingual.GetResourcesString("ML_ReferralResult_Title"))
+                Exit Sub
+            End Try
+        End If
+
+        stringSeperator = Multilingual.GetResourcesString("stringSeperator")
+        Dim seperator() As String = valueData.Split(CType(stringSeperator, Char))
+        Dim versionPrefix As String = ""
+        If seperator.Length >= 1 Then
+            versionPrefix = seperator(0).Trim
+        End If
+        If versionPrefix.Equals(Multilingual.GetResourcesString("RIM_001")) Then
+            If seperator.Length < 7 Then
+                Call ErrorMessage(Me, Multilingual.GetResourcesString("ML_ReferralResult_InvalidReg"), Multilingual.GetResourcesString("ML_ReferralResult_Title"))
+                Exit Sub
+            End If
+            refererID = seperator(2).Trim
+            txtRefererID.Text = refererID
+
+        Else
+            If versionPrefix.Trim.Length > 0 Then
+                Call InformationMessage(Me, Multilingual.GetResourcesString("ML_ReferralResult_TrialVersion"), Multilingual.GetResourcesString("ML_ReferralResult_Title"))
+                Exit Sub
+            Else
+                Call ErrorMessage(Me, Multilingual.GetResourcesString("ML_ReferralResult_InvalidReg"), Multilingual.GetResourcesString("ML_ReferralResult_Title"))
+                Exit Sub
+            End If
+        End If
+        If refererID.Trim.Length = 0 Then
+            Call ErrorMessage(Me, Multilingual.GetResourcesString("ML_ReferralResult_InvalidReg"), Multilingual.GetResourcesString("ML_ReferralResult_Title"))
+            Exit Sub
+        End If
+        Me.ShowDialog(parentRef)
+    End Sub
+
+
+    Private Sub RetrieveFromInternet_Action()
+        SystemBusy()
+        Dim nameStart, nameEnd, emailEnd, dateStart, dateEnd, priceStart, priceEnd, paidStart As Integer
+        Dim accessDate, lstrResultCode, lstrResultData, email, name, paid, price, seperator, referredID As String
+        lstrResultCode = "http://www.vendor.example/registration/PhotoRiteFXReferral.aspx?type=PhotoRiteFXReferralQuery&refererID=" & refererID
+
+        Dim loWebRequest As System.Net.WebRequest = Net.WebRequest.Create(lstrResultCode)
+        loWebRequest.Proxy = Net.WebProxy.GetDefaultProxy()
+        Dim loResponseStream As Stream
+        Dim loResponseStreamReader As StreamReader
+        lstrResultData = ""
+        Try
+            loResponseStream = loWebRequest.GetResponse().GetResponseStream()
+            loResponseStreamReader = New StreamReader(loResponseStream)
+            lstrResultData = loResponseStreamReader.ReadLine()
+            loResponseStreamReader.Close()
+        Catch ex As Exception
+            SystemFree()
+            txtstatus.Text = Multilingual.GetResourcesString("ML_Gallery_CannotConnectInternet")
+            Exit Sub
+        End Try
+
+
+        If lstrResultData.Trim.Length = 0 Then
+            SystemFree()
+            txtstatus.Text = Multilingual.GetResourcesString("ML_ReferralResult_FailRetrieve")
+            Exit Sub
+        ElseIf lstrResultData.Trim.Equals("No Record") Then
+            SystemFree()
+            txtstatus.Text = Multilingual.GetResourcesString("ML_ReferralResult_NoRecord")
+            Exit Sub
+        ElseIf lstrResultData.Trim.Equals("Error") Then
+            SystemFree()
+            txtstatus.Text = Multilingual.GetResourcesString("ML_ReferralResult_FailRetrieve")
+            Exit Sub
+        End If
+
+        Dim seperatorSplit() As String = StringSplitter(lstrResultData, stringSeperator)
+        Dim resultData As String = ""
+        Dim x As Integer = 1
+        seperator = ""
+        For Each seperator In seperatorSplit
+            If Not (seperator.Equals(stringSeperator)) And seperator.Trim.Length > 0 Then
+                If seperator.StartsWith("ReferredID=") Then
+                    nameStart = "ReferredID=".Length
+                    nameEnd = seperator.IndexOf("_stSep2_Name=")
+                    emailEnd = seperator.IndexOf("_stSep2_Email=")
+                    dateEnd = seperator.IndexOf("_stSep2_Date=")
+                    priceEnd = seperator.IndexOf("_stSep2_Price=")
+                    paidStart = seperator.IndexOf("_stSep2_Paid=")
+                    referredID = seperator.Substring(nameStart, nameEnd - nameStart)
+                    nameStart = nameEnd + "_stSep2_Name=".Length
+                    name = seperator.Substring(nameStart, emailEnd - nameStart)
+                    emailEnd = emailEnd + "_stSep2_Email=".Length
+                    email = seperator.Substring(emailEnd, dateEnd - emailEnd)
+                    dateEnd = dateEnd + "_stSep2_Date=".Length
+                    accessDate = seperator.Substring(dateEnd, priceEnd - dateEnd)
+                    priceEnd = priceEnd + "_stSep2_Price=".Length
+                    price = seperator.Substring(priceEnd, paidStart - priceEnd)
+                    paidStart = paidStart + "_stSep2_Paid=".Length
+                    paid = seperator.Substring(paidStart, seperator.Length - paidStart)
+                    If paid.Equals("1") Then paid = " (" & Multilingual.GetResourcesString("ML_ReferralResult_ReferredRebated") & ")" Else paid = ""
+                    resultData &= Multilingual.GetResourcesString("ML_ReferralResult_ResultHeadline") & " " & x.ToString & paid & vbNewLine + "====================" + vbNewLine & Multilingual.GetResourcesString("ML_ReferralResult_ReferredName") + ": " + name + vbNewLine + Multilingual.GetResourcesString("ML_ReferralResult_ReferredEmail") + ": " + email + vbNewLine + Multilingual.GetResourcesString("ML_ReferralResult_ReferredID") + ": " + referredID + vbNewLine + Multilingual.GetResourcesString("ML_ReferralResult_ReferredPrice") + ": US$" + price + vbNewLine + Multilingual.GetResourcesString("ML_ReferralResult_ReferredDate") & ": " & accessDate & vbNewLine + vbNewLine
+                    x += 1
+                End If
+            End If
+        Next
+        txtstatus.Text = resultData
+
+        SystemFree()
+    End Sub
+
+    Private Sub SystemBusy()
+        Me.Cursor = Cursors.WaitCursor
+        btnOK.Enabled = False
+    End Sub
+    Private Sub SystemFree()
+        Me.Cursor = Cursors.Default
+        btnOK.Enabled = True
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        RetrieveFromInternet()
+        Timer1.Enabled = False
+        Timer1.Stop()
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        RetrieveFromInternet()
+    End Sub
+    Private Sub RetrieveFromInternet()
+        Dim myThread As New Thread(AddressOf RetrieveFromInternet_Action)
+        myThread.Name = "Retrieve Retferral Status"
+        myThread.CurrentUICulture = Thread.CurrentThread.CurrentUICulture
+        myThread.Start()
+    End Sub
+End Class
