@@ -443,7 +443,7 @@ Partial Public Class PhotoRiteMainForm
 
     ''' <summary>
     ''' Runs on the UI thread through AFLV. For a Photo it owns openImage and disposes it on every
-    ''' path. Only items still marked NotLoadedImageFile can match, so a path whose item was removed
+    ''' path. Only items still marked Not_Yet_Determine can match, so a path whose item was removed
     ''' or already loaded falls into the not-found branch.
     ''' </summary>
     Private Sub AddFileToListView_Action(ByRef openImage As System.Drawing.Bitmap, ByVal openFileName As String, ByVal addType As AddFileToListViewFileTypeEnum, ByVal myFileFormat As ComLib.Common.ConstantDefinition.FileFormatEnum)
@@ -456,7 +456,7 @@ Partial Public Class PhotoRiteMainForm
             ' v1.0.12 -C 
             ' Also find the Image file list item in the currently editing filelist
             ' because it needs to create a image file list item when this item has be removed unexpectedly
-            If item.WhatFileType = ComLib.Toolkit.MyListViewItem.FileTypeEnum.NotLoadedImageFile Then
+            If item.WhatFileType = ComLib.Toolkit.MyListViewItem.FileTypeEnum.Not_Yet_Determine Then
                 If item.ImageFilePath.Equals(openFileName) Then
                     filePathItem = item
                     Exit For
@@ -483,7 +483,7 @@ Partial Public Class PhotoRiteMainForm
             UpdateListViewItemImageDetail(openImage, filePathItem, openFileName, Me.imlFileListViewLargeThumbnail.Images.Count, False)
 
             ' Set the image file list item filetype and file format
-            filePathItem.WhatFileType = ComLib.Toolkit.MyListViewItem.FileTypeEnum.ImageOneFile
+            filePathItem.WhatFileType = ComLib.Toolkit.MyListViewItem.FileTypeEnum.Photo
             filePathItem.WhatFileFormat = myFileFormat
 
             ' Disposing the image because it already added into ViewLarge
@@ -492,7 +492,7 @@ Partial Public Class PhotoRiteMainForm
             ' Image list index 1 marks corrupt items; StartAddFile_Action uses 0 for images not
             ' yet loaded and 2 for media.
             filePathItem.ImageIndex = 1
-            filePathItem.WhatFileType = ComLib.Toolkit.MyListViewItem.FileTypeEnum.UnknowOneFile
+            filePathItem.WhatFileType = ComLib.Toolkit.MyListViewItem.FileTypeEnum.CorruptedPhoto
         ElseIf addType = AddFileToListViewFileTypeEnum.MediaFile Then
         End If
 
@@ -508,7 +508,7 @@ Partial Public Class PhotoRiteMainForm
 
     Private Sub UpdateProgressBarValue(ByVal value As Integer)
         ' Called through UPB with a value from 0 to 100.
-        sbpMainPanelProgressBar.Value(ComLib.CustomControl.ProgressPanel.ProgressBarUser.fileList) = value
+        sbpMainPanelProgressBar.Value(ComLib.CustomControl.ProgressPanel.ProgressBarUser.OpenFile) = value
     End Sub
 
     ''' <summary>
@@ -554,18 +554,18 @@ Partial Public Class PhotoRiteMainForm
                         ' Add acceptable file image file to filelist
                         temp = New ComLib.Toolkit.MyListViewItem()
                         temp.ImageIndex = 0
-                        temp.WhatFileType = ComLib.Toolkit.MyListViewItem.FileTypeEnum.NotLoadedImageFile
+                        temp.WhatFileType = ComLib.Toolkit.MyListViewItem.FileTypeEnum.Not_Yet_Determine
                     ElseIf ComLib.Common.GlobalFunction.IsAcceptableMedia_byExtension(fileInfo.Extension.Remove(0, 1)) Then
                         temp = New ComLib.Toolkit.MyListViewItem()
                         temp.ImageIndex = 2
                         ' Set the filetype as media
-                        temp.WhatFileType = ComLib.Toolkit.MyListViewItem.FileTypeEnum.Media
+                        temp.WhatFileType = ComLib.Toolkit.MyListViewItem.FileTypeEnum.MediaFile
 
                         ' Set the file format with appropriate media file format
                         If ComLib.Common.GlobalFunction.IsAcceptableAVIMedia_byExtension(fileInfo.Extension.Remove(0, 1)) Then
                             ' A media extension matching none of these three checks leaves
                             ' WhatFileFormat unset.
-                            temp.WhatFileFormat = ComLib.Common.ConstantDefinition.FileFormatEnum.AudioVideo_Interleave
+                            temp.WhatFileFormat = ComLib.Common.ConstantDefinition.FileFormatEnum.AVI
                         ElseIf ComLib.Common.GlobalFunction.IsAcceptableMPEGMedia_byExtension(fileInfo.Extension.Remove(0, 1)) Then
                             temp.WhatFileFormat = ComLib.Common.ConstantDefinition.FileFormatEnum.MPEG
                         ElseIf ComLib.Common.GlobalFunction.IsAcceptableWAVEMedia_byExtension(fileInfo.Extension.Remove(0, 1)) Then
@@ -606,7 +606,7 @@ Partial Public Class PhotoRiteMainForm
         End If
 
         ' Paired with EndUsing in EndAddFile_Action.
-        sbpMainPanelProgressBar.StartUsing(ComLib.CustomControl.ProgressPanel.ProgressBarUser.fileList)
+        sbpMainPanelProgressBar.StartUsing(ComLib.CustomControl.ProgressPanel.ProgressBarUser.OpenFile)
 
 
     End Sub
@@ -616,7 +616,7 @@ Partial Public Class PhotoRiteMainForm
     ''' </summary>
     Private Sub EndAddFile_Action(ByVal successImageCnt As Integer, ByVal errorImageCnt As Integer, ByVal errorImageMsg As String)
 
-        sbpMainPanelProgressBar.EndUsing(ComLib.CustomControl.ProgressPanel.ProgressBarUser.fileList)
+        sbpMainPanelProgressBar.EndUsing(ComLib.CustomControl.ProgressPanel.ProgressBarUser.OpenFile)
 
         ' Access_Photo_Edit_1_0_9_3 bug fix
         ' This is for ViewLarge a new image after adding a corrupted photo in Single Photo Mode

@@ -270,7 +270,7 @@ Partial Public Class PhotoRiteMainForm
             Dim x As Integer = 0
             For Each currentWorkingImageInfo In Me.lsvImageFile.Items
                 If Me.ToBeOpenedFilesHashtable.ContainsKey(currentWorkingImageInfo.ImageFilePath) And _
-                        currentWorkingImageInfo.WhatFileType <> MyListViewItem.FileTypeEnum.ExtensionNotSupportedFile Then
+                        currentWorkingImageInfo.WhatFileType <> MyListViewItem.FileTypeEnum.Unknown Then
                     x += 1
                 End If
             Next
@@ -618,7 +618,7 @@ Partial Public Class PhotoRiteMainForm
             Dim x As Integer = 0
             For Each currentWorkingImageInfo In Me.lsvImageFile.Items
                 If Me.ToBeOpenedFilesHashtable.ContainsKey(currentWorkingImageInfo.ImageFilePath) And _
-                        currentWorkingImageInfo.WhatFileType <> MyListViewItem.FileTypeEnum.ExtensionNotSupportedFile Then
+                        currentWorkingImageInfo.WhatFileType <> MyListViewItem.FileTypeEnum.Unknown Then
                     x += 1
                 End If
             Next

@@ -48,7 +48,7 @@ Partial Public Class PhotoRiteMainForm
             saveFileDlg.Filter = Multilingual.GetResourcesString("ML_SaveFileFilter")
             ' FilterIndex is 1-based and must follow the entry order in ML_SaveFileFilter: JPG,
             ' BMP, TIFF. Other formats keep the dialog's default index.
-            If currentListViewItem.WhatFileFormat = FileFormatEnum.JPG Then
+            If currentListViewItem.WhatFileFormat = FileFormatEnum.JPEG Then
                 saveFileDlg.FilterIndex = 1
             ElseIf currentListViewItem.WhatFileFormat = FileFormatEnum.BMP Then
                 saveFileDlg.FilterIndex = 2
@@ -68,10 +68,10 @@ Partial Public Class PhotoRiteMainForm
                     ext = System.IO.Path.GetExtension(workingPath)
                 Catch
                     ErrorMessage(Me, Multilingual.GetResourcesString("ML_InvalidFilename") & " " & workingPath, Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-                    Return FileAccessResponse.CannotWrite
+                    Return FileAccessResponse.CannotGetFileStream
                 End Try
             Else
-                Return FileAccessResponse.NoAccess
+                Return FileAccessResponse.NothingIsDone
             End If
         Else
             workingPath = currentListViewItem.ImageFilePath()
@@ -82,12 +82,12 @@ Partial Public Class PhotoRiteMainForm
             lastSaveFileDirectory = System.IO.Path.GetDirectoryName(workingPath)
         Catch
             ErrorMessage(Me, Multilingual.GetResourcesString("ML_InvalidFilename") & " " & workingPath, Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-            Return FileAccessResponse.CannotWrite
+            Return FileAccessResponse.CannotGetFileStream
         End Try
 
         If Not System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(workingPath)) Then
             ErrorMessage(Me, Multilingual.GetResourcesString("ML_DirNotExist") & " " & System.IO.Path.GetDirectoryName(workingPath), Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-            Return FileAccessResponse.NoAccess
+            Return FileAccessResponse.NothingIsDone
         End If
 
         ' Strips the leading dot, e.g. ".jpg" becomes "jpg", which is the form the
@@ -95,16 +95,16 @@ Partial Public Class PhotoRiteMainForm
         ext = System.IO.Path.GetExtension(workingPath).Remove(0, 1)
         If Not IsAcceptableImage_byExtension(ext) Then
             ErrorMessage(Me, Multilingual.GetResourcesString("ML_InvalidFileExt"), Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-            Return FileAccessResponse.NoAccess
+            Return FileAccessResponse.NothingIsDone
         End If
 
         ' Blocks saving onto a file that is already open in the list under another item. The
         ' case-insensitive compare lets an item save over its own path. After the warning, Save As
-        ' is reopened, and this call reports NoAccess whatever that nested call did.
+        ' is reopened, and this call reports NothingIsDone whatever that nested call did.
         If Not workingPath.ToLower.Equals(currentListViewItem.ImageFilePath.ToLower) And OpenedFilePathHashtable.ContainsKey(workingPath) Then
             MsgBox(Multilingual.GetResourcesString("ML_SaveFileExistFileListMsg1") & " """ & System.IO.Path.GetFileName(workingPath) & """ " & Multilingual.GetResourcesString("ML_SaveFileExistFileListMsg2"), MsgBoxStyle.Exclamation, Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
             Me.SaveAction(True)
-            Return FileAccessResponse.NoAccess
+            Return FileAccessResponse.NothingIsDone
         End If
 
         ' With the overwrite setting on, the flag passed to SaveImageToFile is False even for a
@@ -117,7 +117,7 @@ Partial Public Class PhotoRiteMainForm
         returnedResponse = SaveImageToFile(imageInfoObject, historyListIndex, workingPath, Setting_SaveImage_JPEGQuality, Not isSaveAs, Me.pipImagePanel)
         Me.SystemFree()
 
-        If returnedResponse = FileAccessResponse.Succeed Then
+        If returnedResponse = FileAccessResponse.Success Then
             ' Takes the bitmap at historyListIndex, the history state that was just written.
             Dim currentImageBitmap As Bitmap = imageInfoObject.GetHistory(historyListIndex).ImageBitmap
             Me.SetFileModified(False, currentListViewItem)
@@ -132,7 +132,7 @@ Partial Public Class PhotoRiteMainForm
             ' The format now follows the extension actually written. BMP and unknown types are
             ' given noEXIFBitmap instead of the saved image.
             If IsAcceptableJPEG_byExtension(ext) Then
-                currentListViewItem.WhatFileFormat = FileFormatEnum.JPG
+                currentListViewItem.WhatFileFormat = FileFormatEnum.JPEG
                 exif.ExtractExif(currentImageBitmap)
             ElseIf IsAcceptableBMP_byExtension(ext) Then
                 currentListViewItem.WhatFileFormat = FileFormatEnum.BMP
@@ -141,7 +141,7 @@ Partial Public Class PhotoRiteMainForm
                 currentListViewItem.WhatFileFormat = FileFormatEnum.TIFF
                 exif.ExtractExif(currentImageBitmap)
             Else
-                currentListViewItem.WhatFileFormat = FileFormatEnum.NOT_AVAILABLE
+                currentListViewItem.WhatFileFormat = FileFormatEnum.UNSUPPORT
                 exif.ExtractExif(noEXIFBitmap)
             End If
 
@@ -149,17 +149,17 @@ Partial Public Class PhotoRiteMainForm
             lsvImageFile.Invalidate(currentListViewItem.Bounds, False)
             lsvImageFile.Update()
             Me.UpdateStatusbarFileInfo(currentListViewItem)
-        ElseIf returnedResponse = FileAccessResponse.CannotWrite Then
+        ElseIf returnedResponse = FileAccessResponse.CannotGetFileStream Then
             ErrorMessage(Me, Multilingual.GetResourcesString("ML_ErrorSaveFileMsg") & " " & ShortenedFileDisplayString(workingPath), Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-        ElseIf returnedResponse = FileAccessResponse.IsReadOnly Then
+        ElseIf returnedResponse = FileAccessResponse.FileIsReadOnly Then
             ErrorMessage(Me, Multilingual.GetResourcesString("ML_ErrorSaveFileReadOnlyMsg") & " ", Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
         ElseIf returnedResponse = FileAccessResponse.NoAccessRight Then
             ErrorMessage(Me, Multilingual.GetResourcesString("ML_ErrorSaveFileNoAccessRightMsg") & " ", Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-        ElseIf returnedResponse = FileAccessResponse.IsLocked Then
+        ElseIf returnedResponse = FileAccessResponse.FileIsLocked Then
             ErrorMessage(Me, Multilingual.GetResourcesString("ML_ErrorSaveFileLockedMsg") & " ", Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-        ElseIf returnedResponse = FileAccessResponse.NoAccess Then
+        ElseIf returnedResponse = FileAccessResponse.NothingIsDone Then
         End If
-        ' NoAccess shows no message here. Cancel and the rejected paths above return it, and those
+        ' NothingIsDone shows no message here. Cancel and the rejected paths above return it, and those
         ' paths already showed their own message or none.
         Return returnedResponse
     End Function
@@ -318,25 +318,25 @@ Partial Public Class PhotoRiteMainForm
     End Sub
 
     ''' <summary>
-    ''' Button 0 maps to Default, 1 to Pan and 2 to Zoom. If none is pushed, Default is recorded.
+    ''' Button 0 maps to NoAction, 1 to HandTool and 2 to Zoom. If none is pushed, NoAction is recorded.
     ''' </summary>
     Private Sub BackupImageToolBarCursorFunction()
         If tbrImage.Buttons(0).Pushed = True Then
-            BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Default
+            BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction
         ElseIf tbrImage.Buttons(1).Pushed = True Then
-            BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Pan
+            BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.HandTool
         ElseIf tbrImage.Buttons(2).Pushed = True Then
             BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Zoom
         Else
-            BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Default
+            BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction
         End If
     End Sub
 
     Private Sub RestoreImageToolBarCursorFunction()
-        pipImagePanel.SetActionType(ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Default)
+        pipImagePanel.SetActionType(ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction)
         ' Restores only when no image tool is pushed, so a choice made in the meantime is kept.
         If tbrImage.Buttons(0).Pushed = False And tbrImage.Buttons(1).Pushed = False And tbrImage.Buttons(2).Pushed = False Then
-            If BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Pan Then
+            If BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.HandTool Then
                 pipImagePanel.SetCursor = handUpCursor
                 tbrImage.Buttons(1).Pushed = True
             ElseIf BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Zoom Then
@@ -349,11 +349,11 @@ Partial Public Class PhotoRiteMainForm
         End If
 
         ' Reset so that a second restore does not reapply the same tool.
-        BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Default
+        BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction
     End Sub
 
     Private Sub UpdateStatusbarFileInfo(ByVal item As ComLib.Toolkit.MyListViewItem)
-        If item.WhatFileType = FileTypeEnum.ImageFile Then
+        If item.WhatFileType = FileTypeEnum.Photo Then
             ' Image items need SubItems(1), and directory items need SubItems(1) and SubItems(2).
             sbpMainPanelFilename.Text = System.IO.Path.GetFileName(item.ImageFilePath) & " " & item.SubItems(1).Text
         ElseIf item.WhatFileType = FileTypeEnum.Directory Then

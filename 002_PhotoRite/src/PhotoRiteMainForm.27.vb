@@ -283,7 +283,7 @@ Partial Public Class PhotoRiteMainForm
 
         'enable file information (file properties) for unsupported file
         If currentImageInfo.CurrentListViewItem IsNot Nothing Then
-            If currentImageInfo.CurrentListViewItem.WhatFileType = MyListViewItem.FileTypeEnum.UnSupported Then
+            If currentImageInfo.CurrentListViewItem.WhatFileType = MyListViewItem.FileTypeEnum.Unknown Then
                 meiFileControl_Property.Enabled = True
             End If
         End If
@@ -738,17 +738,17 @@ Partial Public Class PhotoRiteMainForm
             If tbrImage.Buttons(1).Pushed Then
                 pipImagePanel.SetCursor = handUpCursor
 
-                pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.None)
+                pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.NoAction)
 
             ElseIf tbrImage.Buttons(2).Pushed Then
 
                 pipImagePanel.SetCursor = zoomCursor
 
-                pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.None)
+                pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.NoAction)
 
             ElseIf btnColor_PurpleFringe.CheckState = CheckState.Checked Then
 
-                pipImagePanel.SetActionType(ComLib.CustomControl.PCImagePanel.PictureBoxActionType.None)
+                pipImagePanel.SetActionType(ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction)
 
                 ' The fringe rectangle runs from the point stored on mouse down to this mouse-up
                 ' point.
@@ -758,7 +758,7 @@ Partial Public Class PhotoRiteMainForm
 
             ElseIf btnEffect_SlimUp.CheckState = CheckState.Checked Then
 
-                pipImagePanel.SetActionType(ComLib.CustomControl.PCImagePanel.PictureBoxActionType.None)
+                pipImagePanel.SetActionType(ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction)
 
                 rubberBandEndPoint = p
 
@@ -767,7 +767,7 @@ Partial Public Class PhotoRiteMainForm
             ElseIf IsFreeCropEnabled() = False Then
                 pipImagePanel.SetCursor = Nothing
 
-                pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.None)
+                pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.NoAction)
             End If
 
         End If
@@ -788,7 +788,7 @@ Partial Public Class PhotoRiteMainForm
 
 
         If btnColor_RedEye.CheckState = CheckState.Checked And e.Button.Equals(MouseButtons.Left) Then
-            pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.Image)
+            pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.RedEye)
 
             RedEyeReduction(p)
 
@@ -797,7 +797,7 @@ Partial Public Class PhotoRiteMainForm
             ' Only the start point is stored here; the removal runs on mouse up.
             rubberBandStartPoint = p
 
-            pipImagePanel.SetActionType(ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Select)
+            pipImagePanel.SetActionType(ComLib.CustomControl.PCImagePanel.PictureBoxActionType.RubberBand)
 
         ElseIf btnEffect_SlimUp.CheckState = CheckState.Checked Then
 
@@ -815,7 +815,7 @@ Partial Public Class PhotoRiteMainForm
 
             pipImagePanel.SetCursor = handDownCursor
 
-            pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.Pan)
+            pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.HandTool)
 
             'image panning start by mouse - down then move then mouse-up
             'then perform image scroll up / down / left / right

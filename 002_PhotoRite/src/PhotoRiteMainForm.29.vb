@@ -362,7 +362,7 @@ End Sub
     End Sub
 
     Private Sub Rotate90CW()
-        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.RotateFlip)
+        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.Rotation)
         Dim OutBitmap As System.Drawing.Bitmap
         ' With no image loaded, only a warning is shown. No history entry is created and the busy
         ' state is never entered.
@@ -377,7 +377,7 @@ End Sub
         SystemBusy()
         OutBitmap = ImageProcessor.Rotate(img, 1)
         ' cache image and refresh thumbnail and current image
-        CreateAddHistory(OutBitmap, imgAlgmName.RotateFlip)
+        CreateAddHistory(OutBitmap, imgAlgmName.Rotation)
         SystemFree()
     End Sub
 
@@ -401,7 +401,7 @@ End Sub
     End Sub
 
     Private Sub Rotate90CCW()
-        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.RotateFlip)
+        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.Rotation)
         Dim OutBitmap As System.Drawing.Bitmap
 
         If img Is Nothing Then
@@ -415,7 +415,7 @@ End Sub
         OutBitmap = ImageProcessor.Rotate(img, 2)
 
         ' cache image and refresh thumbnail and current image
-        CreateAddHistory(OutBitmap, imgAlgmName.RotateFlip)
+        CreateAddHistory(OutBitmap, imgAlgmName.Rotation)
         SystemFree()
     End Sub
 #End Region
@@ -438,7 +438,7 @@ End Sub
     End Sub
 
     Private Sub Rotate180()
-        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.RotateFlip)
+        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.Rotation)
         Dim OutBitmap As System.Drawing.Bitmap
 
         If img Is Nothing Then
@@ -451,7 +451,7 @@ End Sub
         SystemBusy()
         OutBitmap = ImageProcessor.Rotate(img, 3)
         ' cache image and refresh thumbnail and current image
-        CreateAddHistory(OutBitmap, imgAlgmName.RotateFlip)
+        CreateAddHistory(OutBitmap, imgAlgmName.Rotation)
         SystemFree()
 
     End Sub
@@ -469,7 +469,7 @@ End Sub
     End Sub
 
     Private Sub RotateAuto()
-        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.RotateFlip)
+        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.Rotation)
         Dim OutBitmap As System.Drawing.Bitmap
 
         If img Is Nothing Then
@@ -483,7 +483,7 @@ End Sub
         SystemBusy()
         OutBitmap = ImageProcessor.AutoRotate(img)
         ' cache image and refresh thumbnail and current image
-        CreateAddHistory(OutBitmap, imgAlgmName.RotateFlip)
+        CreateAddHistory(OutBitmap, imgAlgmName.Rotation)
         SystemFree()
 
     End Sub
@@ -517,7 +517,7 @@ End Sub
 
     Private Sub FlipH()
         ' Flips are recorded in the history under Flip, while rotations use RotateFlip.
-        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.Flip)
+        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.Flipping)
         Dim OutBitmap As System.Drawing.Bitmap
 
         If img Is Nothing Then
@@ -531,7 +531,7 @@ End Sub
         SystemBusy()
         OutBitmap = ImageProcessor.Flip(img, 2)
         ' cache image and refresh thumbnail and current image
-        CreateAddHistory(OutBitmap, imgAlgmName.Flip)
+        CreateAddHistory(OutBitmap, imgAlgmName.Flipping)
         SystemFree()
 
     End Sub
@@ -558,7 +558,7 @@ End Sub
     End Sub
 
     Private Sub FlipV()
-        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.Flip)
+        Dim img As Toolkit.ImageData = GetParentImageData(imgAlgmName.Flipping)
         Dim OutBitmap As System.Drawing.Bitmap
 
         If img Is Nothing Then
@@ -572,7 +572,7 @@ End Sub
         OutBitmap = ImageProcessor.Flip(img, 1)
 
         ' cache image and refresh thumbnail and current image
-        CreateAddHistory(OutBitmap, imgAlgmName.Flip)
+        CreateAddHistory(OutBitmap, imgAlgmName.Flipping)
         SystemFree()
 
 
@@ -776,8 +776,8 @@ End Sub
             NoImageWarning()
         Else
             SystemBusy()
-            Dim OutBitmap As System.Drawing.Bitmap = ImageProcessor.AutoLevel(GetParentImageData(imgAlgmName.ImageEnhancement))
-            CreateAddHistory(OutBitmap, imgAlgmName.ImageEnhancement)
+            Dim OutBitmap As System.Drawing.Bitmap = ImageProcessor.AutoLevel(GetParentImageData(imgAlgmName.AutoLevel))
+            CreateAddHistory(OutBitmap, imgAlgmName.AutoLevel)
             SystemFree()
         End If
     End Sub
@@ -793,8 +793,8 @@ End Sub
             NoImageWarning()
         Else
             SystemBusy()
-            Dim OutBitmap As System.Drawing.Bitmap = ImageProcessor.AutoExposure(GetParentImageData(imgAlgmName.FogCorrection), "YOUR_IMAGE_TOOLKIT_KEY")
-            CreateAddHistory(OutBitmap, imgAlgmName.FogCorrection)
+            Dim OutBitmap As System.Drawing.Bitmap = ImageProcessor.AutoExposure(GetParentImageData(imgAlgmName.AutoUnderExposureCorrection), "YOUR_IMAGE_TOOLKIT_KEY")
+            CreateAddHistory(OutBitmap, imgAlgmName.AutoUnderExposureCorrection)
             SystemFree()
         End If
     End Sub
@@ -953,8 +953,8 @@ End Sub
             NoImageWarning()
         Else
             SystemBusy()
-            Dim OutBitmap As System.Drawing.Bitmap = ImageProcessor.AutoWhiteBalance(GetParentImageData(imgAlgmName.ColorEnhancement), "YOUR_IMAGE_TOOLKIT_KEY")
-            CreateAddHistory(OutBitmap, imgAlgmName.ColorEnhancement)
+            Dim OutBitmap As System.Drawing.Bitmap = ImageProcessor.AutoWhiteBalance(GetParentImageData(imgAlgmName.AutoWhiteBalance), "YOUR_IMAGE_TOOLKIT_KEY")
+            CreateAddHistory(OutBitmap, imgAlgmName.AutoWhiteBalance)
             SystemFree()
         End If
     End Sub
@@ -998,8 +998,8 @@ End Sub
                 NoImageWarning()
             Else
                 SystemBusy()
-                Dim OutBitmap As System.Drawing.Bitmap = ImageProcessor.ColorSaturation(GetParentImageData(imgAlgmName.PureColor), trbTabColor_Saturation.Value, "YOUR_IMAGE_TOOLKIT_KEY")
-                CreateAddHistory(OutBitmap, imgAlgmName.PureColor)
+                Dim OutBitmap As System.Drawing.Bitmap = ImageProcessor.ColorSaturation(GetParentImageData(imgAlgmName.ColorSaturation), trbTabColor_Saturation.Value, "YOUR_IMAGE_TOOLKIT_KEY")
+                CreateAddHistory(OutBitmap, imgAlgmName.ColorSaturation)
                 SystemFree()
 
             End If

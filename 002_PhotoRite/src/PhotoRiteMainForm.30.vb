@@ -23,7 +23,7 @@ Partial Public Class PhotoRiteMainForm
 
             Else
                 btnColor_RedEye.Text = Multilingual.GetResourcesString("ML_ButtonText_Stop")
-                pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.SelectOnly)
+                pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.RedEye)
 
                 ' These six cursors pair by index with the sizes 20, 30, 60, 100, 150 and 200
                 ' in RedEyeReduction and redEyeListBox_SelectedIndexChanged, so all three
@@ -99,7 +99,7 @@ Partial Public Class PhotoRiteMainForm
 
         Dim selectedArea As Integer
         Dim resultBitmap As Bitmap
-        Dim currentImageData As ImageData = GetParentImageData(ImageAlgorithmNameEnum.RedEyeReduction)
+        Dim currentImageData As ImageData = GetParentImageData(ImageAlgorithmNameEnum.RedEyeReducation)
 
         ' A point exactly on the right or bottom edge (X = Width or Y = Height) is still
         ' accepted.
@@ -131,7 +131,7 @@ Partial Public Class PhotoRiteMainForm
         ' image bounds above.
         resultBitmap = ImageProcessor.RedEyeReducation(currentImageData, New Rectangle(CInt(upperLeftPoint.X - selectedArea / 2), CInt(upperLeftPoint.Y - selectedArea / 2), selectedArea, selectedArea), "YOUR_LICENSE_KEY")
 
-        CreateAddHistory(resultBitmap, ImageAlgorithmNameEnum.RedEyeReduction)
+        CreateAddHistory(resultBitmap, ImageAlgorithmNameEnum.RedEyeReducation)
         SystemFree()
     End Sub
 
@@ -368,8 +368,8 @@ Partial Public Class PhotoRiteMainForm
 
             Dim sharpenImage As Bitmap
 
-            sharpenImage = ImageProcessor.SharpenWholeImage(GetParentImageData(ImageAlgorithmNameEnum.SharpenAndUnSharpen), trbTabEnhance_Sharp.Value)
-            CreateAddHistory(sharpenImage, ImageAlgorithmNameEnum.SharpenAndUnSharpen)
+            sharpenImage = ImageProcessor.SharpenWholeImage(GetParentImageData(ImageAlgorithmNameEnum.SharpenWholeImage), trbTabEnhance_Sharp.Value)
+            CreateAddHistory(sharpenImage, ImageAlgorithmNameEnum.SharpenWholeImage)
 
             SystemFree()
         End If
@@ -578,8 +578,8 @@ Partial Public Class PhotoRiteMainForm
 
         Dim toGray As Bitmap
 
-        toGray = ImageProcessor.ToGray24Bits(GetParentImageData(ImageAlgorithmNameEnum.Gray))
-        CreateAddHistory(toGray, ImageAlgorithmNameEnum.Gray)
+        toGray = ImageProcessor.ToGray24Bits(GetParentImageData(ImageAlgorithmNameEnum.ToGray24Bits))
+        CreateAddHistory(toGray, ImageAlgorithmNameEnum.ToGray24Bits)
 
         SystemFree()
     End Sub
@@ -596,8 +596,8 @@ Partial Public Class PhotoRiteMainForm
 
         Dim sepia As Bitmap
 
-        sepia = ImageProcessor.ToSepiaImage(GetParentImageData(ImageAlgorithmNameEnum.SepiaImage))
-        CreateAddHistory(sepia, ImageAlgorithmNameEnum.SepiaImage)
+        sepia = ImageProcessor.ToSepiaImage(GetParentImageData(ImageAlgorithmNameEnum.ToSepiaImage))
+        CreateAddHistory(sepia, ImageAlgorithmNameEnum.ToSepiaImage)
 
         SystemFree()
     End Sub
@@ -635,7 +635,7 @@ Partial Public Class PhotoRiteMainForm
             End If
 
             Dim softLensEffectBitmap As Bitmap
-            Dim currentBitmap As Bitmap = GetParentImageData(ImageAlgorithmNameEnum.PortraitSoftening).ImageBitmap
+            Dim currentBitmap As Bitmap = GetParentImageData(ImageAlgorithmNameEnum.SoftLensEffect).ImageBitmap
 
             ' Both width and height are compared with smallThumbnailH.
             If currentBitmap.Width < smallThumbnailH Or currentBitmap.Height < smallThumbnailH Then
@@ -650,25 +650,25 @@ Partial Public Class PhotoRiteMainForm
             ' Slider values 1 to 6 pick a level. Any other value, 0 included, steps back with
             ' Undo and applies no effect.
             If trbTabEffect_SoftLensEffect.Value = 1 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument.Level1
+                slectedArgument = ConstantDefinition.SoftLensEffectArgument._3x3
             ElseIf trbTabEffect_SoftLensEffect.Value = 2 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument.Level2
+                slectedArgument = ConstantDefinition.SoftLensEffectArgument._5x5
             ElseIf trbTabEffect_SoftLensEffect.Value = 3 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument.Level3
+                slectedArgument = ConstantDefinition.SoftLensEffectArgument._7x7
             ElseIf trbTabEffect_SoftLensEffect.Value = 4 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument.Level4
+                slectedArgument = ConstantDefinition.SoftLensEffectArgument._9x9
             ElseIf trbTabEffect_SoftLensEffect.Value = 5 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument.Level5
+                slectedArgument = ConstantDefinition.SoftLensEffectArgument._11x11
             ElseIf trbTabEffect_SoftLensEffect.Value = 6 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument.Level6
+                slectedArgument = ConstantDefinition.SoftLensEffectArgument._13x13
             Else
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument.Level7
+                slectedArgument = ConstantDefinition.SoftLensEffectArgument._Nothing
                 Undo()
                 Exit Sub
             End If
 
-            softLensEffectBitmap = ImageProcessor.SoftLensEffect(GetParentImageData(ImageAlgorithmNameEnum.PortraitSoftening), slectedArgument, "YOUR_LICENSE_KEY")
-            CreateAddHistory(softLensEffectBitmap, ImageAlgorithmNameEnum.PortraitSoftening)
+            softLensEffectBitmap = ImageProcessor.SoftLensEffect(GetParentImageData(ImageAlgorithmNameEnum.SoftLensEffect), slectedArgument, "YOUR_LICENSE_KEY")
+            CreateAddHistory(softLensEffectBitmap, ImageAlgorithmNameEnum.SoftLensEffect)
         End If
     End Sub
 

@@ -119,13 +119,13 @@ Partial Public Class PhotoRiteMainForm
             ' match the LCPosition values. Icons 10 and 11 depend on a left or centre anchor
             ' versus a right one, and icons 12 and 13 on a top or middle anchor versus a
             ' bottom one.
-            Case LCPosition.TopLeft, LCPosition.TopCenter, LCPosition.Left, LCPosition.Center 'top left, top center, left, center
+            Case LCPosition.TopLeft, LCPosition.TopMiddle, LCPosition.MidLeft, LCPosition.Center 'top left, top center, left, center
                 lblDecorate_Caption_XOffsetImg.ImageIndex = 10
                 lblDecorate_Caption_YOffsetImg.ImageIndex = 12
-            Case LCPosition.TopRight, LCPosition.Right  'top right, right
+            Case LCPosition.TopRight, LCPosition.MidRight  'top right, right
                 lblDecorate_Caption_XOffsetImg.ImageIndex = 11
                 lblDecorate_Caption_YOffsetImg.ImageIndex = 12
-            Case LCPosition.BottomLeft, LCPosition.BottomCenter  'bottom left, bottom center
+            Case LCPosition.BottomLeft, LCPosition.BottomMid  'bottom left, bottom center
                 lblDecorate_Caption_XOffsetImg.ImageIndex = 10
                 lblDecorate_Caption_YOffsetImg.ImageIndex = 13
             Case LCPosition.BottomRight  'bottom right
@@ -201,7 +201,7 @@ Partial Public Class PhotoRiteMainForm
         ' never chosen.
         For playIndex = startPlayIndex To lsvImageFile.Items.Count - 1  'remaining file
             lsv = lsvImageFile.Items(playIndex)
-            If lsv.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+            If lsv.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                 foundIndex = playIndex
                 Exit For
             End If
@@ -210,7 +210,7 @@ Partial Public Class PhotoRiteMainForm
         If foundIndex = -1 Then
             For playIndex = 0 To startPlayIndex - 1  'earlier file
                 lsv = lsvImageFile.Items(playIndex)
-                If lsv.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+                If lsv.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                     foundIndex = playIndex
                     Exit For
                 End If
@@ -226,14 +226,14 @@ Partial Public Class PhotoRiteMainForm
         ' items 1, 3 and 4 and playback starting at 3, the order is 3, 4, 1.
         For playIndex = foundIndex To lsvImageFile.Items.Count - 1  'remaining file
             lsv = lsvImageFile.Items(playIndex)
-            If lsv.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+            If lsv.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                 filenameList.Add(lsv.ImageFilePath)
             End If
         Next
 
         For playIndex = 0 To foundIndex - 1  'earlier file
             lsv = lsvImageFile.Items(playIndex)
-            If lsv.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+            If lsv.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                 filenameList.Add(lsv.ImageFilePath)
             End If
         Next
@@ -294,12 +294,12 @@ Partial Public Class PhotoRiteMainForm
 
             'calculate tmp histogram data 
             otherImageData = New ImageData '-- for histogram calculation
-            otherImageData.ImageBitmap = GetParentImageData(ImageAlgorithmNameEnum.AutoFixHistogramAdjust).ImageBitmap 'tmp ImageData
+            otherImageData.ImageBitmap = GetParentImageData(ImageAlgorithmNameEnum.AutoFix).ImageBitmap 'tmp ImageData
             HistogramDataBuilder.BuildFramedHistogramData(otherImageData)
 
             Dim newBitMap As Bitmap
             newBitMap = ImageProcessor.AutoFix(otherImageData, "0s7ks8nqfm93p")
-            CreateAddHistory(newBitMap, ImageAlgorithmNameEnum.AutoFixHistogramAdjust)
+            CreateAddHistory(newBitMap, ImageAlgorithmNameEnum.AutoFix)
 
             SystemFree()
         Else
@@ -338,7 +338,7 @@ Partial Public Class PhotoRiteMainForm
         ' Only image items are sent to the batch, and their indices are kept so the same items
         ' can be reselected afterwards.
         For Each lsi As MyListViewItem In lsvImageFile.SelectedItems
-            If lsi.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+            If lsi.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                 tmpArr.Add(lsi.ImageFilePath)
                 selectedIndiceList.Add(lsi.Index)
             End If
@@ -403,7 +403,7 @@ Partial Public Class PhotoRiteMainForm
 
         Dim tmpArr As New ArrayList
         For Each lsi As MyListViewItem In lsvImageFile.Items
-            If lsi.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then tmpArr.Add(lsi.ImageFilePath)
+            If lsi.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then tmpArr.Add(lsi.ImageFilePath)
         Next
         If tmpArr.Count = 0 Then
             WarningMessage(Me, Multilingual.GetResourcesString("ML_PlsSelectImageMsg") & " ", Multilingual.GetResourcesString("ML_AutoFixTitle")) 'multilingual
@@ -446,7 +446,7 @@ Partial Public Class PhotoRiteMainForm
 
         Dim tmpArr As New ArrayList
         For Each lsi As MyListViewItem In lsvImageFile.SelectedItems
-            If lsi.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then tmpArr.Add(lsi.ImageFilePath)
+            If lsi.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then tmpArr.Add(lsi.ImageFilePath)
         Next
         If tmpArr.Count <= 0 Then
             WarningMessage(Me, Multilingual.GetResourcesString("ML_PlsSelectImageMsg"), Multilingual.GetResourcesString("ML_WebAlbumTitle"))
@@ -550,7 +550,7 @@ Partial Public Class PhotoRiteMainForm
         Dim thumbnailList As New ArrayList
         Dim imageOriginalSizeList As New ArrayList
         For Each lsi As MyListViewItem In lsvImageFile.SelectedItems
-            If lsi.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+            If lsi.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                 imageFilenameList.Add(lsi.ImageFilePath)
                 ' A list item's print thumbnail sits three places below its ImageIndex; for
                 ' example, ImageIndex 5 reads printingThumbnailList entry 2. This holds only
@@ -613,7 +613,7 @@ Partial Public Class PhotoRiteMainForm
         Dim thumbnailList As New ArrayList
         Dim imageOriginalSizeList As New ArrayList
         For Each lsi As MyListViewItem In lsvImageFile.SelectedItems
-            If lsi.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+            If lsi.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                 imageFilenameList.Add(lsi.ImageFilePath)
                 thumbnailList.Add(printingThumbnailList(lsi.ImageIndex - 3))
                 Dim dotPointX As Integer = lsi.SubItems(2).Text.IndexOf("x")

@@ -234,7 +234,7 @@ NextFile:
             Dim MLI As MyListViewItem
 
             For Each MLI In Me.lsvImageFile.SelectedItems
-                If MLI.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+                If MLI.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                     FileList.Add(MLI.ImageFilePath)
                 End If
             Next
@@ -303,7 +303,7 @@ NextFile:
             Dim MLI As MyListViewItem
 
             For Each MLI In Me.lsvImageFile.SelectedItems
-                If MLI.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+                If MLI.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                     FileList.Add(MLI.ImageFilePath)
                 End If
             Next
@@ -370,7 +370,7 @@ NextFile:
             Dim MLI As MyListViewItem
 
             For Each MLI In Me.lsvImageFile.SelectedItems
-                If MLI.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+                If MLI.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                     FileList.Add(MLI.ImageFilePath)
                 End If
             Next
@@ -446,7 +446,7 @@ NextFile:
             Dim FileList As New ArrayList
             Dim MLI As MyListViewItem
             For Each MLI In Me.lsvImageFile.SelectedItems
-                If MLI.WhatFileType = MyListViewItem.FileTypeEnum.ImageFile Then
+                If MLI.WhatFileType = MyListViewItem.FileTypeEnum.Photo Then
                     FileList.Add(MLI.ImageFilePath)
                 End If
             Next
@@ -550,7 +550,7 @@ NextFile:
             If Not outputImage Is Nothing Then
                 outputImage.Dispose()
             End If
-            Return FileAccessResponse.ErrCancelled
+            Return FileAccessResponse.NothingIsDone
         End If
         ' Repaints the form before the save so the area the dialog covered is redrawn while the
         ' busy state is shown.
@@ -562,14 +562,14 @@ NextFile:
         ' Check that the file can be save.
         Try
             ' Path.GetExtension throws on characters that are illegal in a path. This turns a bad
-            ' name into ErrInvalid before any directory check.
+            ' name into CannotGetFileStream before any directory check.
             Path.GetExtension(outputFilename)
         Catch ex As Exception
             If Not outputImage Is Nothing Then
                 outputImage.Dispose()
             End If
             GlobalFunction.ErrorMessage(Me, Multilingual.GetResourcesString("ML_InvalidFilename") & " " & outputFilename, Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-            Return FileAccessResponse.ErrInvalid
+            Return FileAccessResponse.CannotGetFileStream
         End Try
 
         Try
@@ -581,7 +581,7 @@ NextFile:
                 outputImage.Dispose()
             End If
             GlobalFunction.ErrorMessage(Me, Multilingual.GetResourcesString("ML_InvalidFilename") & " " & outputFilename, Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-            Return FileAccessResponse.ErrInvalid
+            Return FileAccessResponse.CannotGetFileStream
         End Try
 
         If Not Directory.Exists(Path.GetDirectoryName(outputFilename)) Then
@@ -589,8 +589,8 @@ NextFile:
                 outputImage.Dispose()
             End If
             GlobalFunction.ErrorMessage(Me, Multilingual.GetResourcesString("ML_DirNotExist") & " " & Path.GetDirectoryName(outputFilename), Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-            ' A missing directory reports ErrCancelled, not ErrInvalid, to the caller.
-            Return FileAccessResponse.ErrCancelled
+            ' A missing directory reports NothingIsDone, not CannotGetFileStream, to the caller.
+            Return FileAccessResponse.NothingIsDone
         End If
 
         Dim filetype As String = Path.GetExtension(outputFilename)
@@ -603,7 +603,7 @@ NextFile:
                 outputImage.Dispose()
             End If
             GlobalFunction.ErrorMessage(Me, Multilingual.GetResourcesString("ML_InvalidFileExt"), Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-            Return FileAccessResponse.ErrCancelled
+            Return FileAccessResponse.NothingIsDone
         End If
 
         Dim ErrorCode As ConstantDefinition.FileAccessResponse
@@ -616,10 +616,10 @@ NextFile:
 
             MsgBox(sMsg, MsgBoxStyle.Exclamation, Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
             ' The dialog opens again on the same bitmap, which the nested call then owns and
-            ' disposes. This call returns ErrCancelled whatever the retry returns, so callers see
+            ' disposes. This call returns NothingIsDone whatever the retry returns, so callers see
             ' only that value.
             SaveClipboardImage(outputImage)
-            Return FileAccessResponse.ErrCancelled
+            Return FileAccessResponse.NothingIsDone
         End If
 
         SystemBusy()
@@ -634,15 +634,15 @@ NextFile:
         If ErrorCode = FileAccessResponse.Success Then
             ' Only a successful save adds the file to the photo list.
             AddFile(New String() {outputFilename})
-        ElseIf (ErrorCode = FileAccessResponse.ErrInvalid) Then
+        ElseIf (ErrorCode = FileAccessResponse.CannotGetFileStream) Then
             GlobalFunction.ErrorMessage(Me, Multilingual.GetResourcesString("ML_ErrorSaveFileMsg") & " " & GlobalFunction.ShortenedFileDisplayString(outputFilename), Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-        ElseIf (ErrorCode = FileAccessResponse.ErrReadOnly) Then
+        ElseIf (ErrorCode = FileAccessResponse.FileIsReadOnly) Then
             GlobalFunction.ErrorMessage(Me, Multilingual.GetResourcesString("ML_ErrorSaveFileReadOnlyMsg") & " ", Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-        ElseIf (ErrorCode = FileAccessResponse.ErrNoAccessRight) Then
+        ElseIf (ErrorCode = FileAccessResponse.NoAccessRight) Then
             GlobalFunction.ErrorMessage(Me, Multilingual.GetResourcesString("ML_ErrorSaveFileNoAccessRightMsg") & " ", Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-        ElseIf (ErrorCode = FileAccessResponse.ErrLocked) Then
+        ElseIf (ErrorCode = FileAccessResponse.FileIsLocked) Then
             GlobalFunction.ErrorMessage(Me, Multilingual.GetResourcesString("ML_ErrorSaveFileLockedMsg") & " ", Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
-        ElseIf ErrorCode = FileAccessResponse.ErrCancelled Then
+        ElseIf ErrorCode = FileAccessResponse.NothingIsDone Then
         End If
         Return ErrorCode
     End Function

@@ -117,6 +117,7 @@ Namespace Common
             FileIsReadOnly = 3
             NoAccessRight = 4
             UnknownError = 5
+            FileIsLocked = 6
         End Enum
 
         Public _performingDrag As Boolean = False
@@ -127,6 +128,7 @@ Namespace Common
         ''' already stored or passed around. Add new members at the end.
         ''' </summary>
         Public Enum ImageAlgorithmNameEnum
+            None = 0
             OpenFile = 1
             Rotation
             Flipping
@@ -172,6 +174,7 @@ Namespace Common
             BodyReshape
             Pixelate
             RGBColorBalance
+            AnyAlgorithm
         End Enum
 
         ''' <summary>

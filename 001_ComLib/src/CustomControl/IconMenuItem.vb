@@ -21,9 +21,9 @@ Public Class IconMenuItem
     ''' <summary>
     ''' Must be set before the item is drawn, because OnDrawItem always uses this bitmap.
     ''' </summary>
-    Public WriteOnly Property Icon() As Bitmap
-        Set(ByVal Value As Bitmap)
-            thisIcon = Value
+    Public WriteOnly Property Icon() As Icon
+        Set(ByVal Value As Icon)
+            thisIcon = Value.ToBitmap()
         End Set
     End Property
 

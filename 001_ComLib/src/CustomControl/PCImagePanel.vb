@@ -197,7 +197,7 @@ Namespace CustomControl
             displayImageHeight = 0
             Invalidate()
         End Sub
-        Public Sub SetZoomValue(ByVal Value As Single, ByVal type As ScrollBarPositionType, ByVal p As Point)
+        Public Sub SetZoomValue(ByVal Value As Single, Optional ByVal type As ScrollBarPositionType = ScrollBarPositionType.UseLastScrollPosition, Optional ByVal p As Point = Nothing)
             zoom = Value
             If Not im Is Nothing Then
                 ZoomValueUpdated(type, p)

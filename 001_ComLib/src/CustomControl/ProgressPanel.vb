@@ -90,6 +90,27 @@ Namespace CustomControl
 			End Set
 		End Property
     
+		''' <summary>
+		''' Takes the bar for user, from Minimum, while nobody else holds it.
+		''' </summary>
+		Public Sub StartUsing(ByVal user As ProgressBarUser)
+			If whoUsing = ProgressBarUser.NoOneUsing Or whoUsing = user Then
+				whoUsing = user
+				m_Value = m_Minimum
+			End If
+		End Sub
+
+		''' <summary>
+		''' Gives the bar back and clears it, when user holds it.
+		''' </summary>
+		Public Sub EndUsing(ByVal user As ProgressBarUser)
+			If whoUsing = user Then
+				whoUsing = ProgressBarUser.NoOneUsing
+				m_Value = m_Minimum
+				If MyBase.Parent IsNot Nothing Then MyBase.Parent.Invalidate()
+			End If
+		End Sub
+
 		Public Enum ProgressBarUser
 			OpenFile = 1
 			ImageProcessor = 2

@@ -18,6 +18,8 @@ Namespace Toolkit
             MediaFile = 4
             Not_Yet_Determine = 5
             Unknown = 6
+            PrintingImageFile = 7
+            Directory = 8
         End Enum
 
         Private thumbAvailable As Boolean = False

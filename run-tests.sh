@@ -1,0 +1,25 @@
+#!/usr/bin/env bash
+# Installs what is missing, builds ComLib, PhotoRite and the tests, and runs the tests under Xvfb.
+# Ends with one line: "N passed, N failed".
+set -u
+cd "$(dirname "$0")"
+need=""
+for p in mono-complete xvfb xauth libgdiplus; do
+    dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
+done
+if [ -n "$need" ]; then
+    apt-get update && apt-get install -y $need || exit 1
+fi
+dotnet build tests/PhotoRite.Tests/PhotoRite.Tests.vbproj || exit 1
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+export MONO_IOMAP=all
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/PhotoRite.Tests/bin/Debug/net48/PhotoRite.Tests.dll -parallel none | tee /tmp/photorite-tests.log
+status=${PIPESTATUS[0]}
+summary=$(grep -E "Total: [0-9]+" /tmp/photorite-tests.log | tail -1)
+total=$(echo "$summary" | sed -E 's/.*Total: ([0-9]+).*/\1/')
+failed=$(echo "$summary" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
+errors=$(echo "$summary" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
+skipped=$(echo "$summary" | sed -E 's/.*Skipped: ([0-9]+).*/\1/')
+if [ -z "$summary" ]; then total=0; failed=1; errors=0; skipped=0; fi
+echo "$((total - failed - errors - skipped)) passed, $((failed + errors)) failed"
+[ "$status" -eq 0 ] && [ $((failed + errors)) -eq 0 ]
