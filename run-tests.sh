@@ -4,12 +4,15 @@
 set -u
 cd "$(dirname "$0")"
 need=""
-for p in mono-complete xvfb xauth libgdiplus; do
+for p in mono-complete xvfb xauth libgdiplus cups printer-driver-cups-pdf poppler-utils; do
     dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
 done
 if [ -n "$need" ]; then
     apt-get update && apt-get install -y $need || exit 1
 fi
+# The print tests print to CUPS's PDF printer; each job lands as a PDF in ~/PDF.
+pgrep -x cupsd >/dev/null || cupsd
+lpstat -p PDF >/dev/null 2>&1 || { lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_noopt.ppd && lpadmin -d PDF; }
 dotnet build tests/PhotoRite.Tests/PhotoRite.Tests.vbproj || exit 1
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all

@@ -31,8 +31,9 @@ Partial Public Class PrintPhotoDialog
 
 
         Dim printableHeight, printableWidth, marginTop, marginLeft, marginRight, marginBottom As Integer
-        Dim paperWidth As Integer = storedPageSettings.Bounds.Width
-        Dim paperHeight As Integer = storedPageSettings.Bounds.Height
+        ' The sheet comes from the paper size: Mono's Bounds leaves the margins out of it.
+        Dim paperWidth As Integer = If(storedPageSettings.Landscape, storedPageSettings.PaperSize.Height, storedPageSettings.PaperSize.Width)
+        Dim paperHeight As Integer = If(storedPageSettings.Landscape, storedPageSettings.PaperSize.Width, storedPageSettings.PaperSize.Height)
         Dim paperWidthOnPreview, paperHeightOnPreview As Integer
         Dim paperTopLeftX, paperTopLeftY As Integer
         Dim scaleToMapFullRealWidthOnPreview As Double
@@ -45,7 +46,7 @@ Partial Public Class PrintPhotoDialog
         ' the last paper rectangle, so without this the old background outside the sheet would
         ' survive.
         imG.SetClip(New RectangleF(0, 0, imPreview.Width, imPreview.Height))
-        imG.Clear(picPreview.BackColor)
+        If Not printingNow Then imG.Clear(picPreview.BackColor)
 
 
         ' When the paper is relatively wider than the preview bitmap, paperWidthOnPreview spans
@@ -63,6 +64,16 @@ Partial Public Class PrintPhotoDialog
         paperTopLeftX = (picPreview.Width - paperWidthOnPreview) \ 2
         paperTopLeftY = (picPreview.Height - paperHeightOnPreview) \ 2
 
+        ' On paper the page is drawn at its own size (hundredths of an inch) from the paper's
+        ' corner, which lies the printer's hard margin before the graphics origin.
+        If printingNow Then
+            scaleToMapFullRealWidthOnPreview = 1
+            paperWidthOnPreview = paperWidth
+            paperHeightOnPreview = paperHeight
+            paperTopLeftX = -storedPageSettings.HardMarginX
+            paperTopLeftY = -storedPageSettings.HardMarginY
+        End If
+
         ' Margins are scaled with the same factor and rounded to whole pixels.
         marginLeft = storedPageSettings.Margins.Left * scaleToMapFullRealWidthOnPreview
         marginRight = storedPageSettings.Margins.Right * scaleToMapFullRealWidthOnPreview
@@ -74,7 +85,7 @@ Partial Public Class PrintPhotoDialog
 
         imG.FillRectangle(Brushes.White, paperTopLeftX, paperTopLeftY, paperWidthOnPreview, paperHeightOnPreview)
         'Borders
-        imG.DrawRectangle(paperBorderPen, paperTopLeftX, paperTopLeftY, paperWidthOnPreview, paperHeightOnPreview)
+        If Not printingNow Then imG.DrawRectangle(paperBorderPen, paperTopLeftX, paperTopLeftY, paperWidthOnPreview, paperHeightOnPreview)
         ' Clip to the sheet so that stretched or oversized images, and thumbnails past the last
         ' column, never paint outside the paper.
         imG.SetClip(New RectangleF(paperTopLeftX, paperTopLeftY, paperWidthOnPreview, paperHeightOnPreview))
@@ -84,6 +95,8 @@ Partial Public Class PrintPhotoDialog
             ' by image.
             Dim im As Bitmap = CType(largeImageList(CInt(nudPage.Value - 1)), Bitmap)
             Dim orgSize As Size = CType(orgImageSizeList(CInt(nudPage.Value - 1)), Size)
+            ' On paper the photo itself is drawn, not its small thumbnail.
+            If printingNow Then im = New Bitmap(CStr(orgImageFilename(CInt(nudPage.Value - 1))))
 
             ' Scale to fit when the image at its own size would overflow the printable area, or
             ' when stretch is on. Otherwise draw it at its own size.
@@ -146,6 +159,7 @@ Partial Public Class PrintPhotoDialog
                 imG.DrawImage(im, scaleWidth + paperTopLeftX + marginLeft, scaleHeight + paperTopLeftY + marginTop, CInt(orgSize.Width * scaleToMapFullRealWidthOnPreview), CInt(orgSize.Height * scaleToMapFullRealWidthOnPreview))
             End If
 
+            If printingNow Then im.Dispose()
             ' In fit mode there is one page per image.
             nudPage.Maximum = largeImageList.Count
         Else ' rabThumbnail.Checked
@@ -229,6 +243,20 @@ Partial Public Class PrintPhotoDialog
                         ' width minus 3, keeping the strip's aspect ratio. Any failure here skips
                         ' only this label.
                         Dim sizeF As SizeF = imG.MeasureString(IO.Path.GetFileName(orgImageFilename.Item(i)), printFont)
+                        ' On paper the name is written as text under the cell, centred, or from
+                        ' the cell's left edge when longer, as in the preview. It is placed in
+                        ' points (0.72 to a hundredth of an inch): Mono's printer graphics put
+                        ' text in the wrong place in hundredths of an inch.
+                        If printingNow Then
+                            Dim state As GraphicsState = imG.Save()
+                            imG.PageUnit = GraphicsUnit.Point
+                            sizeF = imG.MeasureString(IO.Path.GetFileName(orgImageFilename.Item(i)), printFont)
+                            Dim nameFormat As New StringFormat(sf)
+                            If sizeF.Width < thumbnailImage.Width * 0.72F Then nameFormat.Alignment = StringAlignment.Center
+                            imG.DrawString(IO.Path.GetFileName(orgImageFilename.Item(i)), printFont, Brushes.Black, New RectangleF(currentX * 0.72F, (currentY + thumbnailImage.Height + 1) * 0.72F, thumbnailImage.Width * 0.72F, sizeF.Height), nameFormat)
+                            imG.Restore(state)
+                            Exit Try
+                        End If
                         Dim bm As New Bitmap(100, sizeF.Height, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
                         Dim g2 As Graphics = Graphics.FromImage(bm)
                         g2.Clear(Color.White)
@@ -279,7 +307,7 @@ Partial Public Class PrintPhotoDialog
         p2.DashStyle = Drawing2D.DashStyle.Dash
         ' Dashed red outline of the printable area. The -1 keeps the right and bottom edges
         ' inside, since DrawRectangle covers width + 1 pixels.
-        imG.DrawRectangle(p2, paperTopLeftX + marginLeft, paperTopLeftY + marginTop, printableWidth - 1, printableHeight - 1)
+        If Not printingNow Then imG.DrawRectangle(p2, paperTopLeftX + marginLeft, paperTopLeftY + marginTop, printableWidth - 1, printableHeight - 1)
         p2.Dispose()
 
         picPreview.Invalidate()
@@ -566,6 +594,141 @@ Partial Public Class PrintPhotoDialog
         End If
 
     End Function
+
+    ''' <summary>
+    ''' Creates the print document and the dialogs on the default printer and lists its papers.
+    ''' Returns False when no printer is installed; then nothing else is made.
+    ''' </summary>
+    Private Function MyInit() As Boolean
+        areThereAnyPrinter = PrinterSettings.InstalledPrinters.Count > 0
+        If Not areThereAnyPrinter Then
+            Return False
+        End If
+
+        myDoc = New PrintDocument()
+        AddHandler myDoc.PrintPage, AddressOf myDoc_PrintPage
+        dlgPrintPreview = New PrintPreviewDialog()
+        dlgPrintPreview.Document = myDoc
+        dlgPrinter = New PrintDialog()
+        dlgPrinter.Document = myDoc
+        psDlg = New PageSetupDialog()
+        psDlg.Document = myDoc
+        storedPageSettings = myDoc.DefaultPageSettings
+
+        ' Long file names under thumbnails stay on one line and end in an ellipsis.
+        sf.FormatFlags = StringFormatFlags.NoWrap
+        sf.Trimming = StringTrimming.EllipsisCharacter
+
+        If imPreview Is Nothing Then
+            imPreview = New Bitmap(imPaperW, imPaperH)
+            imG = Graphics.FromImage(imPreview)
+            picPreview.Image = imPreview
+        End If
+
+        ListPapers()
+        UpdateUI()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Fills the paper size and source lists from the printer of storedPageSettings.
+    ''' </summary>
+    Private Sub ListPapers()
+        canUpdateNow = False
+        comboPaperSize.Items.Clear()
+        For Each paper As PaperSize In storedPageSettings.PrinterSettings.PaperSizes
+            comboPaperSize.Items.Add(paper)
+        Next
+        comboPaperSource.Items.Clear()
+        For Each source As PaperSource In storedPageSettings.PrinterSettings.PaperSources
+            comboPaperSource.Items.Add(source)
+        Next
+        ' A printer that lists no source (a CUPS printer without trays, under Mono) still feeds
+        ' from the page settings' own source.
+        If comboPaperSource.Items.Count = 0 Then
+            comboPaperSource.Items.Add(storedPageSettings.PaperSource)
+        End If
+        canUpdateNow = True
+    End Sub
+
+    ''' <summary>
+    ''' The photos to print: file names, their printing thumbnails and original sizes, as
+    ''' parallel lists. The preview starts at page 1.
+    ''' </summary>
+    Public Sub SetImageFilenames(ByVal imageFilenameList As ArrayList, ByVal thumbnailList As ArrayList, ByVal imageOriginalSizeList As ArrayList)
+        orgImageFilename = imageFilenameList
+        largeImageList = thumbnailList
+        orgImageSizeList = imageOriginalSizeList
+        canUpdateNow = False
+        nudPage.Value = 1
+        canUpdateNow = True
+        UpdatePreviewImage()
+    End Sub
+
+    Public Sub SetPrintingMode(ByVal mode As printMode)
+        If mode = printMode.Thumbnails Then
+            rabThumbnail.Checked = True
+        Else
+            rabFit.Checked = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Lets the user choose another printer or change its settings, then lists that printer's
+    ''' papers.
+    ''' </summary>
+    Private Sub PrinterSetting()
+        If dlgPrinter.ShowDialog(Me) = DialogResult.OK Then
+            storedPageSettings.PrinterSettings = myDoc.PrinterSettings
+            ListPapers()
+            UpdateUI()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Prints every page the preview shows, from the first, then shows again the page that was
+    ''' on screen.
+    ''' </summary>
+    Private Sub Print()
+        Dim shownPage As Decimal = nudPage.Value
+        myDoc.DefaultPageSettings = storedPageSettings
+        currentPrintFilenamePointer = 0
+        myDoc.Print()
+        nudPage.Value = shownPage
+    End Sub
+
+    ''' <summary>
+    ''' Draws one page with the preview's drawing, on the printer's graphics at the paper's size.
+    ''' currentPrintFilenamePointer is the first photo of the page: one photo a page when fitted,
+    ''' a grid of currentColNum by currentRowNum thumbnails otherwise.
+    ''' </summary>
+    Private Sub myDoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        Dim photosPerPage As Integer = 1
+        If rabThumbnail.Checked Then
+            photosPerPage = currentColNum * currentRowNum
+        End If
+
+        canUpdateNow = False
+        nudPage.Value = currentPrintFilenamePointer \ photosPerPage + 1
+        canUpdateNow = True
+
+        Dim previewGraphics As Graphics = imG
+        imG = e.Graphics
+        printingNow = True
+        Try
+            UpdatePreviewImage()
+        Finally
+            printingNow = False
+            imG = previewGraphics
+        End Try
+
+        currentPrintFilenamePointer += photosPerPage
+        e.HasMorePages = currentPrintFilenamePointer < largeImageList.Count
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
 
 
 End Class

@@ -114,6 +114,8 @@ Partial Public Class PrintPhotoDialog
     ''' </summary>
     Private previewGapInPixel As Integer = thumbnailAddOnWidth
     Private canUpdateNow As Boolean = True
+    ' True while the page routine draws a page on the printer's graphics instead of the preview.
+    Private printingNow As Boolean = False
 
 
     Private areThereAnyPrinter As Boolean = False
