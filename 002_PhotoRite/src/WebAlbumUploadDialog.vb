@@ -291,7 +291,7 @@ Partial Public Class WebAlbumUploadDialog
         ' rotate again.
         values("auto_rotate") = "no"
         ' The cookies container carries the session set up by the login request.
-        Return HTTPFileUpload.UploadFileEx(path, "http://www.photoalbum.example/album_remote.php", "userfile", "image/pjpeg", values, cookies)
+        Return HTTPFileUpload.UploadFileEx(path, If(System.Configuration.ConfigurationManager.AppSettings("GalleryUploadURL"), "http://www.photoalbum.example/album_remote.php"), "userfile", "image/pjpeg", values, cookies)
     End Function
 
     Private Sub FinishProgress_Action(ByVal str As String, ByVal finish As Boolean)
@@ -367,7 +367,7 @@ Partial Public Class WebAlbumUploadDialog
     ''' The timer is used as a one-shot. It counts the checked items once, then stops itself
     ''' until restarted.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim cnt As Integer = 0
         For Each eachItem As ListViewItem In GetListView().Items
             If eachItem.Checked Then
@@ -378,7 +378,7 @@ Partial Public Class WebAlbumUploadDialog
         Timer1.Stop()
     End Sub
 
-    Private Sub chkWatermark_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkWatermark_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkWatermark.CheckedChanged
         palWatermark.Enabled = chkWatermark.Checked
     End Sub
 
@@ -569,7 +569,7 @@ Partial Public Class WebAlbumUploadDialog
     End Sub
 #End Region
 
-    Private Sub meiDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub meiDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         Try
             ' DelImage must run before Remove, since it uses SelectedIndex, and removing the
             ' item changes the selection.
@@ -581,5 +581,173 @@ Partial Public Class WebAlbumUploadDialog
         Catch
         End Try
     End Sub
+
+#Region " Login, Album List and Upload "
+    Private fileSorter As New ListViewSorter
+
+    Public Property LoginName() As String
+    Public Property Password() As String
+
+    ''' <summary>
+    ''' Logs in to the gallery. The session lands in the cookies that the album list, the quota
+    ''' and the uploads send. Returns the server's reply; it holds "status=0" when the login
+    ''' was accepted. Touches no control, so the upload thread may call it.
+    ''' </summary>
+    Public Function LoginAlbum(ByVal name As String, ByVal pwd As String) As String
+        LoginName = name
+        Password = pwd
+        Return GlobalFunction.HTTP_POST_Request("cmd=login&protocol_version=2.0&uname=" & WebUtility.UrlEncode(name) & "&password=" & WebUtility.UrlEncode(pwd), cookies)
+    End Function
+
+    ''' <summary>
+    ''' Lists the photos to upload, all checked. Columns follow ListViewSorter's order: name,
+    ''' size, dimensions, date, then the original position and the full path (SubItems(5)).
+    ''' </summary>
+    Public Sub SetFilenames(ByVal fileList As ArrayList)
+        lsvFile.BeginUpdate()
+        For Each filename As String In fileList
+            Dim item As New ListViewItem(Path.GetFileName(filename))
+            item.SubItems.Add(CStr(CInt(New FileInfo(filename).Length / 1024)) & " KB")
+            Dim dimension As String = ""
+            Try
+                Using img As Image = Image.FromFile(filename)
+                    dimension = img.Width & "x" & img.Height
+                End Using
+            Catch
+            End Try
+            item.SubItems.Add(dimension)
+            item.SubItems.Add(File.GetLastWriteTime(filename).ToString())
+            item.SubItems.Add(CStr(lsvFile.Items.Count + 1))
+            item.SubItems.Add(filename)
+            item.Checked = True
+            lsvFile.Items.Add(item)
+        Next
+        lsvFile.EndUpdate()
+    End Sub
+
+    Public Function GetListView() As ListView
+        Return lsvFile
+    End Function
+
+    Private Sub WebAlbumUploadDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        LoadAlbumList()
+        RefreshQuotaRemainText()
+        Timer1.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the album tree from the gallery. Each node's SelectedImageIndex is its album's
+    ''' position in albumListBoxMatchingArrayList; the first album is selected.
+    ''' </summary>
+    Private Sub LoadAlbumList()
+        Dim reply As Specialized.NameValueCollection = ReplyValues(GlobalFunction.HTTP_POST_Request("cmd=fetch-albums-prune&protocol_version=2.0", cookies))
+        SmartClearNodes(treeAlbumList)
+        albumListBoxMatchingArrayList.Clear()
+        Dim nodes As New Hashtable
+        Dim i As Integer
+        For i = 1 To CInt(Val(reply("album_count")))
+            Dim currAlbum As New ComLib.Toolkit.Album
+            currAlbum.name = reply("album.name." & i)
+            currAlbum.title = reply("album.title." & i)
+            currAlbum.summary = reply("album.summary." & i)
+            currAlbum.parent = reply("album.parent." & i)
+            currAlbum.maxsize = CStr(Val(reply("album.resize_size." & i)))
+            Dim node As New TreeNode(IIf(currAlbum.title = "", currAlbum.name, currAlbum.title))
+            node.ImageIndex = albumListBoxMatchingArrayList.Add(currAlbum)
+            node.SelectedImageIndex = node.ImageIndex
+            nodes(currAlbum.name) = node
+        Next
+        For Each currAlbum As ComLib.Toolkit.Album In albumListBoxMatchingArrayList
+            Dim node As TreeNode = nodes(currAlbum.name)
+            If currAlbum.parent IsNot Nothing AndAlso nodes.ContainsKey(currAlbum.parent) Then
+                Dim parentNode As TreeNode = nodes(currAlbum.parent)
+                parentNode.Nodes.Add(node)
+                currAlbum.level = CType(albumListBoxMatchingArrayList(parentNode.SelectedImageIndex), ComLib.Toolkit.Album).level + 1
+                CType(albumListBoxMatchingArrayList(parentNode.SelectedImageIndex), ComLib.Toolkit.Album).childAlbumList.Add(currAlbum)
+            Else
+                treeAlbumList.Nodes.Add(node)
+            End If
+        Next
+        treeAlbumList.ExpandAll()
+        If treeAlbumList.Nodes.Count > 0 Then treeAlbumList.SelectedNode = treeAlbumList.Nodes(0)
+        btnTabLCOK.Enabled = treeAlbumList.Nodes.Count > 0
+    End Sub
+
+    ''' <summary>
+    ''' Asks the gallery for the account's space and shows what is left. Called from the upload
+    ''' thread too, so the label is set on the form's thread.
+    ''' </summary>
+    Private Sub RefreshQuotaRemainText()
+        Dim reply As Specialized.NameValueCollection = ReplyValues(GlobalFunction.HTTP_POST_Request("cmd=fetch-quota&protocol_version=2.0", cookies))
+        Dim text As String = ""
+        If reply("status") = "0" Then
+            Dim total As Double = Val(reply("quota_total")) / 1048576
+            Dim left As Double = Math.Max(0, total - Val(reply("quota_used")) / 1048576)
+            text = "Space left: " & left.ToString("0.0") & " MB of " & total.ToString("0.0") & " MB"
+        End If
+        Invoke(New UpdateQuotaLabel(AddressOf UpdateQuotaLabel_Action), New Object() {text})
+    End Sub
+
+    Private Shared Function ReplyValues(ByVal reply As String) As Specialized.NameValueCollection
+        Dim values As New Specialized.NameValueCollection
+        For Each line As String In reply.Split(New Char() {ControlChars.Cr, ControlChars.Lf})
+            Dim eq As Integer = line.IndexOf("=")
+            If eq > 0 Then values(line.Substring(0, eq)) = line.Substring(eq + 1)
+        Next
+        Return values
+    End Function
+
+    Private Sub UpdateTotalCheckedNum(ByVal cnt As Integer)
+        lblTotalChecked.Text = cnt & " of " & GetListView().Items.Count & " photos checked for upload"
+        btnTabLCOK.Enabled = cnt > 0 And treeAlbumList.SelectedNode IsNot Nothing
+    End Sub
+
+    ''' <summary>
+    ''' The check changes after ItemCheck is raised, so the count is taken by the timer.
+    ''' </summary>
+    Private Sub lsvFile_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles lsvFile.ItemCheck
+        Timer1.Start()
+    End Sub
+
+    ''' <summary>
+    ''' The dialog stays open while and after the photos go up, so its quota text shows what
+    ''' is left and more photos may follow.
+    ''' </summary>
+    Private Sub btnTabLCOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTabLCOK.Click
+        CallProgressDialogStartAction()
+    End Sub
+
+    Private Sub cobSortCol_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cobSortCol.SelectedIndexChanged
+        If cobSortCol.SelectedIndex < 0 Then Return
+        fileSorter.SortColumn = cobSortCol.SelectedIndex
+        fileSorter.EnableSorter = True
+        lsvFile.Sort()
+    End Sub
+
+    ''' <summary>
+    ''' Started by the progress dialog once it shows: takes the logo settings and starts the
+    ''' upload thread.
+    ''' </summary>
+    Private Sub UploadCheckedFile()
+        UpdateLogoStyleData()
+        logoBitmap = Nothing
+        If chkWatermark.Checked And lsbLogoImage.SelectedIndex >= 0 Then
+            ' Read through a stream: the list's path is written with backslashes, which only
+            ' file streams take on every system.
+            Using stream As New MemoryStream(File.ReadAllBytes(lsbLogoImage.GetImagePath(lsbLogoImage.SelectedIndex))), logo As New Bitmap(stream)
+                logoBitmap = New Bitmap(logo)
+            End Using
+        End If
+        Directory.CreateDirectory(applicationDir & "temp")
+        Dim worker As New Thread(AddressOf UploadCheckedFile_Action)
+        worker.IsBackground = True
+        worker.Start()
+    End Sub
+
+    Private Sub SystemFree()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
+#End Region
 
 End Class

@@ -194,6 +194,9 @@ Public Class LogoImageListBox
             Return
         End If
     End Sub
+    Public Function GetImagePath(ByVal index As Integer) As String
+        Return applicationDir & "\" & imageDirName & "\" & Me.Items(index)
+    End Function
     '***************DelImage	*********************
     Public Function DelImage(ByVal index As Integer)
         Dim str As String = Me.Items(index)
