@@ -45,7 +45,7 @@ Partial Public Class PhotoRiteMainForm
         Catch ex As Exception
             SHARED_DIR = "C:\"
         End Try
-        SHARED_PHOTORITE_DIRNAME = "PhotoRite"
+        SHARED_PHOTORITE_DIRNAME = "PhotoRite Deluxe"
 
         Try
             SYSTEM_TEMP_FOLDER = System.Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
@@ -217,7 +217,11 @@ Partial Public Class PhotoRiteMainForm
     Private Sub ListViewIconSpacingInit()
         ' The low word sets the horizontal icon spacing (122) and the high word the vertical
         ' spacing (115), both in pixels.
-        SendMessage(Me.lsvImageFile.Handle, LVM_SETICONSPACING, 0, MakeLong(122, 115))
+        Try
+            SendMessage(Me.lsvImageFile.Handle, LVM_SETICONSPACING, 0, MakeLong(122, 115))
+        Catch ex As DllNotFoundException
+            ' user32 exists only on Windows; elsewhere the list keeps its own spacing.
+        End Try
     End Sub
 
     Private Sub TabInitialization()
@@ -501,8 +505,10 @@ Partial Public Class PhotoRiteMainForm
         localAppDir = System.Environment.GetFolderPath(Environment.SpecialFolder.System)
         ' The Windows folder is taken as the parent of the System folder, for example
         ' C:\Windows\system32 gives C:\Windows.
-        localWinDir = localAppDir.Substring(0, localAppDir.LastIndexOf("\"))
         Try
+            ' Inside the Try: where the System folder has no backslash (off Windows) there is
+            ' nothing to rename.
+            localWinDir = localAppDir.Substring(0, localAppDir.LastIndexOf("\"))
             If System.IO.File.Exists(localWinDir & "\twunk_16.exe") Then
                 ' File.Move throws if the target already exists, so any earlier backup is deleted
                 ' first. Errors such as denied write access to the Windows folder are swallowed

@@ -144,7 +144,7 @@ Partial Public Class PhotoRiteMainForm
     ''' <param name="algorithmNameEnum">New image algorithm</param>
     ''' <returns>parentImageData (Parent Image Data)</returns>
     ''' <remarks></remarks>
-    Private Function GetParentImageData(ByVal algorithmNameEnum As ComLib.Common.ConstantDefinition.ImageAlgorithmNameEnum) As ComLib.Toolkit.ImageData
+    Private Function GetParentImageData(Optional ByVal algorithmNameEnum As ComLib.Common.ConstantDefinition.ImageAlgorithmNameEnum = ComLib.Common.ConstantDefinition.ImageAlgorithmNameEnum.None) As ComLib.Toolkit.ImageData
         ' Returns the entry a new edit is based on, or Nothing when no image is open or nothing
         ' exists at historyListIndex.
         Dim parentID As ComLib.Toolkit.ImageData
@@ -363,67 +363,67 @@ Partial Public Class PhotoRiteMainForm
         SaveAction(True)
     End Sub
 
-    Private Sub meiAdjLarge_Exposure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Exposure.Click
+    Private Sub meiAdjLarge_Exposure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Exposure.Click, meiAdj_Exposure.Click
         ViewExposure()
     End Sub
 
-    Private Sub meiAdjLarge_Color_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Color.Click
+    Private Sub meiAdjLarge_Color_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Color.Click, meiAdj_Color.Click
         ViewColor()
     End Sub
 
-    Private Sub meiAdjLarge_Enhance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Enhance.Click
+    Private Sub meiAdjLarge_Enhance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Enhance.Click, meiAdj_Enhancement.Click
         ViewEnhancement()
     End Sub
 
-    Private Sub meiAdjLarge_Effect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Effect.Click
+    Private Sub meiAdjLarge_Effect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Effect.Click, meiAdj_Effect.Click
         ViewEffect()
     End Sub
 
-    Private Sub meiAdjLarge_Size_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Size.Click
+    Private Sub meiAdjLarge_Size_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Size.Click, meiAdj_Size.Click
         ViewSize()
     End Sub
 
-    Private Sub meiAdjLarge_Decorate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Decorate.Click
+    Private Sub meiAdjLarge_Decorate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiAdjLarge_Decorate.Click, meiAdj_Decorate.Click
         ViewDecorate()
     End Sub
 
-    Private Sub meiToolsLarge_AutoFix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_AutoFix.Click
+    Private Sub meiToolsLarge_AutoFix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_AutoFix.Click, meiTools_AutoFix.Click
         AutoFix_All()
     End Sub
 
-    Private Sub meiToolsLarge_Resize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_Resize.Click
+    Private Sub meiToolsLarge_Resize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_Resize.Click, meiTools_Resize.Click
         BatchResize()
     End Sub
 
-    Private Sub meiToolsLarge_watermark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_watermark.Click
+    Private Sub meiToolsLarge_watermark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_watermark.Click, meiTools_watermark.Click
         BatchAddWatermark()
     End Sub
 
-    Private Sub meiToolsLarge_RotateFlip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_RotateFlip.Click
+    Private Sub meiToolsLarge_RotateFlip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_RotateFlip.Click, meiTools_RotateFlip.Click
         BatchRotateFlip(BatchRotateFlipDialog.WhichButtonClicked._None)
     End Sub
 
-    Private Sub meiToolsLarge_Rename_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_Rename.Click
+    Private Sub meiToolsLarge_Rename_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_Rename.Click, meiTools_Rename.Click
         FileRenaming()
     End Sub
 
-    Private Sub meiToolsLarge_AddDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_AddDate.Click
+    Private Sub meiToolsLarge_AddDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiToolsLarge_AddDate.Click, meiTools_AddDate.Click
         BatchAdddate()
     End Sub
 
-    Private Sub meiSharingLarge_Wallpaper_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiSharingLarge_Wallpaper.Click
+    Private Sub meiSharingLarge_Wallpaper_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiSharingLarge_Wallpaper.Click, meiTools_Wallpaper.Click
         WallPaper()
     End Sub
 
-    Private Sub meiSharingLarge_WebAlbum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiSharingLarge_WebAlbum.Click
+    Private Sub meiSharingLarge_WebAlbum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiSharingLarge_WebAlbum.Click, meiTools_WebAlbum.Click
         WebAlbum()
     End Sub
 
-    Private Sub meiSharingLarge_PrintIndex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiSharingLarge_PrintIndex.Click
+    Private Sub meiSharingLarge_PrintIndex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiSharingLarge_PrintIndex.Click, meiTools_Print.Click
         PrintPhoto(PrintPhotoDialog.printMode.Thumbnails)
     End Sub
 
-    Private Sub meiSharingLarge_ThumbnailIndex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiSharingLarge_ThumbnailIndex.Click
+    Private Sub meiSharingLarge_ThumbnailIndex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles meiSharingLarge_ThumbnailIndex.Click, meiTools_ThumbnailIndex.Click
         ImageIndexGeneration()
     End Sub
 

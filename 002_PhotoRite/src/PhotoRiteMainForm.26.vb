@@ -193,23 +193,23 @@ Partial Public Class PhotoRiteMainForm
         End If
     End Sub
 
-    Private Sub meiRotate_90CW_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub meiRotate_90CW_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiAdj_Rotate90CW.Click
         Rotate90CW()
     End Sub
 
-    Private Sub meiRotate_90CCW_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub meiRotate_90CCW_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiAdj_Rotate90CCW.Click
         Rotate90CCW()
     End Sub
 
-    Private Sub meiRotate_180_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub meiRotate_180_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiAdj_Rotate180.Click
         Rotate180()
     End Sub
 
-    Private Sub meiFlip_Horizontal_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub meiFlip_Horizontal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiAdj_Flip_Horizontal.Click
         FlipH()
     End Sub
 
-    Private Sub meiFlip_Vertical_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub meiFlip_Vertical_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiAdj_Flip_Vertical.Click
         FlipV()
     End Sub
 

@@ -313,7 +313,7 @@ Partial Public Class PhotoRiteMainForm
         meiFileControl_Delete.Enabled = handleEnabledState
     End Sub
 
-    Private Sub meiFileControl_SelectAll_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_SelectAll.Click
+    Private Sub meiFileControl_SelectAll_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_SelectAll.Click, meiEdit_SelectAll.Click
         SelectAll()
     End Sub
 
@@ -321,7 +321,7 @@ Partial Public Class PhotoRiteMainForm
         DeleteFile(CloseFileMode.CloseSelected)
     End Sub
 
-    Private Sub meiFileControl_Inverse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_Inverse.Click
+    Private Sub meiFileControl_Inverse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_Inverse.Click, meiEdit_Inverse.Click
         SelectInverse()
     End Sub
 
@@ -349,31 +349,31 @@ Partial Public Class PhotoRiteMainForm
         RemoveFile(CloseFileMode.CloseAll)
     End Sub
 
-    Private Sub meiFileControl_Property_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_Property.Click
+    Private Sub meiFileControl_Property_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_Property.Click, meiTools_Property.Click
         ImageProperty()
     End Sub
 
-    Private Sub meiFileControl_Histogram_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_Histogram.Click
+    Private Sub meiFileControl_Histogram_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_Histogram.Click, meiTools_Histogram.Click
         Histogram()
     End Sub
 
-    Private Sub meiFileControl_1Col_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_1Col.Click
+    Private Sub meiFileControl_1Col_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_1Col.Click, meiFile_1Col.Click
         SetListViewColumn(FileListColumnNum.Col1)
     End Sub
 
-    Private Sub meiFileControl_2Col_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_2Col.Click
+    Private Sub meiFileControl_2Col_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_2Col.Click, meiFile_2Col.Click
         SetListViewColumn(FileListColumnNum.Col2)
     End Sub
 
-    Private Sub meiFileControl_3Col_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_3Col.Click
+    Private Sub meiFileControl_3Col_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_3Col.Click, meiFile_3Col.Click
         SetListViewColumn(FileListColumnNum.Col3)
     End Sub
 
-    Private Sub meiFileControl_4Col_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_4Col.Click
+    Private Sub meiFileControl_4Col_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_4Col.Click, meiFile_4Col.Click
         SetListViewColumn(FileListColumnNum.Col4)
     End Sub
 
-    Private Sub meiFileControl_5Col_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_5Col.Click
+    Private Sub meiFileControl_5Col_Click(ByVal sender As Object, ByVal e As EventArgs) Handles meiFileControl_5Col.Click, meiFile_5Col.Click
         SetListViewColumn(FileListColumnNum.Col5)
     End Sub
 

@@ -355,7 +355,7 @@ Partial Public Class PhotoRiteMainForm
 		End If
 	End Sub
 
-	Private Sub meiImagePanel_FitToWin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiImagePanel_FitToWin.Click
+	Private Sub meiImagePanel_FitToWin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiImagePanel_FitToWin.Click, meiView_FitToWin.Click
 		FitImageToWindow()
 	End Sub
 
@@ -363,11 +363,11 @@ Partial Public Class PhotoRiteMainForm
 		DeleteFile(CloseFileMode.CloseDisplaying)
 	End Sub
 
-	Private Sub meiImagePanel_ZoomIn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiImagePanel_ZoomIn.Click
+	Private Sub meiImagePanel_ZoomIn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiImagePanel_ZoomIn.Click, meiView_ZoomIn.Click
 		ZoomIn(pipImagePanel.GetCenterPixelCoordinate())
 	End Sub
 
-	Private Sub meiImagePanel_ZoomOut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiImagePanel_ZoomOut.Click
+	Private Sub meiImagePanel_ZoomOut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiImagePanel_ZoomOut.Click, meiView_ZoomOut.Click
 		ZoomOut(pipImagePanel.GetCenterPixelCoordinate())
 	End Sub
 
@@ -410,7 +410,7 @@ Partial Public Class PhotoRiteMainForm
 #End Region
 
 #Region "Shortcut Tab"
-	Private Sub splLeftRight1_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs)
+	Private Sub splLeftRight1_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles splLeftRight1.SplitterMoved
 		' Set individual column width
 		SetListViewColumn(palLeftMain.Width)
 	End Sub
@@ -653,7 +653,7 @@ Partial Public Class PhotoRiteMainForm
 		SaveAction(True)
 	End Sub
 
-	Private Sub meiFile_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiFile_Print.Click
+	Private Sub meiFile_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiFile_Print.Click, meiTools_PrintPhotos.Click
 		PrintPhoto(PrintPhotoDialog.printMode.FitToPage)
 	End Sub
 

@@ -584,7 +584,7 @@ End Sub
 
 #Region " Undo Popup "
 
-    Private Sub ctmUndo_Popup(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ctmUndo_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmUndo.Popup
         Dim undoIndex As Integer = 0
         Dim undoMI As MenuItem
         Dim ir As Integer
@@ -611,7 +611,7 @@ End Sub
 
 #Region " Undo Click "
 
-    Private Sub UndoMenuItemClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UndoMenuItemClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiUndo_1.Click, meiUndo_2.Click, meiUndo_3.Click, meiUndo_4.Click, meiUndo_5.Click, meiUndo_6.Click, meiUndo_7.Click, meiUndo_8.Click, meiUndo_9.Click, meiUndo_10.Click, meiUndo_11.Click, meiUndo_12.Click, meiUndo_13.Click, meiUndo_14.Click
         ' Reset control in tab
         ResetAllCursorRelatedFunctionsInTab()
 
@@ -625,7 +625,7 @@ End Sub
 
 #Region " Redo Popup "
 
-    Private Sub ctmRedo_Popup(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ctmRedo_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmRedo.Popup
         Dim redoIndex As Integer = 0
         Dim redoMI As MenuItem
         Dim ir As Integer
@@ -656,7 +656,7 @@ End Sub
 
 #Region " Redo Click "
 
-    Private Sub RedoMenuItemClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiRedo_7.Click, meiRedo_8.Click, meiRedo_9.Click, meiRedo_10.Click, meiRedo_11.Click, meiRedo_12.Click, meiRedo_13.Click, meiRedo_14.Click
+    Private Sub RedoMenuItemClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiRedo_7.Click, meiRedo_8.Click, meiRedo_9.Click, meiRedo_10.Click, meiRedo_11.Click, meiRedo_12.Click, meiRedo_13.Click, meiRedo_14.Click, meiRedo_1.Click, meiRedo_2.Click, meiRedo_3.Click, meiRedo_4.Click, meiRedo_5.Click, meiRedo_6.Click
         ' Reset control in tab
         ResetAllCursorRelatedFunctionsInTab()
 
