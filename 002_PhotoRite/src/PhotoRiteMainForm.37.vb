@@ -124,6 +124,7 @@ Partial Public Class PhotoRiteMainForm
         ApplicationComponentInitialization()
         TabInitialization()
         LoadApplicationSettings()
+        ApplySettingsToLayout()
         FinalInitialization()
         AddHandler Me.Closing, AddressOf PhotoRiteMainForm_Closing
         initFinished = True
@@ -217,7 +218,6 @@ Partial Public Class PhotoRiteMainForm
             Catch
             End Try
         Next
-        ApplySettingsToLayout()
     End Sub
 
     Private Sub ApplySettingsToLayout()

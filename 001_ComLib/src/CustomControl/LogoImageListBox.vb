@@ -72,7 +72,7 @@ Public Class LogoImageListBox
         If extension.ToLower.Equals(".jpg") Or extension.ToLower.Equals(".jpe") Or extension.ToLower.Equals(".jpeg") Or extension.ToLower.Equals(".gif") Or extension.ToLower.Equals(".png") Or extension.ToLower.Equals(".bmp") Then
             Dim img As Bitmap
             Try
-                img = Bitmap.FromFile(filename)
+                img = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(filename)))
             Catch
                 Return False
             End Try

@@ -47,7 +47,7 @@ Public Class WebPageBackGroundListBox
             If (theExtension.ToLower.Equals(".jpg")) Or (theExtension.ToLower.Equals(".gif")) Or (theExtension.ToLower.Equals(".bmp")) Then
 
                 Try
-                    tempBitmap = Image.FromFile(currentfile)
+                    tempBitmap = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(currentfile)))
                 Catch
                     Continue For
                 End Try

@@ -1,0 +1,120 @@
+Imports System.Reflection
+
+''' <summary>
+''' The editing jobs of the main window, driven through its menus and buttons.
+''' </summary>
+Public Class MainWindowEditTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = NewFolder()
+    Private ReadOnly form As New PhotoRiteMainForm
+
+    Public Sub New()
+        form.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' The picture the window shows: the current step of the photo's history.
+    ''' </summary>
+    Friend Shared Function Displayed(ByVal form As PhotoRiteMainForm) As Bitmap
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim info As ComLib.Toolkit.ImageInfo = CType(GetType(PhotoRiteMainForm).GetField("currentImageInfo", flags).GetValue(form), ComLib.Toolkit.ImageInfo)
+        Return info.GetHistory(CInt(GetType(PhotoRiteMainForm).GetField("historyListIndex", flags).GetValue(form))).ImageBitmap
+    End Function
+
+    Private Function Open(ByVal width As Integer, ByVal height As Integer) As Bitmap
+        Assert.True(MainWindowTests.OpenPhotos(form, MakePhoto(dir, "photo.jpg", width, height, Color.White)))
+        Return Displayed(form)
+    End Function
+
+    Private Shared Function IsDark(ByVal c As Color) As Boolean
+        Return c.R < 60 And c.G < 60 And c.B < 60
+    End Function
+
+    <Fact>
+    Public Sub AdjustMenuRotatesFlipsAndOpensItsPanels()
+        Open(320, 240)
+        form.meiAdj_Rotate90CW.PerformClick()
+        Dim turned As Bitmap = Displayed(form)
+        Assert.Equal(New Size(240, 320), turned.Size)
+        Assert.True(IsDark(turned.GetPixel(230, 10)))
+        form.meiAdj_Flip_Horizontal.PerformClick()
+        Assert.True(IsDark(Displayed(form).GetPixel(10, 10)))
+        form.meiEdit_Undo.PerformClick()
+        Assert.True(IsDark(Displayed(form).GetPixel(230, 10)))
+        form.meiAdj_Color.PerformClick()
+        Assert.True(form.meiAdj_Color.Checked)
+        Assert.False(form.meiFile_Show.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub ViewMenuZoomsToTheChosenLevel()
+        Open(320, 240)
+        form.meiView_Magnify_200.PerformClick()
+        Assert.Equal(2.0F, form.pipImagePanel.GetZoomValue())
+        Assert.True(form.meiView_Magnify_200.Checked)
+        Assert.False(form.meiView_FitToWin.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub FreeCropCutsTheChosenRatio()
+        Open(400, 200)
+        form.rabSize_FreeCropOpt2.Checked = True
+        form.btnSize_FreeCrop_StartStop.PerformClick()
+        form.btnSize_FreeCrop_Crop.PerformClick()
+        Dim cropped As Bitmap = Displayed(form)
+        Assert.Equal(4.0 / 3.0, cropped.Width / cropped.Height, 1)
+        Assert.True(cropped.Height < 200)
+    End Sub
+
+    <Fact>
+    Public Sub RotateByTheChosenAngle()
+        Open(320, 240)
+        form.nudSize_RotateDegree.Value = 90
+        Assert.Equal(900, form.trbSize_RotateDegree.Value)
+        form.rabSize_Rotate_FitImage.Checked = True
+        form.btnSize_Rotate.PerformClick()
+        Dim turned As Bitmap = Displayed(form)
+        Assert.InRange(turned.Width, 239, 241)
+        Assert.InRange(turned.Height, 319, 321)
+        Assert.True(IsDark(turned.GetPixel(turned.Width - 10, 10)))
+    End Sub
+
+    <Fact>
+    Public Sub LogoAndFrameArePutOnThePhoto()
+        Open(320, 240)
+        Dim logo As String = MakePhoto(dir, "logo" & Guid.NewGuid().ToString("N") & ".png", 40, 40, Color.Red)
+        Assert.True(form.lsbLogoImage.AddImage(logo, True))
+        form.lsbLogoImage.SelectedIndex = 0
+        form.cobDecorate_Logo_Position.SelectedIndex = ComLib.Common.ConstantDefinition.LCPosition.BottomRight
+        form.nudDecorate_Logo_Transparency.Value = 100
+        form.nudDecorate_Logo_XOffset.Value = 0
+        form.nudDecorate_Logo_YOffset.Value = 0
+        form.btnDecorate_Logo_OK.PerformClick()
+        Dim marked As Bitmap = Displayed(form)
+        Assert.True(marked.GetPixel(290, 215).R > 200 And marked.GetPixel(290, 215).G < 80)
+        Assert.Equal(Color.White.ToArgb(), marked.GetPixel(160, 120).ToArgb() Or &HF0F0F0)
+
+        Dim frameFile As String = IO.Path.Combine(dir, "frame" & Guid.NewGuid().ToString("N") & ".png")
+        Using frame As New Bitmap(100, 100)
+            Using g As Graphics = Graphics.FromImage(frame)
+                g.Clear(Color.Transparent)
+                g.DrawRectangle(New Pen(Color.Blue, 10), 0, 0, 99, 99)
+            End Using
+            frame.Save(frameFile, Imaging.ImageFormat.Png)
+        End Using
+        Assert.True(form.lsbFrameImage.AddImage(frameFile, True))
+        form.lsbFrameImage.SelectedIndex = 0
+        form.btnDecorate_Frame_OK.PerformClick()
+        Dim framed As Bitmap = Displayed(form)
+        Assert.True(framed.GetPixel(2, 120).B > 200 And framed.GetPixel(2, 120).R < 80)
+        Assert.True(framed.GetPixel(290, 215).R > 200)
+        form.lsbLogoImage.DelImage(0)
+        form.lsbFrameImage.DelImage(0)
+    End Sub
+
+End Class

@@ -1,0 +1,62 @@
+''' <summary>
+''' What the tests share: made photos, waiting with the message loop running, and answering the
+''' dialogs and message boxes a job opens.
+''' </summary>
+Friend Module TestSupport
+
+    Public Function NewFolder() As String
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "PhotoRiteTest", Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
+    ''' <summary>
+    ''' A JPEG filled with one colour, with a black mark in its top-left quarter.
+    ''' </summary>
+    Public Function MakePhoto(ByVal folder As String, ByVal name As String, ByVal width As Integer, ByVal height As Integer, ByVal fill As Color) As String
+        Dim file As String = IO.Path.Combine(folder, name)
+        Using bmp As New Bitmap(width, height)
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(fill)
+                g.FillRectangle(Brushes.Black, 0, 0, width \ 4, height \ 4)
+            End Using
+            bmp.Save(file, Imaging.ImageFormat.Jpeg)
+        End Using
+        Return file
+    End Function
+
+    ''' <summary>
+    ''' Runs the message loop until the condition holds; False when it never did.
+    ''' </summary>
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
+        Dim limit As Date = Date.Now.AddSeconds(seconds)
+        While Date.Now < limit
+            Application.DoEvents()
+            If condition() Then Return True
+            Threading.Thread.Sleep(20)
+        End While
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Once a window whose type is named typeName opens (a MessageBox's is "MessageBoxForm"), act
+    ''' runs on it; the window is then closed with the DialogResult act left.
+    ''' </summary>
+    Public Sub WhenShown(ByVal typeName As String, ByVal act As Action(Of Form))
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms
+                    If f.GetType().Name = typeName AndAlso f.Visible Then
+                        timer.Stop()
+                        timer.Dispose()
+                        act(f)
+                        If f.Visible AndAlso f.Modal Then f.Close()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        timer.Start()
+    End Sub
+
+End Module
