@@ -134,7 +134,7 @@ Public Class EmailReferralDialog
         ' Every exit path below calls SystemFree to re-enable them.
         SystemBusy()
 
-        Dim activateURL As String = "http://www.vendor.example/registration/PhotoRiteFXReferral.aspx" & _
+        Dim activateURL As String = If(ConfigurationManager.AppSettings("ReferralServiceURL"), "http://www.vendor.example/registration/PhotoRiteFXReferral.aspx") & _
                                     "?type=PhotoRiteFXReferral" & _
                                     "&refererID=" & Me.refererID & _
                                     "&refererEmail=" & Me.refererEmail & _

@@ -44,11 +44,11 @@ Public Class ReferralStatusDialog
             versionPrefix = seperator(0).Trim
         End If
         If versionPrefix.Equals(Multilingual.GetResourcesString("RIM_001")) Then
-            If seperator.Length < 7 Then
+            If seperator.Length < 4 Then
                 Call ErrorMessage(Me, Multilingual.GetResourcesString("ML_ReferralResult_InvalidReg"), Multilingual.GetResourcesString("ML_ReferralResult_Title"))
                 Exit Sub
             End If
-            refererID = seperator(2).Trim
+            refererID = seperator(1).Trim
             txtRefererID.Text = refererID
 
         Else
@@ -72,7 +72,7 @@ Public Class ReferralStatusDialog
         SystemBusy()
         Dim nameStart, nameEnd, emailEnd, dateStart, dateEnd, priceStart, priceEnd, paidStart As Integer
         Dim accessDate, lstrResultCode, lstrResultData, email, name, paid, price, seperator, referredID As String
-        lstrResultCode = "http://www.vendor.example/registration/PhotoRiteFXReferral.aspx?type=PhotoRiteFXReferralQuery&refererID=" & refererID
+        lstrResultCode = If(ConfigurationManager.AppSettings("ReferralServiceURL"), "http://www.vendor.example/registration/PhotoRiteFXReferral.aspx") & "?type=PhotoRiteFXReferralQuery&refererID=" & refererID
 
         Dim loWebRequest As System.Net.WebRequest = Net.WebRequest.Create(lstrResultCode)
         loWebRequest.Proxy = Net.WebProxy.GetDefaultProxy()

@@ -49,10 +49,10 @@ Public Class RegistrationphoneDlg
         parentReference = parent
     End Sub
 
-    Private Function ValidateSerialNo() As Boolean
+    Friend Shared Function ValidateSerialNo(ByVal s1 As TextBox, ByVal s2 As TextBox, ByVal s3 As TextBox, ByVal s4 As TextBox) As Boolean
         Try
-            Dim strS1S2 As String = txtSerialNo1.Text + txtSerialNo2.Text
-            Dim strS3S4 As String = txtSerialNo3.Text + txtSerialNo4.Text
+            Dim strS1S2 As String = s1.Text + s2.Text
+            Dim strS3S4 As String = s3.Text + s4.Text
             ' Each pair of boxes must give eight characters after Trim and parse as an Integer;
             ' eight digits fit in Int32.
             If strS1S2 Is Nothing Or strS3S4 Is Nothing Or strS1S2.Trim.Length <> 8 Or strS3S4.Trim.Length <> 8 Then
@@ -67,21 +67,21 @@ Public Class RegistrationphoneDlg
         Return True
     End Function
 
-    Private Function ValidateEmail(ByVal email As String) As Boolean
+    Friend Shared Function ValidateEmail(ByVal email As String) As Boolean
         If email Is Nothing Or email.Trim.Length = 0 Or email.IndexOf("@") <= 0 Or email.IndexOf(".") <= 0 Or (email.IndexOf("@") + 1) = email.Length Then
             Return False
         End If
         Return True
     End Function
 
-    Private Function ValidateName(ByVal name As String) As Boolean
+    Friend Shared Function ValidateName(ByVal name As String) As Boolean
         If name Is Nothing Or name.Trim.Length = 0 Then
             Return False
         End If
         Return True
     End Function
 
-    Private Function ValidateRegCode(ByVal regcode As String) As Boolean
+    Friend Shared Function ValidateRegCode(ByVal regcode As String) As Boolean
         ' Six is the number of characters CheckRegCode compares.
         If regcode Is Nothing Or regcode.Trim.Length < 6 Then
             Return False
@@ -109,7 +109,7 @@ Public Class RegistrationphoneDlg
         Email = txtEmail.Text
         Name = txtName.Text
 
-        If Not ValidateSerialNo() Then
+        If Not ValidateSerialNo(txtSerialNo1, txtSerialNo2, txtSerialNo3, txtSerialNo4) Then
             MessageBox.Show(Multilingual.GetResourcesString("ML_Reg_InvalidSN"), Multilingual.GetResourcesString("ML_Reg_Title"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
@@ -150,7 +150,7 @@ Public Class RegistrationphoneDlg
     ''' Reads chars 0-18 of serialNo (dashes included), 0-9 of randomKey and 0-5 of regcode; shorter
     ''' input throws.
     ''' </summary>
-    Private Function CheckRegCode(ByVal serialNo As String, ByVal randomKey As String, ByVal regcode As String) As Boolean
+    Friend Shared Function CheckRegCode(ByVal serialNo As String, ByVal randomKey As String, ByVal regcode As String) As Boolean
 
         ' Convert Random Code to Char array
         Dim rkeyChar() As Char
@@ -233,7 +233,7 @@ Public Class RegistrationphoneDlg
         Return testCodeResult
     End Function
 
-    Private Function SetRegistered(ByVal serialNo As String, ByVal email As String, ByVal name As String, ByVal regCode As String) As Boolean
+    Friend Shared Function SetRegistered(ByVal serialNo As String, ByVal email As String, ByVal name As String, ByVal regCode As String) As Boolean
         ' Get the version for initializecode file
         Dim AsmVer As String = System.Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString()
 
@@ -282,15 +282,19 @@ Public Class RegistrationphoneDlg
     End Function
 
     Private Sub RegistrationDlg_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ApplyClosingRule(Me, controlEnabled, registrationResult, e)
+    End Sub
+
+    Friend Shared Sub ApplyClosingRule(ByVal dlg As Form, ByVal controlEnabled As Boolean, ByVal registrationResult As Boolean, ByVal e As CancelEventArgs)
         ' While controls are disabled the dialog cannot close; otherwise DialogResult follows
         ' registrationResult.
         If controlEnabled = False Then
             e.Cancel = True
         Else
             If registrationResult = True Then
-                Me.DialogResult = DialogResult.OK
+                dlg.DialogResult = DialogResult.OK
             Else
-                Me.DialogResult = DialogResult.Cancel
+                dlg.DialogResult = DialogResult.Cancel
             End If
         End If
     End Sub
@@ -309,29 +313,27 @@ Public Class RegistrationphoneDlg
         End If
     End Sub
 
-    Private Sub txtSerialNo1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSerialNo1.TextChanged
+    Friend Shared Sub MoveOnWhenFull(ByVal box As TextBox, ByVal nextControl As Control)
         ' Focus moves on after four characters, the part length of the serial.
-        If txtSerialNo1.Text.Length >= 4 Then
-            txtSerialNo2.Focus()
+        If box.Text.Length >= 4 Then
+            nextControl.Focus()
         End If
+    End Sub
+
+    Private Sub txtSerialNo1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSerialNo1.TextChanged
+        MoveOnWhenFull(txtSerialNo1, txtSerialNo2)
     End Sub
 
     Private Sub txtSerialNo2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSerialNo2.TextChanged
-        If txtSerialNo2.Text.Length >= 4 Then
-            txtSerialNo3.Focus()
-        End If
+        MoveOnWhenFull(txtSerialNo2, txtSerialNo3)
     End Sub
 
     Private Sub txtSerialNo3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSerialNo3.TextChanged
-        If txtSerialNo3.Text.Length >= 4 Then
-            txtSerialNo4.Focus()
-        End If
+        MoveOnWhenFull(txtSerialNo3, txtSerialNo4)
     End Sub
 
     Private Sub txtSerialNo4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSerialNo4.TextChanged
-        If txtSerialNo4.Text.Length >= 4 Then
-            txtName.Focus()
-        End If
+        MoveOnWhenFull(txtSerialNo4, txtName)
     End Sub
 
     Public Function GetSerialNo() As String
@@ -355,6 +357,10 @@ Public Class RegistrationphoneDlg
     ''' check, and empty parts leave their box unchanged.
     ''' </summary>
     Public Sub SetSerialNo(ByVal sn As String)
+        SetParts(sn, txtSerialNo1, txtSerialNo2, txtSerialNo3, txtSerialNo4)
+    End Sub
+
+    Friend Shared Sub SetParts(ByVal sn As String, ByVal s1 As TextBox, ByVal s2 As TextBox, ByVal s3 As TextBox, ByVal s4 As TextBox)
         If sn Is Nothing Then
             Return
         End If
@@ -366,16 +372,16 @@ Public Class RegistrationphoneDlg
         Dim SNParts As String = sn
         SNs = SNParts.Split("-"c)
         If SNs(0).Length > 0 Then
-            txtSerialNo1.Text = SNs(0)
+            s1.Text = SNs(0)
         End If
         If SNs(1).Length > 0 Then
-            txtSerialNo2.Text = SNs(1)
+            s2.Text = SNs(1)
         End If
         If SNs(2).Length > 0 Then
-            txtSerialNo3.Text = SNs(2)
+            s3.Text = SNs(2)
         End If
         If SNs(3).Length > 0 Then
-            txtSerialNo4.Text = SNs(3)
+            s4.Text = SNs(3)
         End If
     End Sub
 
