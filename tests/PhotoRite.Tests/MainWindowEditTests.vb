@@ -117,4 +117,47 @@ Public Class MainWindowEditTests
         form.lsbFrameImage.DelImage(0)
     End Sub
 
+    <Fact>
+    Public Sub CopyAndMovePutTheSelectedFilesInTheChosenFolder()
+        Dim a As String = MakePhoto(dir, "a.jpg", 40, 30, Color.Red)
+        Dim b As String = MakePhoto(dir, "b.jpg", 40, 30, Color.Blue)
+        Assert.True(MainWindowTests.OpenPhotos(form, a, b))
+        form.meiEdit_SelectAll.PerformClick()
+        Dim copies As String = NewFolder()
+        ChooseFolder(form.addFolderBrowser, copies)
+        form.meiEdit_CopyFiles.PerformClick()
+        Assert.True(IO.File.Exists(IO.Path.Combine(copies, "a.jpg")) And IO.File.Exists(IO.Path.Combine(copies, "b.jpg")))
+        Assert.True(IO.File.Exists(a))
+
+        Dim moved As String = NewFolder()
+        ChooseFolder(form.addFolderBrowser, moved)
+        form.meiEdit_MoveFiles.PerformClick()
+        Assert.False(IO.File.Exists(a) Or IO.File.Exists(b))
+        Dim listed As New List(Of String)
+        For Each item As ComLib.Toolkit.MyListViewItem In form.lsvImageFile.Items
+            listed.Add(item.ImageFilePath)
+        Next
+        Assert.Equal({IO.Path.Combine(moved, "a.jpg"), IO.Path.Combine(moved, "b.jpg")}, listed.ToArray())
+        Assert.True(IO.File.Exists(listed(0)) And IO.File.Exists(listed(1)))
+    End Sub
+
+    <Fact>
+    Public Sub TheJpegQualityChosenInSettingsIsUsedByTheNextSave()
+        Dim photo As String = MakeNoisyPhoto(dir, "noisy.jpg")
+        Dim sizes As New List(Of Long)
+        Assert.True(MainWindowTests.OpenPhotos(form, photo))
+        ' The last pass puts the default quality back for later runs.
+        For Each quality As Integer In {95, 20, 90}
+            WhenShown("CustomSettings", Sub(f)
+                                            CType(f, CustomSettings).JPEGQuality = quality
+                                            CType(f, CustomSettings).btnOK.PerformClick()
+                                        End Sub)
+            form.meiTools_Setting.PerformClick()
+            form.meiAdj_Rotate180.PerformClick()
+            form.meiFile_Save.PerformClick()
+            sizes.Add(New IO.FileInfo(photo).Length)
+        Next
+        Assert.True(sizes(1) < sizes(0) / 2, String.Join(",", sizes))
+    End Sub
+
 End Class

@@ -58,4 +58,24 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AStartWithoutALicenceRecordRunsInTrialMode()
+        For Each name As String In {"SysCodeCon", Multilingual.GetResourcesString("dataFieldName")}
+            IO.File.Delete(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Microsoft", "SysCtrl", name & Licence.Major & ".DAT"))
+        Next
+        Dim title As String = Nothing
+        Dim registrationOffered As Boolean
+        WhenShown("RegistrationDlg", Sub(f) f.DialogResult = DialogResult.Cancel)
+        WhenShown("PhotoRiteMainForm",
+            Sub(f)
+                title = f.Text
+                registrationOffered = CType(f, PhotoRiteMainForm).meiService_Registration.Enabled
+                f.Close()
+            End Sub)
+        Program.Main(New String() {})
+        Assert.Equal(Multilingual.GetResourcesString("ML_UnRegisteredPRTitle"), title)
+        Assert.True(registrationOffered)
+        Assert.False(Licence.IsRegistered())
+    End Sub
+
 End Class

@@ -59,4 +59,31 @@ Friend Module TestSupport
         timer.Start()
     End Sub
 
+    ''' <summary>
+    ''' Answers the next folder dialog with folder and OK.
+    ''' </summary>
+    Public Sub ChooseFolder(ByVal dialog As FolderBrowserDialog, ByVal folder As String)
+        WhenShown("DialogForm", Sub(f)
+                                    dialog.SelectedPath = folder
+                                    f.DialogResult = DialogResult.OK
+                                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A JPEG of random colours, whose size on disk follows the JPEG quality it was saved at.
+    ''' </summary>
+    Public Function MakeNoisyPhoto(ByVal folder As String, ByVal name As String) As String
+        Dim file As String = IO.Path.Combine(folder, name)
+        Dim rnd As New Random(7)
+        Using bmp As New Bitmap(200, 150)
+            For y As Integer = 0 To 149
+                For x As Integer = 0 To 199
+                    bmp.SetPixel(x, y, Color.FromArgb(rnd.Next(256), rnd.Next(256), rnd.Next(256)))
+                Next
+            Next
+            bmp.Save(file, Imaging.ImageFormat.Jpeg)
+        End Using
+        Return file
+    End Function
+
 End Module
