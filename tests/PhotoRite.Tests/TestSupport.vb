@@ -39,8 +39,8 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
-    ''' Once a window whose type is named typeName opens (a MessageBox's is "MessageBoxForm"), act
-    ''' runs on it; the window is then closed with the DialogResult act left.
+    ''' Once a window whose type is named typeName opens (a MessageBox's is "MessageBoxForm", a
+    ''' file or folder dialog's "DialogForm"), act runs on it once; act answers it.
     ''' </summary>
     Public Sub WhenShown(ByVal typeName As String, ByVal act As Action(Of Form))
         Dim timer As New Timer With {.Interval = 100}
@@ -51,7 +51,6 @@ Friend Module TestSupport
                         timer.Stop()
                         timer.Dispose()
                         act(f)
-                        If f.Visible AndAlso f.Modal Then f.Close()
                         Exit For
                     End If
                 Next
@@ -85,5 +84,35 @@ Friend Module TestSupport
         End Using
         Return file
     End Function
+
+    ''' <summary>
+    ''' Answers the next open or save dialog with the files, as if typed in and confirmed.
+    ''' </summary>
+    Public Sub ChooseFiles(ByVal ParamArray files As String())
+        WhenShown("DialogForm", Sub(f)
+                                    For Each c As Control In f.Controls
+                                        If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList Then
+                                            c.Text = If(files.Length = 1, files(0), """" & String.Join(""" """, files) & """")
+                                        End If
+                                    Next
+                                    PressButton(f, "Open", "Save")
+                                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next message box with answer.
+    ''' </summary>
+    Public Sub AnswerMessageBox(ByVal answer As DialogResult)
+        WhenShown("MessageBoxForm", Sub(f) f.BeginInvoke(New MethodInvoker(Sub() f.DialogResult = answer)))
+    End Sub
+
+    Public Sub PressButton(ByVal f As Form, ByVal ParamArray texts As String())
+        For Each c As Control In f.Controls
+            If TypeOf c Is Button AndAlso Array.IndexOf(texts, c.Text) >= 0 Then
+                CType(c, Button).PerformClick()
+                Exit Sub
+            End If
+        Next
+    End Sub
 
 End Module
