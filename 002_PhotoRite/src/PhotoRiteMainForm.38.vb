@@ -217,7 +217,7 @@ Partial Public Class PhotoRiteMainForm
     End Sub
 
     ''' <summary>
-    ''' The six options are free, 4:3, 3:4, 3:2, 2:3 and the custom W:H ratio. A running crop
+    ''' The six options are 4:3, 3:4, 3:2, 2:3, free and the custom W:H ratio. A running crop
     ''' starts again in the new shape.
     ''' </summary>
     Private Sub rabSize_FreeCropOpt_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rabSize_FreeCropOpt1.CheckedChanged, rabSize_FreeCropOpt2.CheckedChanged, rabSize_FreeCropOpt3.CheckedChanged, rabSize_FreeCropOpt4.CheckedChanged, rabSize_FreeCropOpt5.CheckedChanged, rabSize_FreeCropOpt6.CheckedChanged, nudSize_FreeCrop_W.ValueChanged, nudSize_FreeCrop_H.ValueChanged
@@ -225,10 +225,11 @@ Partial Public Class PhotoRiteMainForm
     End Sub
 
     Private Sub SetCropStyleFromOptions()
-        Dim styles As RadioButton() = {rabSize_FreeCropOpt1, rabSize_FreeCropOpt2, rabSize_FreeCropOpt3, rabSize_FreeCropOpt4, rabSize_FreeCropOpt5, rabSize_FreeCropOpt6}
+        Dim options As RadioButton() = {rabSize_FreeCropOpt1, rabSize_FreeCropOpt2, rabSize_FreeCropOpt3, rabSize_FreeCropOpt4, rabSize_FreeCropOpt5, rabSize_FreeCropOpt6}
+        Dim styles As ComLib.CropHelper.CropStyle() = {ComLib.CropHelper.CropStyle._4to3, ComLib.CropHelper.CropStyle._3to4, ComLib.CropHelper.CropStyle._3to2, ComLib.CropHelper.CropStyle._2to3, ComLib.CropHelper.CropStyle._FreeCrop, ComLib.CropHelper.CropStyle._Custom}
         Dim style As ComLib.CropHelper.CropStyle = ComLib.CropHelper.CropStyle._FreeCrop
-        For i As Integer = 0 To styles.Length - 1
-            If styles(i).Checked Then style = CType(i, ComLib.CropHelper.CropStyle)
+        For i As Integer = 0 To options.Length - 1
+            If options(i).Checked Then style = styles(i)
         Next
         pipImagePanel.SetCropStyle(style)
         pipImagePanel.SetCustomCropRatio(CInt(nudSize_FreeCrop_W.Value), CInt(nudSize_FreeCrop_H.Value))

@@ -63,7 +63,7 @@ Public Class MainWindowEditTests
     <Fact>
     Public Sub FreeCropCutsTheChosenRatio()
         Open(400, 200)
-        form.rabSize_FreeCropOpt2.Checked = True
+        form.rabSize_FreeCropOpt1.Checked = True
         form.btnSize_FreeCrop_StartStop.PerformClick()
         form.btnSize_FreeCrop_Crop.PerformClick()
         Dim cropped As Bitmap = Displayed(form)
