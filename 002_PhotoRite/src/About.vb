@@ -1,5 +1,3 @@
-Imports ComLib.Common
-
 ''' <summary>
 ''' The program's name and version, and whether this copy is registered or a trial.
 ''' </summary>
@@ -12,19 +10,10 @@ Public Class About
     End Sub
 
     ''' <summary>
-    ''' Reads the licence record as the registration code writes it (the data field of this major
-    ''' version, encrypted with the data sign): a first field equal to RIM_001 is a registered copy.
-    ''' No record, or one that does not decrypt, is a trial.
+    ''' Shows whether the licence record says this copy is registered or a trial.
     ''' </summary>
     Public Sub UpdateStatus()
-        Dim version As String = Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString()
-        Dim registered As Boolean = False
-        Try
-            Dim record As String = GlobalFunction.AccessRegistryDataFile("Read", Multilingual.GetResourcesString("dataFieldName") & version.Substring(0, version.IndexOf(".")), Nothing)
-            record = New ComLib.Crypto.SymmCrypto().Decrypting(record, Multilingual.GetResourcesString("dataSign"))
-            registered = record.Split(CChar(Multilingual.GetResourcesString("stringSeperator")))(0).Trim.Equals(Multilingual.GetResourcesString("RIM_001"))
-        Catch
-        End Try
+        Dim registered As Boolean = Program.IsRegisteredCopy()
         If registered Then
             lblStatus.Text = "This copy is registered."
         Else
