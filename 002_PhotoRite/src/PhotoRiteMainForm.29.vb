@@ -39,6 +39,7 @@ Partial Public Class PhotoRiteMainForm
 Private Sub meiService_ReferStatus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiService_ReferStatus.Click
     Dim dlgRef As New ReferralStatusDialog
     dlgRef.Init(Me)
+    dlgRef.Dispose()
 End Sub
 
 #End Region
@@ -140,6 +141,7 @@ Private Sub meiReg_Online_Click(ByVal sender As Object, ByVal e As System.EventA
     Registration_Name = regDialog.GetName()
     Registration_Email = regDialog.GetEmail()
     Registration_RegCode = regDialog.GetRegCode()
+    regDialog.Dispose()
 End Sub
 
 

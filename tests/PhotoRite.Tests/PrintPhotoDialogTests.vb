@@ -48,7 +48,11 @@ Public Class PrintPhotoDialogTests
         dlg.ShowDialog()
         timer.Stop()
         Assert.Equal(DialogResult.Cancel, dlg.DialogResult)
+        Return PrintedSince(started)
+    End Function
 
+    ' The PDF of the first job printed since started, once the printer's queue is empty.
+    Friend Shared Function PrintedSince(ByVal started As Date) As String
         Dim folder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         For wait As Integer = 1 To 60
             Threading.Thread.Sleep(500)
@@ -61,14 +65,14 @@ Public Class PrintPhotoDialogTests
         Throw New Exception("no PDF came from the printer")
     End Function
 
-    Private Function Run(ByVal tool As String, ByVal args As String) As String
+    Friend Shared Function Run(ByVal tool As String, ByVal args As String) As String
         Dim p As Process = Process.Start(New ProcessStartInfo(tool, args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim output As String = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
         Return output
     End Function
 
-    Private Function PageCount(ByVal pdf As String) As Integer
+    Friend Shared Function PageCount(ByVal pdf As String) As Integer
         For Each line As String In Run("pdfinfo", """" & pdf & """").Split(ControlChars.Lf)
             If line.StartsWith("Pages:") Then Return CInt(line.Substring(6).Trim())
         Next

@@ -59,10 +59,11 @@ Friend Module TestSupport
     End Sub
 
     ''' <summary>
-    ''' Answers the next folder dialog with folder and OK.
+    ''' Answers the next folder dialog with folder and OK; dialog Nothing is the one shown.
     ''' </summary>
     Public Sub ChooseFolder(ByVal dialog As FolderBrowserDialog, ByVal folder As String)
         WhenShown("DialogForm", Sub(f)
+                                    If dialog Is Nothing Then dialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
                                     dialog.SelectedPath = folder
                                     f.DialogResult = DialogResult.OK
                                 End Sub)

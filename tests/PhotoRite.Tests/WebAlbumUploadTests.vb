@@ -7,7 +7,7 @@ Imports System.Configuration
 ' "trip", whose photos are at most 320 pixels.
 Public Class WebAlbumUploadTests
 
-    Private Shared ReadOnly dataDir As String = StartGallery()
+    Friend Shared ReadOnly dataDir As String = StartGallery()
 
     Private Shared Function StartGallery() As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "gallery-" & Guid.NewGuid().ToString("N"))
