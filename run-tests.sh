@@ -16,9 +16,10 @@ lpstat -p PDF >/dev/null 2>&1 || { lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share
 dotnet build tests/PhotoRite.Tests/PhotoRite.Tests.vbproj || exit 1
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/PhotoRite.Tests/bin/Debug/net48/PhotoRite.Tests.dll -parallel none | tee /tmp/photorite-tests.log
+log=$(mktemp)
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/PhotoRite.Tests/bin/Debug/net48/PhotoRite.Tests.dll -parallel none | tee "$log"
 status=${PIPESTATUS[0]}
-summary=$(grep -E "Total: [0-9]+" /tmp/photorite-tests.log | tail -1)
+summary=$(grep -E "Total: [0-9]+" "$log" | tail -1)
 total=$(echo "$summary" | sed -E 's/.*Total: ([0-9]+).*/\1/')
 failed=$(echo "$summary" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
 errors=$(echo "$summary" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
