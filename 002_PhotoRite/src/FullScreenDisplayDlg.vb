@@ -96,12 +96,12 @@ Public Class FullScreenDisplayDlg
     Private Sub PreviousImage()
         currentDisplayIndex += -1
 
-        ' Before the first file, looping wraps to the last one. Without looping, a running show
-        ' closes the form.
+        ' Before the first file, looping wraps to the last one. Without looping, the show (or the
+        ' still preview) closes the form.
         If currentDisplayIndex < 0 Then
             If looping Then
                 currentDisplayIndex = displayImageFilenameList.Count - 1
-            ElseIf forSlideShow Then
+            Else
                 slideShowTimer.Stop()
                 Me.Close()
                 Exit Sub
@@ -122,12 +122,12 @@ Public Class FullScreenDisplayDlg
     Private Sub NextImage()
         currentDisplayIndex += 1
 
-        ' Past the last file, looping wraps to index 0. Without looping, a running show stops and
-        ' closes the form.
+        ' Past the last file, looping wraps to index 0. Without looping, the show (or the still
+        ' preview) stops and closes the form.
         If currentDisplayIndex > displayImageFilenameList.Count - 1 Then
             If looping Then
                 currentDisplayIndex = 0
-            ElseIf forSlideShow Then
+            Else
                 slideShowTimer.Stop()
                 Me.Close()
                 Exit Sub

@@ -503,6 +503,8 @@ Partial Public Class PhotoRiteMainForm
             Exit Sub
         End If
         Dim dlg As New FullScreenDisplayDlg
+        ' The one photo is the whole list: a click or key past it closes the preview.
+        dlg.SetDisplayImageFilenameList(New ArrayList(New String() {currentImageInfo.ImageFilePath}))
         dlg.DisplayStaticImage(data.ImageBitmap)
         dlg.ShowDialog(Me)
     End Sub
