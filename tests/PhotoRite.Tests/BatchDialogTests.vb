@@ -47,14 +47,6 @@ Public Class BatchDialogTests
         IO.File.WriteAllBytes(file, jpeg.Take(2).Concat(block).Concat(jpeg.Skip(2)).ToArray())
     End Sub
 
-    Private Shared Function Load(ByVal file As String) As Bitmap
-        Return New Bitmap(New MemoryStream(IO.File.ReadAllBytes(file)))
-    End Function
-
-    Private Shared Function IsColour(ByVal c As Color, ByVal wanted As Color) As Boolean
-        Return Math.Abs(CInt(c.R) - wanted.R) < 60 And Math.Abs(CInt(c.G) - wanted.G) < 60 And Math.Abs(CInt(c.B) - wanted.B) < 60
-    End Function
-
     Private Sub Thumbnail(ByRef openImage As Bitmap, ByVal oldFilename As String, ByVal newFilename As String, ByVal useOldThumbnail As Boolean)
         thumbnails.Add(Path.GetFileName(oldFilename) & ">" & newFilename & ">" & openImage.Width)
     End Sub

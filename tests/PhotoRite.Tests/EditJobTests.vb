@@ -6,18 +6,7 @@ Imports ComLib.CustomControl
 ''' shows, slide show and media.
 ''' </summary>
 Public Class ViewJobTests
-    Implements IDisposable
-
-    Private ReadOnly dir As String = NewFolder()
-    Private ReadOnly form As New PhotoRiteMainForm
-
-    Public Sub New()
-        form.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
-    End Sub
+    Inherits MainWindowFixture
 
     Private Sub PressImageTool(ByVal index As Integer)
         form.tbrImage.Buttons(index).Pushed = Not form.tbrImage.Buttons(index).Pushed
@@ -172,18 +161,7 @@ End Class
 ''' window shows.
 ''' </summary>
 Public Class EditJobTests
-    Implements IDisposable
-
-    Private ReadOnly dir As String = NewFolder()
-    Private ReadOnly form As New PhotoRiteMainForm
-
-    Public Sub New()
-        form.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
-    End Sub
+    Inherits MainWindowFixture
 
     ''' <summary>
     ''' Calls a protected member, as the control's own input handling would.

@@ -7,18 +7,7 @@ Imports ComLib.Common
 ''' menus, toolbars and dialogs.
 ''' </summary>
 Public Class FileJobTests
-    Implements IDisposable
-
-    Private ReadOnly dir As String = NewFolder()
-    Private ReadOnly form As New PhotoRiteMainForm
-
-    Public Sub New()
-        form.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
-    End Sub
+    Inherits MainWindowFixture
 
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 

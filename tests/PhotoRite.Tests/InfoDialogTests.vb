@@ -43,14 +43,6 @@ Public Class InfoDialogTests
         Return result
     End Function
 
-    Private Shared Function Load(ByVal file As String) As Bitmap
-        Return New Bitmap(New MemoryStream(IO.File.ReadAllBytes(file)))
-    End Function
-
-    Private Shared Function IsColour(ByVal c As Color, ByVal wanted As Color) As Boolean
-        Return Math.Abs(CInt(c.R) - wanted.R) < 60 And Math.Abs(CInt(c.G) - wanted.G) < 60 And Math.Abs(CInt(c.B) - wanted.B) < 60
-    End Function
-
     Private Shared Function Filled(ByVal width As Integer, ByVal height As Integer, ByVal c As Color) As Bitmap
         Dim b As New Bitmap(width, height)
         Using g As Graphics = Graphics.FromImage(b)

@@ -4,18 +4,7 @@ Imports System.Reflection
 ''' The editing jobs of the main window, driven through its menus and buttons.
 ''' </summary>
 Public Class MainWindowEditTests
-    Implements IDisposable
-
-    Private ReadOnly dir As String = NewFolder()
-    Private ReadOnly form As New PhotoRiteMainForm
-
-    Public Sub New()
-        form.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
-    End Sub
+    Inherits MainWindowFixture
 
     ''' <summary>
     ''' The picture the window shows: the current step of the photo's history.

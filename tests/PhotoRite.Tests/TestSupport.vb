@@ -116,4 +116,34 @@ Friend Module TestSupport
         Next
     End Sub
 
+    ''' <summary>
+    ''' Reads a picture without keeping its file open.
+    ''' </summary>
+    Public Function Load(ByVal file As String) As Bitmap
+        Return New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file)))
+    End Function
+
+    Public Function IsColour(ByVal c As Color, ByVal wanted As Color) As Boolean
+        Return Math.Abs(CInt(c.R) - wanted.R) < 60 And Math.Abs(CInt(c.G) - wanted.G) < 60 And Math.Abs(CInt(c.B) - wanted.B) < 60
+    End Function
+
 End Module
+
+''' <summary>
+''' A fresh main window, shown, for each test of a class that inherits this, and a folder of its own.
+''' </summary>
+Public MustInherit Class MainWindowFixture
+    Implements IDisposable
+
+    Protected ReadOnly dir As String = NewFolder()
+    Friend ReadOnly form As New PhotoRiteMainForm
+
+    Public Sub New()
+        form.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Dispose()
+    End Sub
+
+End Class

@@ -7,18 +7,7 @@ Imports DesktopWallpaper
 ''' of the main window's list; the files they write and the list are read back.
 ''' </summary>
 Public Class ToolJobTests
-    Implements IDisposable
-
-    Private ReadOnly dir As String = NewFolder()
-    Private ReadOnly form As New PhotoRiteMainForm
-
-    Public Sub New()
-        form.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
-    End Sub
+    Inherits MainWindowFixture
 
     ''' <summary>
     ''' Opens grey photos of the sizes given, one after another, and selects them all.
@@ -31,14 +20,6 @@ Public Class ToolJobTests
         Assert.True(MainWindowTests.OpenPhotos(form, files))
         form.meiEdit_SelectAll.PerformClick()
         Return files
-    End Function
-
-    Private Shared Function Load(ByVal file As String) As Bitmap
-        Return New Bitmap(New MemoryStream(IO.File.ReadAllBytes(file)))
-    End Function
-
-    Private Shared Function IsColour(ByVal c As Color, ByVal wanted As Color) As Boolean
-        Return Math.Abs(CInt(c.R) - wanted.R) < 60 And Math.Abs(CInt(c.G) - wanted.G) < 60 And Math.Abs(CInt(c.B) - wanted.B) < 60
     End Function
 
     ''' <summary>
@@ -262,18 +243,7 @@ End Class
 ''' referrals and the language, each answered by the stand-ins started on this machine.
 ''' </summary>
 Public Class ServiceJobTests
-    Implements IDisposable
-
-    Private ReadOnly dir As String = NewFolder()
-    Private ReadOnly form As New PhotoRiteMainForm
-
-    Public Sub New()
-        form.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
-    End Sub
+    Inherits MainWindowFixture
 
     <Fact>
     Public Sub UploadPutsTheListsPhotosIntoTheChosenAlbum()
