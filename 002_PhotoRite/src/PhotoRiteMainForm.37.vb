@@ -125,6 +125,7 @@ Partial Public Class PhotoRiteMainForm
         TabInitialization()
         LoadApplicationSettings()
         ApplySettingsToLayout()
+        SetListViewColumn_DonotCall_meiFile_Show_Click(currentFileListWidth)
         FinalInitialization()
         AddHandler Me.Closing, AddressOf PhotoRiteMainForm_Closing
         initFinished = True
@@ -230,7 +231,6 @@ Partial Public Class PhotoRiteMainForm
         meiView_LargeIconToolbar.Checked = Setting_UI_ShowLargeIconToolbar
         meiView_ShortcutTab.Checked = Setting_UI_ShowShortcutTab
         meiView_Statusbar.Checked = Setting_UI_ShowStatusBar
-        SetListViewColumn_DonotCall_meiFile_Show_Click(currentFileListWidth)
     End Sub
 
 #End Region

@@ -184,7 +184,6 @@ Partial Public Class PhotoRiteMainForm
         StopSlideShow()
         meiView_FullScreen.Checked = FullScreenDisplay_IsFullScreenNow
         meiView_ImageToolbar.Enabled = CUSTOM_SETTING_SetImageToolbarUIEnable
-        ApplySettingsToLayout()
     End Sub
 
     Private Sub meiService_Popup(ByVal sender As Object, ByVal e As EventArgs) Handles meiService.Popup

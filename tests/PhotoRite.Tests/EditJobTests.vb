@@ -107,6 +107,9 @@ Public Class ViewJobTests
         Dim bars As New Dictionary(Of MenuItem, Control) From {
             {form.meiView_LargeIconToolbar, form.palMainToolbar}, {form.meiView_ImageToolbar, form.tbrImage},
             {form.meiView_Statusbar, form.stbMain}, {form.meiView_ShortcutTab, form.palShortCutMain}}
+        ' With an edit panel open, its pane keeps the edit panel's width.
+        form.meiAdj_Exposure.PerformClick()
+        Dim paneWidth As Integer = form.palLeftMain.Width
         For Each bar As KeyValuePair(Of MenuItem, Control) In bars
             ' Twice, so the settings saved on closing stay as they were.
             For Each shown As Boolean In {Not bar.Key.Checked, bar.Key.Checked}
@@ -115,6 +118,7 @@ Public Class ViewJobTests
                 Assert.Equal(shown, bar.Value.Visible)
             Next
         Next
+        Assert.Equal(paneWidth, form.palLeftMain.Width)
     End Sub
 
     <Fact>
