@@ -163,7 +163,7 @@ Partial Public Class PhotoRiteMainForm
         "CopyFiles_UpdateFileList", "MoveFiles_OutputDir", "AUTOFIX_EXPORT_DIR", "lastSaveFileDirectory", "lastAddFileDirectory", _
         "lastSaveClipboardImageDirectory", "lastAddFolder", "lastLogoImageDirectory", "lastFrameImageDirectory", "currentFileListWidth", _
         "WebAlbum_LoginName", "WebAlbum_LoginPassword", "WebAlbum_LoginRememberMe", "WebUpload_AddWatermark", "WebUpload_SortFormat", _
-        "WebUpload_NoCaption", "WebUpload_SortAscending", "WebUpload_AutoRotate"}
+        "WebUpload_NoCaption", "WebUpload_SortAscending", "WebUpload_AutoRotate", "lastWatermarkImageIndexName"}
 
     Private Function SettingField(ByVal name As String) As Reflection.FieldInfo
         Return GetType(PhotoRiteMainForm).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -395,10 +395,11 @@ Partial Public Class PhotoRiteMainForm
             exif.ExtractExif(noEXIFBitmap)
         Else
             ' The EXIF items are read from the file itself, where every platform's decoder keeps
-            ' them.
+            ' them, and put on the photo read from memory, which may carry none.
             Try
                 Using original As Bitmap = CType(Image.FromFile(item.ImageFilePath), Bitmap)
                     exif.ExtractExif(original)
+                    Array.ForEach(original.PropertyItems, AddressOf photo.SetPropertyItem)
                 End Using
             Catch
                 exif.ExtractExif(noEXIFBitmap)

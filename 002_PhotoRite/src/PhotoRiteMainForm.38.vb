@@ -243,8 +243,15 @@ Partial Public Class PhotoRiteMainForm
         nudSize_RotateDegree.Value = CDec(trbSize_RotateDegree.Value / 10)
     End Sub
 
+    ''' <summary>
+    ''' The slider follows the box as it is typed in: its text is read as it stands, since reading
+    ''' Value would rewrite the text under the caret.
+    ''' </summary>
     Private Sub nudSize_RotateDegree_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles nudSize_RotateDegree.ValueChanged, nudSize_RotateDegree.TextChanged
-        trbSize_RotateDegree.Value = CInt(nudSize_RotateDegree.Value * 10)
+        Dim degree As Decimal
+        If Decimal.TryParse(nudSize_RotateDegree.Text, degree) AndAlso Math.Abs(degree) <= 180 Then
+            trbSize_RotateDegree.Value = CInt(degree * 10)
+        End If
     End Sub
 
 #End Region

@@ -27,10 +27,12 @@ Namespace Global.PhotoRiteMain.SingleInstance
         Private Shared listener As TcpListener
 
         ''' <summary>
-        ''' Hands args to a running instance. Returns False when none answers.
+        ''' Hands args to a running instance, as full paths taken from this start's own folder.
+        ''' Returns False when none answers.
         ''' </summary>
         Public Shared Function SendToRunningInstance(ByVal args As String()) As Boolean
             Try
+                args = Array.ConvertAll(args, AddressOf IO.Path.GetFullPath)
                 Dim port As Integer = CInt(IO.File.ReadAllText(portFile))
                 Using client As New TcpClient()
                     client.Connect(IPAddress.Loopback, port)

@@ -24,7 +24,7 @@ Namespace Calrenix.PhotoRite.Toolkit.TwainOrganizer
 
         ''' <summary>
         ''' Takes every picture in the source folder as a page, saves each as a JPEG of the set
-        ''' quality in OutputDir under the next free name FilenamePrefix + number, and raises
+        ''' quality in OutputDir (made when missing) under the next free name FilenamePrefix + number, and raises
         ''' OnImageTransferred with those files. Files that are no picture are passed over.
         ''' </summary>
         Public Sub SelectTwainSource()
@@ -37,6 +37,7 @@ Namespace Calrenix.PhotoRite.Toolkit.TwainOrganizer
             Dim quality As New EncoderParameters(1)
             quality.Param(0) = New EncoderParameter(Encoder.Quality, CLng(JPEGQuality))
             Dim pages() As String = Directory.GetFiles(source)
+            Directory.CreateDirectory(OutputDir)
             Array.Sort(pages)
             Dim transferred As New List(Of String)
             Dim number As Integer = 0

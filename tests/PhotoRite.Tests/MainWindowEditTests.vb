@@ -26,7 +26,16 @@ Public Class MainWindowEditTests
 
     <Fact>
     Public Sub AdjustMenuRotatesFlipsAndOpensItsPanels()
-        Open(320, 240)
+        ' The file is tagged "turn a quarter clockwise" (an EXIF block with orientation 6), which
+        ' Automatic does.
+        Dim photo As String = MakePhoto(dir, "photo.jpg", 320, 240, Color.White)
+        Dim jpeg As Byte() = IO.File.ReadAllBytes(photo)
+        Dim orientation6 As Byte() = {&HFF, &HE1, 0, 34, 69, 120, 105, 102, 0, 0, 73, 73, 42, 0, 8, 0, 0, 0, 1, 0, 18, 1, 3, 0, 1, 0, 0, 0, 6, 0, 0, 0, 0, 0, 0, 0}
+        IO.File.WriteAllBytes(photo, jpeg.Take(2).Concat(orientation6).Concat(jpeg.Skip(2)).ToArray())
+        Assert.True(MainWindowTests.OpenPhotos(form, photo))
+        form.meiAdj_RotateAuto.PerformClick()
+        Assert.Equal(New Size(240, 320), Displayed(form).Size)
+        form.meiEdit_Undo.PerformClick()
         form.meiAdj_Rotate90CW.PerformClick()
         Dim turned As Bitmap = Displayed(form)
         Assert.Equal(New Size(240, 320), turned.Size)
@@ -71,6 +80,13 @@ Public Class MainWindowEditTests
         Assert.InRange(turned.Width, 239, 241)
         Assert.InRange(turned.Height, 319, 321)
         Assert.True(IsDark(turned.GetPixel(turned.Width - 10, 10)))
+        ' Typed text stays as typed while the slider follows it.
+        Dim box As TextBox = form.nudSize_RotateDegree.Controls.OfType(Of TextBox)().First()
+        box.SelectAll()
+        box.SelectedText = "4"
+        box.SelectedText = "5"
+        Assert.Equal("45", form.nudSize_RotateDegree.Text)
+        Assert.Equal(450, form.trbSize_RotateDegree.Value)
     End Sub
 
     <Fact>

@@ -31,9 +31,13 @@ Public Class MainWindowTests
         first.Show()
         Dim shown As Boolean = first.meiView_Statusbar.Checked
         first.meiView_Statusbar.PerformClick()
+        ' The logo last chosen for a gallery upload.
+        Dim logo As Reflection.FieldInfo = GetType(PhotoRiteMainForm).GetField("lastWatermarkImageIndexName", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        logo.SetValue(first, "logo.png")
         first.Close()
         Using second As New PhotoRiteMainForm
             Assert.Equal(Not shown, second.meiView_Statusbar.Checked)
+            Assert.Equal("logo.png", logo.GetValue(second))
             ' Put it back for the next run.
             second.meiView_Statusbar.PerformClick()
             second.Show()
@@ -48,7 +52,12 @@ Public Class MainWindowTests
             form.Show()
             SingleInstanceApplication.Listen(form)
             Try
-                Assert.True(SingleInstanceApplication.SendToRunningInstance(New String() {MakePhoto(dir, "sent.jpg", 64, 48, Color.Green)}))
+                ' The second start names the file relative to its own folder.
+                MakePhoto(dir, "sent.jpg", 64, 48, Color.Green)
+                Dim home As String = Environment.CurrentDirectory
+                Environment.CurrentDirectory = dir
+                Assert.True(SingleInstanceApplication.SendToRunningInstance(New String() {"sent.jpg"}))
+                Environment.CurrentDirectory = home
                 Assert.True(WaitFor(Function() form.lsvImageFile.Items.Count = 1))
                 Assert.Equal("sent.jpg", form.lsvImageFile.Items(0).Text)
             Finally
