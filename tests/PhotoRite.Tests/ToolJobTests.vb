@@ -361,7 +361,9 @@ Public Class ServiceJobTests
     End Sub
 
     <Fact>
-    Public Sub HelpOpensNothingWithoutItsFileAndAboutTellsTheTrial()
+    Public Sub HelpFileStandsBesideTheProgramAndAboutTellsTheTrial()
+        ' The help file the Help items open ships in the program's folder.
+        Assert.True(IO.File.Exists(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Multilingual.GetResourcesString("ML_HTMLHelpFilename"))))
         Dim open As Integer = Application.OpenForms.Count
         form.meiHelp_Content.PerformClick()
         form.meiHelp_Index.PerformClick()
