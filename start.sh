@@ -6,7 +6,7 @@
 set -u
 cd "$(dirname "$0")"
 need=""
-for p in mono-complete xvfb xauth libgdiplus cups printer-driver-cups-pdf matchbox-window-manager; do
+for p in mono-complete xvfb xauth libgdiplus cups printer-driver-cups-pdf matchbox-window-manager fonts-wqy-microhei; do
     dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
 done
 if [ -n "$need" ]; then

@@ -340,6 +340,8 @@ Public Class ServiceJobTests
     Public Sub TheLanguageChosenIsTheCultureOfTheNextStart()
         Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentUICulture
         Dim started As String = Nothing
+        Dim menu As String = Nothing
+        Dim message As String = Nothing
         Try
             ' Yes saves the choice and closes the window.
             AnswerMessageBox(DialogResult.Yes)
@@ -348,6 +350,8 @@ Public Class ServiceJobTests
             WhenShown("RegistrationDlg", Sub(f) f.DialogResult = DialogResult.Cancel)
             WhenShown("PhotoRiteMainForm", Sub(f)
                                                started = Threading.Thread.CurrentThread.CurrentUICulture.Name
+                                               menu = CType(f, PhotoRiteMainForm).meiFile.Text
+                                               message = Multilingual.GetResourcesString("ML_NoImageWarning")
                                                f.Close()
                                            End Sub)
             Program.Main(New String() {})
@@ -358,6 +362,9 @@ Public Class ServiceJobTests
             settings.SaveFile()
         End Try
         Assert.Equal("zh-CN", started)
+        ' The interface is then in that language.
+        Assert.Equal("文件(&F)", menu)
+        Assert.Equal("请先打开一张照片。", message)
     End Sub
 
     <Fact>
