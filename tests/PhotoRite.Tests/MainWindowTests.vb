@@ -56,8 +56,9 @@ Public Class MainWindowTests
                 MakePhoto(dir, "sent.jpg", 64, 48, Color.Green)
                 Dim home As String = Environment.CurrentDirectory
                 Environment.CurrentDirectory = dir
-                Assert.True(SingleInstanceApplication.SendToRunningInstance(New String() {"sent.jpg"}))
+                Dim sent As Boolean = SingleInstanceApplication.SendToRunningInstance(New String() {"sent.jpg"})
                 Environment.CurrentDirectory = home
+                Assert.True(sent)
                 Assert.True(WaitFor(Function() form.lsvImageFile.Items.Count = 1))
                 Assert.Equal("sent.jpg", form.lsvImageFile.Items(0).Text)
             Finally
