@@ -26,11 +26,11 @@ Public Class MainWindowEditTests
 
     <Fact>
     Public Sub AdjustMenuRotatesFlipsAndOpensItsPanels()
-        ' The file is tagged "turn a quarter clockwise" (an EXIF block with orientation 6), which
-        ' Automatic does.
+        ' The file is tagged "turn a quarter clockwise" (a big-endian EXIF block with orientation 6),
+        ' which Automatic does.
         Dim photo As String = MakePhoto(dir, "photo.jpg", 320, 240, Color.White)
         Dim jpeg As Byte() = IO.File.ReadAllBytes(photo)
-        Dim orientation6 As Byte() = {&HFF, &HE1, 0, 34, 69, 120, 105, 102, 0, 0, 73, 73, 42, 0, 8, 0, 0, 0, 1, 0, 18, 1, 3, 0, 1, 0, 0, 0, 6, 0, 0, 0, 0, 0, 0, 0}
+        Dim orientation6 As Byte() = {&HFF, &HE1, 0, 34, 69, 120, 105, 102, 0, 0, 77, 77, 0, 42, 0, 0, 0, 8, 0, 1, 1, 18, 0, 3, 0, 0, 0, 1, 0, 6, 0, 0, 0, 0, 0, 0}
         IO.File.WriteAllBytes(photo, jpeg.Take(2).Concat(orientation6).Concat(jpeg.Skip(2)).ToArray())
         Assert.True(MainWindowTests.OpenPhotos(form, photo))
         form.meiAdj_RotateAuto.PerformClick()

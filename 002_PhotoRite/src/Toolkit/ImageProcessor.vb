@@ -56,7 +56,9 @@ Namespace Global.Calrenix.PhotoRite.Toolkit.ImageToolkit
         Public Shared Function AutoRotate(ByVal img As Bitmap, ByVal exifSource As Bitmap) As Bitmap
             Dim turn As RotateFlipType = RotateFlipType.RotateNoneFlipNone
             Try
-                Select Case BitConverter.ToUInt16(exifSource.GetPropertyItem(274).Value, 0)
+                ' The value (1 to 8) may come in the file's own byte order: it is whichever byte is set.
+                Dim value As Byte() = exifSource.GetPropertyItem(274).Value
+                Select Case value(0) Or value(1)
                     Case 2 : turn = RotateFlipType.RotateNoneFlipX
                     Case 3 : turn = RotateFlipType.Rotate180FlipNone
                     Case 4 : turn = RotateFlipType.RotateNoneFlipY
