@@ -35,7 +35,7 @@ Public Class FileJobTests
     End Function
 
     Private Function Shows(ByVal name As String) As Boolean
-        Return WaitFor(Function() form.sbpMainPanelFilename.Text.StartsWith(name & " "))
+        Return WaitFor(Function() AddingDone(form) AndAlso form.sbpMainPanelFilename.Text.StartsWith(name & " "))
     End Function
 
     Private Shared Function SizeOnDisk(ByVal file As String) As Size
@@ -51,7 +51,7 @@ Public Class FileJobTests
         Dim c As String = MakePhoto(dir, "c.jpg", 64, 48, Color.Green)
         ChooseFiles(a, b)
         form.meiFile_OpenFile.PerformClick()
-        Assert.True(WaitFor(Function() form.lsvImageFile.Items.Count = 2))
+        Assert.True(WaitFor(Function() AddingDone(form) AndAlso form.lsvImageFile.Items.Count = 2))
         ChooseFiles(c)
         Press(form.tbbMain_Open.Parent, form.tbbMain_Open)
         Assert.True(Shows("c.jpg"))
@@ -83,7 +83,7 @@ Public Class FileJobTests
             form.meiFile_CloseAll.PerformClick()
             ChooseFolder(form.addFolderBrowser, dir)
             form.meiFile_OpenFolder.PerformClick()
-            Assert.True(WaitFor(Function() form.lsvImageFile.Items.Count = 2))
+            Assert.True(WaitFor(Function() AddingDone(form) AndAlso form.lsvImageFile.Items.Count = 2))
             Assert.Equal({"inner.jpg", "top.jpg"}, Listed().OrderBy(Function(n) n).ToArray())
         Finally
             OpenSubfolders(False)

@@ -7,7 +7,7 @@ Public Class MainWindowTests
 
     Friend Shared Function OpenPhotos(ByVal form As PhotoRiteMainForm, ByVal ParamArray files As String()) As Boolean
         form.AddFile(files)
-        Return WaitFor(Function() form.lsvImageFile.Items.Count >= files.Length AndAlso form.lsvImageFile.SelectedItems.Count = 1 AndAlso form.sbpMainPanelFilename.Text <> "")
+        Return WaitFor(Function() AddingDone(form) AndAlso form.lsvImageFile.Items.Count >= files.Length AndAlso form.lsvImageFile.SelectedItems.Count = 1 AndAlso form.sbpMainPanelFilename.Text <> "")
     End Function
 
     <Fact>
@@ -59,7 +59,7 @@ Public Class MainWindowTests
                 Dim sent As Boolean = SingleInstanceApplication.SendToRunningInstance(New String() {"sent.jpg"})
                 Environment.CurrentDirectory = home
                 Assert.True(sent)
-                Assert.True(WaitFor(Function() form.lsvImageFile.Items.Count = 1))
+                Assert.True(WaitFor(Function() AddingDone(form) AndAlso form.lsvImageFile.Items.Count = 1))
                 Assert.Equal("sent.jpg", form.lsvImageFile.Items(0).Text)
             Finally
                 SingleInstanceApplication.StopListening()

@@ -39,6 +39,17 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
+    ''' The window's adding of files in the background has ended: its thread is gone, so a next
+    ''' open is not refused as still adding and no late call reaches a closed window.
+    ''' </summary>
+    Public Function AddingDone(ByVal form As PhotoRiteMainForm) As Boolean
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim handler As Object = GetType(PhotoRiteMainForm).GetField("AFTH", flags).GetValue(form)
+        Dim worker As Threading.Thread = CType(handler.GetType().GetField("worker", flags).GetValue(handler), Threading.Thread)
+        Return worker Is Nothing OrElse Not worker.IsAlive
+    End Function
+
+    ''' <summary>
     ''' Once a window whose type is named typeName opens (a MessageBox's is "MessageBoxForm", a
     ''' file or folder dialog's "DialogForm"), act runs on it once; act answers it.
     ''' </summary>
@@ -87,10 +98,15 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
-    ''' Answers the next open or save dialog with the files, as if typed in and confirmed.
+    ''' Answers the next open or save dialog with the files, as if typed in and confirmed, once the
+    ''' dialog has drawn its thumbnails (closing it while it draws them locks Mono's dialog up).
     ''' </summary>
     Public Sub ChooseFiles(ByVal ParamArray files As String())
         WhenShown("DialogForm", Sub(f)
+                                    Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                    Dim view As Object = GetType(FileDialog).GetField("mwfFileView", flags).GetValue(f.GetType().GetField("owner", flags).GetValue(f))
+                                    Dim thumbnails As Reflection.FieldInfo = view.GetType().GetField("creator_thread", flags)
+                                    WaitFor(Function() thumbnails.GetValue(view) Is Nothing OrElse Not CType(thumbnails.GetValue(view), Threading.Thread).IsAlive)
                                     For Each c As Control In f.Controls
                                         If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList Then
                                             c.Text = If(files.Length = 1, files(0), """" & String.Join(""" """, files) & """")
@@ -143,6 +159,7 @@ Public MustInherit Class MainWindowFixture
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        WaitFor(Function() AddingDone(form))
         form.Dispose()
     End Sub
 
