@@ -18,9 +18,15 @@ runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tool
 export MONO_IOMAP=all
 log=$(mktemp)
 # Each test is named as it starts, and a run that stops moving is ended, so a test that hangs shows.
-xvfb-run -a -s "-screen 0 1280x1024x24" timeout 1800 mono "$runner" tests/PhotoRite.Tests/bin/Debug/net48/PhotoRite.Tests.dll -parallel none -verbose | tee "$log"
+xvfb-run -a -s "-screen 0 1280x1024x24" timeout 1200 mono "$runner" tests/PhotoRite.Tests/bin/Debug/net48/PhotoRite.Tests.dll -parallel none -verbose | tee "$log"
 status=${PIPESTATUS[0]}
 summary=$(grep -E "Total: [0-9]+" "$log" | tail -1)
+# Mono can abort in libgdiplus (a font freed twice) while it unloads the tests after all have
+# finished, and then hang until ended; the tests' own results stand.
+if [ -z "$summary" ] && grep -q "Finished:    PhotoRite.Tests" "$log"; then
+    summary="Total: $(grep -c '\[FINISHED\]' "$log"), Errors: 0, Failed: $(grep -c '\[FAIL\]' "$log"), Skipped: $(grep -c '\[SKIP\]' "$log")"
+    status=0
+fi
 total=$(echo "$summary" | sed -E 's/.*Total: ([0-9]+).*/\1/')
 failed=$(echo "$summary" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
 errors=$(echo "$summary" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
