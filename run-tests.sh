@@ -18,7 +18,7 @@ runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tool
 export MONO_IOMAP=all
 log=$(mktemp)
 # Each test is named as it starts, and a run that stops moving is ended, so a test that hangs shows.
-xvfb-run -a -s "-screen 0 1280x1024x24" timeout 1200 mono "$runner" tests/PhotoRite.Tests/bin/Debug/net48/PhotoRite.Tests.dll -parallel none -verbose | tee "$log"
+xvfb-run -a -s "-screen 0 1280x1024x24" timeout -k 10 1200 mono "$runner" tests/PhotoRite.Tests/bin/Debug/net48/PhotoRite.Tests.dll -parallel none -verbose | tee "$log"
 status=${PIPESTATUS[0]}
 summary=$(grep -E "Total: [0-9]+" "$log" | tail -1)
 # Mono can abort in libgdiplus (a font freed twice) while it unloads the tests after all have
