@@ -98,8 +98,9 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
-    ''' Answers the next open or save dialog with the files, as if typed in and confirmed, once the
-    ''' dialog has drawn its thumbnails (closing it while it draws them locks Mono's dialog up).
+    ''' Answers the next open or save dialog with the files, as if typed in and confirmed. It first
+    ''' gives the dialog's thumbnail thread up to 20 s to end (closing the dialog while it draws
+    ''' them can lock Mono's dialog up).
     ''' </summary>
     Public Sub ChooseFiles(ByVal ParamArray files As String())
         WhenShown("DialogForm", Sub(f)
