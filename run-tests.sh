@@ -21,7 +21,7 @@ log=$(mktemp)
 xvfb-run -a -s "-screen 0 1280x1024x24" timeout -k 10 1200 mono "$runner" tests/PhotoRite.Tests/bin/Debug/net48/PhotoRite.Tests.dll -parallel none -verbose | tee "$log"
 status=${PIPESTATUS[0]}
 summary=$(grep -E "Total: [0-9]+" "$log" | tail -1)
-# Mono can abort in libgdiplus (a font freed twice) while it unloads the tests after all have
+# Mono can abort in libgdiplus (a font or picture freed twice) while it unloads the tests after all have
 # finished, and then hang until ended; the tests' own results stand.
 if [ -z "$summary" ] && grep -q "Finished:    PhotoRite.Tests" "$log"; then
     summary="Total: $(grep -c '\[FINISHED\]' "$log"), Errors: 0, Failed: $(grep -c '\[FAIL\]' "$log"), Skipped: $(grep -c '\[SKIP\]' "$log")"

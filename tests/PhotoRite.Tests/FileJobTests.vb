@@ -9,8 +9,6 @@ Imports ComLib.Common
 Public Class FileJobTests
     Inherits MainWindowFixture
 
-    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
     ''' <summary>
     ''' A toolbar button clicked: a toggle button changes state first, as under the mouse.
     ''' </summary>

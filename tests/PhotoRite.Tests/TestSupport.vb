@@ -4,6 +4,11 @@
 ''' </summary>
 Friend Module TestSupport
 
+    ''' <summary>
+    ''' The binding of the program's and the library's own members, which the tests reach by name.
+    ''' </summary>
+    Public Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
     Public Function NewFolder() As String
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "PhotoRiteTest", Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
@@ -43,9 +48,8 @@ Friend Module TestSupport
     ''' open is not refused as still adding and no late call reaches a closed window.
     ''' </summary>
     Public Function AddingDone(ByVal form As PhotoRiteMainForm) As Boolean
-        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim handler As Object = GetType(PhotoRiteMainForm).GetField("AFTH", flags).GetValue(form)
-        Dim worker As Threading.Thread = CType(handler.GetType().GetField("worker", flags).GetValue(handler), Threading.Thread)
+        Dim handler As Object = GetType(PhotoRiteMainForm).GetField("AFTH", Hidden).GetValue(form)
+        Dim worker As Threading.Thread = CType(handler.GetType().GetField("worker", Hidden).GetValue(handler), Threading.Thread)
         Return worker Is Nothing OrElse Not worker.IsAlive
     End Function
 
@@ -74,7 +78,7 @@ Friend Module TestSupport
     ''' </summary>
     Public Sub ChooseFolder(ByVal dialog As FolderBrowserDialog, ByVal folder As String)
         WhenShown("DialogForm", Sub(f)
-                                    If dialog Is Nothing Then dialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                                    If dialog Is Nothing Then dialog = f.GetType().GetField("owner", Hidden).GetValue(f)
                                     dialog.SelectedPath = folder
                                     f.DialogResult = DialogResult.OK
                                 End Sub)
@@ -104,9 +108,8 @@ Friend Module TestSupport
     ''' </summary>
     Public Sub ChooseFiles(ByVal ParamArray files As String())
         WhenShown("DialogForm", Sub(f)
-                                    Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                                    Dim view As Object = GetType(FileDialog).GetField("mwfFileView", flags).GetValue(f.GetType().GetField("owner", flags).GetValue(f))
-                                    Dim thumbnails As Reflection.FieldInfo = view.GetType().GetField("creator_thread", flags)
+                                    Dim view As Object = GetType(FileDialog).GetField("mwfFileView", Hidden).GetValue(f.GetType().GetField("owner", Hidden).GetValue(f))
+                                    Dim thumbnails As Reflection.FieldInfo = view.GetType().GetField("creator_thread", Hidden)
                                     WaitFor(Function() thumbnails.GetValue(view) Is Nothing OrElse Not CType(thumbnails.GetValue(view), Threading.Thread).IsAlive)
                                     For Each c As Control In f.Controls
                                         If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList Then
