@@ -84,7 +84,7 @@ Namespace Common
             inStr = inStr.Substring(idx + sp.Length)
             While inStr.Length > 0
                 idx = inStr.IndexOf(sp)
-                If idx > 0 Then
+                If idx >= 0 Then
                     res.Add(inStr.Substring(0, idx))
                     inStr = inStr.Substring(idx + sp.Length)
                 ElseIf inStr.Length > 0 Then
@@ -229,6 +229,7 @@ Namespace Common
             End Try
 
             arrProp = exifBitmap.PropertyItems
+            exifBitmap.Dispose()
 
             ' if the image file is already locked, set unlock it so that we could save file to the same filename
             ' refer bug list, bug #2
@@ -600,7 +601,7 @@ Namespace Common
                 If useProxy Then
                     request.Proxy = New System.Net.WebProxy(proxyAddress, Int32.Parse(proxyPort))
                     If proxyUsername.Length > 0 Then
-                        request.Credentials = New System.Net.NetworkCredential(proxyUsername, proxyPassword)
+                        request.Proxy.Credentials = New System.Net.NetworkCredential(proxyUsername, proxyPassword)
                     End If
                 End If
 
@@ -615,19 +616,26 @@ Namespace Common
                 request.ContentLength = DataStream.Length
 
                 requestStream = request.GetRequestStream()
-                requestStream.Write(DataStream, 0, DataStream.Length)
-                requestStream.Close()
+                Try
+                    requestStream.Write(DataStream, 0, DataStream.Length)
+                Finally
+                    requestStream.Close()
+                End Try
 
                 Dim response As HttpWebResponse
                 response = CType(request.GetResponse(), HttpWebResponse)
+                Try
+                    Dim streamIn As New StreamReader(response.GetResponseStream(), encoder)
+                    Try
+                        Dim strResponse As String = streamIn.ReadToEnd()
 
-                Dim streamIn As New StreamReader(response.GetResponseStream(), encoder)
-                Dim strResponse As String = streamIn.ReadToEnd()
-
-                response.Close()
-                streamIn.Close()
-
-                Return strResponse
+                        Return strResponse
+                    Finally
+                        streamIn.Close()
+                    End Try
+                Finally
+                    response.Close()
+                End Try
             Catch ex As Exception
                 Return "Cannot connect to server"
             End Try
