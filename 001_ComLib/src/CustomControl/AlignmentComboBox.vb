@@ -16,6 +16,16 @@ Namespace CustomControl
         Dim anIcon As System.Drawing.Icon
         Dim normalFont As Font = New Font("Arial", 8.25, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
 
+        Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
+
+        Private Sub AlignmentComboBox_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+            For Each ico As System.Drawing.Icon In iconArray
+                If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(ico.Handle) ' user32 exists only on Windows.
+                ico.Dispose()
+            Next
+            iconArray.Clear()
+        End Sub
+
         Public Sub New()
             MyBase.New()
 
@@ -120,11 +130,15 @@ Namespace CustomControl
 
                 ' The icon is converted to a bitmap because the ImageAttributes overload of
                 ' DrawImage takes an Image.
-                e.Graphics.DrawImage(anIcon.ToBitmap, _
+                Dim iconBitmap As Bitmap = anIcon.ToBitmap
+                e.Graphics.DrawImage(iconBitmap, _
                                     New Rectangle(e.Bounds.Left + 2, e.Bounds.Top, anIcon.Width, anIcon.Height), _
                                      0, 0, anIcon.Width, anIcon.Height, _
                                      GraphicsUnit.Pixel, _
                                      imgAttributes)
+                iconBitmap.Dispose()
+                imgAttributes.Dispose()
+                image1.Dispose()
             End If
         End Sub
 
