@@ -22,6 +22,8 @@ Public Class LogoImageListBox
     Dim iconArray As New ArrayList
     Dim anIcon As Icon
 
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
+
     Const ThumbnailW As Integer = 80
     Const ThumbnailH As Integer = 80
 
@@ -80,6 +82,7 @@ Public Class LogoImageListBox
             ' The decoded format is checked too, since a file's extension need not match its
             ' content.
             If Not (img.RawFormat.Equals(Imaging.ImageFormat.Gif) Or img.RawFormat.Equals(Imaging.ImageFormat.Jpeg) Or img.RawFormat.Equals(Imaging.ImageFormat.Bmp) Or img.RawFormat.Equals(Imaging.ImageFormat.Png)) Then
+                img.Dispose()
                 Return False
             End If
             Dim NewBMP As New Bitmap(ThumbnailW, ThumbnailH, Imaging.PixelFormat.Format32bppArgb)
@@ -122,6 +125,7 @@ Public Class LogoImageListBox
                         System.IO.Directory.CreateDirectory(applicationDir & "\" & imageDirName)
                     End If
                 Catch
+                    NewBMP.Dispose()
                     Return False
                 End Try
                 Try
@@ -129,11 +133,17 @@ Public Class LogoImageListBox
                     ' this return False and no item is added.
                     IO.File.Copy(filename, applicationDir & "\" & imageDirName & "\" & filename2Write)
                 Catch
+                    NewBMP.Dispose()
                     Return False
                 End Try
             End If
             ' Newest logos go to the top. Only newly copied ones are selected.
-            iconArray.Insert(0, Icon.FromHandle(NewBMP.GetHicon))
+            Dim hIcon As IntPtr = NewBMP.GetHicon
+            Dim tempIcon As Icon = Icon.FromHandle(hIcon)
+            iconArray.Insert(0, CType(tempIcon.Clone(), Icon))
+            tempIcon.Dispose()
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon) ' user32 exists only on Windows.
+            NewBMP.Dispose()
             Me.Items.Insert(0, filename2Write)
             If needCopy Then
                 Me.SelectedIndex = 0
@@ -187,7 +197,11 @@ Public Class LogoImageListBox
                 ' Draw the orignal image into the result image using the attributes object
                 Dim sourceRect As New Rectangle(e.Bounds.Left + 7, e.Bounds.Top + 4, anIcon.Width, anIcon.Height)
 
-                e.Graphics.DrawImage(anIcon.ToBitmap, sourceRect, 0, 0, anIcon.Width, anIcon.Height, GraphicsUnit.Pixel, imageAttributes)
+                Dim iconBitmap As Bitmap = anIcon.ToBitmap
+                e.Graphics.DrawImage(iconBitmap, sourceRect, 0, 0, anIcon.Width, anIcon.Height, GraphicsUnit.Pixel, imageAttributes)
+                iconBitmap.Dispose()
+                imageAttributes.Dispose()
+                resultImage.Dispose()
             End If
         Else
             e.DrawBackground()
