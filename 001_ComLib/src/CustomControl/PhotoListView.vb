@@ -67,7 +67,7 @@ Namespace CustomControl
 			''' </summary>
 			Public Structure NMHDR
 				Public hwndFrom As IntPtr
-				Public idFrom As Integer
+				Public idFrom As IntPtr
 				Public code As Integer
 			End Structure
         
@@ -327,7 +327,7 @@ Namespace CustomControl
 			End If
 
 			' Set the background dirty flag as we've just cleaned it!
-			_backgroundDirty = True
+			_backgroundDirty = False
 			Return handled
 		End Function
 
