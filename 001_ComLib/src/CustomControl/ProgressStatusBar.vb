@@ -58,10 +58,10 @@ Namespace CustomControl
 						rect.Height = e.Bounds.Height - 2
                 
 						Dim rectProgress As Rectangle = rect
-						' The fill width is Value / Maximum of the panel width, ignoring Minimum.
-						' For example, 50 of 100 on a 200 px panel gives 100 px. A Maximum of 0
-						' gives a non-finite width, which CInt rejects with an exception.
-						rectProgress.Width = CInt(CSng(ppnl(0)) / ppnl.Maximum * ppnl.Width)
+						' The fill width is (Value - Minimum) / (Maximum - Minimum) of the panel width.
+						' For example, 50 of 0..100 on a 200 px panel gives 100 px. A Maximum equal to
+						' Minimum gives a non-finite width, which CInt rejects with an exception.
+						rectProgress.Width = CInt(CSng(ppnl(0) - ppnl.Minimum) / (ppnl.Maximum - ppnl.Minimum) * ppnl.Width)
                 
 						e.Graphics.FillRectangle(progressPaintBrush, rectProgress)
                 
