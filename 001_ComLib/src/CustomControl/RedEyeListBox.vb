@@ -31,7 +31,7 @@ Namespace CustomControl
 		''' Takes effect at the next repaint. This brush also fills rows with no item.
 		''' </summary>
 		Public Sub SetUnSelectedBackgroundColor(ByVal c As Color)
-			unSelectedBgBrush = New SolidBrush(c)
+			unSelectedBgBrush.Color = c
 		End Sub
     
 		Protected Overrides Sub OnDrawItem(ByVal e As DrawItemEventArgs)
