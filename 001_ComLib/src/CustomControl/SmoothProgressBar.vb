@@ -70,8 +70,8 @@ Public Class SmoothProgressBar
             Return
         End If
 
-        ' On the first draw, or after a size change, this creates a new bitmap and sets Value to
-        ' 0, so the value shown afterwards is 0.
+        ' On the first draw, or after a size change, this creates a new bitmap sized to the
+        ' picture box.
         InitializeBitmap()
 
         Dim g As Graphics = Graphics.FromImage(progressBitmap)
@@ -84,10 +84,10 @@ Public Class SmoothProgressBar
             g.FillRectangle(progressBrush1, progressRect)
             g.FillRectangle(bgBrush, bgRect)
 
-            Dim stringF As New StringFormat()
-            stringF = StringFormat.GenericTypographic
+            Dim stringF As StringFormat = StringFormat.GenericTypographic
             Dim stringSize As SizeF = g.MeasureString("123", progressBarFont, _
                    New PointF(0, 0), stringF)
+            stringF.Dispose()
 
             ' Below 30 the dark text is drawn once. From 30 up, a light copy is clipped to the
             ' fill, so the part of the text over the fill reads light.
@@ -128,7 +128,6 @@ Public Class SmoothProgressBar
 
             progressBitmap = New Bitmap(PictureBox1.Width, PictureBox1.Height)
             PictureBox1.Image = progressBitmap
-            Value = 0
 
         ElseIf (PictureBox1.Width <> progressBitmap.Width) Or (PictureBox1.Height <> progressBitmap.Height) Then
 
@@ -136,7 +135,6 @@ Public Class SmoothProgressBar
 
             progressBitmap = New Bitmap(PictureBox1.Width, PictureBox1.Height)
             PictureBox1.Image = progressBitmap
-            Value = 0
         End If
     End Sub
 
