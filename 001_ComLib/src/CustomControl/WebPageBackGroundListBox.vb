@@ -80,10 +80,14 @@ Public Class WebPageBackGroundListBox
                     g.Dispose()
                     ' The icon and the item are added together so that DrawItem finds the
                     ' thumbnail by item index.
-                    iconArray.Add(Icon.FromHandle(thumbnail.GetHicon))
+                    Dim hIcon As IntPtr = thumbnail.GetHicon
+                    iconArray.Add(CType(Icon.FromHandle(hIcon).Clone(), Icon))
+                    If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon) ' user32 exists only on Windows.
+                    thumbnail.Dispose()
                     Me.Items.Add(System.IO.Path.GetFileName(currentfile))
 
                 End If
+                tempBitmap.Dispose()
             End If
         Next i
 
@@ -111,6 +115,9 @@ Public Class WebPageBackGroundListBox
     End Sub
 
     Private iconArray As New ArrayList()
+
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
+
     Private anIcon As Icon
 
     Private Const ThumbnailW As Integer = 100
