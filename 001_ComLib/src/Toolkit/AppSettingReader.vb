@@ -43,13 +43,13 @@ Namespace Toolkit
                     Try
                         ' FileMode.Open throws if the file does not exist; that exception reaches
                         ' the caller.
-                        Dim rootStream As New IsolatedStorageFileStream(m_ConfigFile, FileMode.Open, appStore)
-                        Dim rootReader As New XmlTextReader(rootStream)
-                        ' Prevents the reader from fetching external DTDs or entities.
-                        rootReader.XmlResolver = Nothing
-                        xmlDoc.Load(rootReader)
-                        rootReader.Close()
-                        rootStream.Close()
+                        Using rootStream As New IsolatedStorageFileStream(m_ConfigFile, FileMode.Open, appStore)
+                            Using rootReader As New XmlTextReader(rootStream)
+                                ' Prevents the reader from fetching external DTDs or entities.
+                                rootReader.XmlResolver = Nothing
+                                xmlDoc.Load(rootReader)
+                            End Using
+                        End Using
                     Catch ex As Exception
                         Throw ex
                     End Try
