@@ -28,7 +28,7 @@ Namespace Toolkit
 
             Dim store As IsolatedStorageFile
             Dim fileNames As String()
-            Dim configStream As Stream
+            Dim configStream As Stream = Nothing
 
             ' Must match the scope used by AppSettingReader, or the reader will not see what is
             ' saved here.
@@ -42,18 +42,18 @@ Namespace Toolkit
                 Try
                     ' CreateNew fails if the file already exists. Any failure here is turned into
                     ' a plain Exception.
-                    Dim w As New StreamWriter( _
-                    New IsolatedStorageFileStream(configFilename, _
-                    FileMode.CreateNew, store))
-                    w.WriteLine("<?xml version=""1.0"" encoding=""UTF-8""?>")
-                    w.WriteLine("<configuration>")
-                    ' An empty appSettings element must exist, because the setter appends new
-                    ' entries to it and throws if it is missing.
-                    w.WriteLine("  <appSettings>")
-                    w.WriteLine("    <!--User application and configured property settings go here.-->")
-                    w.WriteLine("  </appSettings>")
-                    w.Write("</configuration>")
-                    w.Close()
+                    Using w As New StreamWriter( _
+                        New IsolatedStorageFileStream(configFilename, _
+                        FileMode.CreateNew, store))
+                        w.WriteLine("<?xml version=""1.0"" encoding=""UTF-8""?>")
+                        w.WriteLine("<configuration>")
+                        ' An empty appSettings element must exist, because the setter appends new
+                        ' entries to it and throws if it is missing.
+                        w.WriteLine("  <appSettings>")
+                        w.WriteLine("    <!--User application and configured property settings go here.-->")
+                        w.WriteLine("  </appSettings>")
+                        w.Write("</configuration>")
+                    End Using
                 Catch
                     Throw New Exception
                 End Try
@@ -66,9 +66,10 @@ Namespace Toolkit
                 ' Prevents the loader from fetching external DTDs or entities.
                 document.XmlResolver = Nothing
                 document.Load(configStream)
-                configStream.Close()
             Catch ex As Exception
                 Throw ex
+            Finally
+                If Not (configStream Is Nothing) Then configStream.Close()
             End Try
         End Sub
 
@@ -146,11 +147,11 @@ Namespace Toolkit
             Dim Store As IsolatedStorageFile
             Store = IsolatedStorageFile.GetStore(IsolatedStorageScope.User Or IsolatedStorageScope.Assembly, Nothing, Nothing)
             Try
-                Dim saveStream As Stream = _
+                Using saveStream As Stream = _
                     New IsolatedStorageFileStream(configFilename, _
                     FileMode.Create, Store)
-                document.Save(saveStream)
-                saveStream.Close()
+                    document.Save(saveStream)
+                End Using
             Catch ex As Exception
                 Throw ex
             End Try
