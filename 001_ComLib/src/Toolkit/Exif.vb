@@ -226,10 +226,16 @@ Public Class Exif
                                 blnDisplayAble = True
                             Case &H829A                                 'Exposure time
                                 strName = "Exposure time"
-                                ' The rational is read as numerator then denominator and shown
-                                ' inverted. Example: 10/1250 gives 1250 / 10 = 125, so "1/125
-                                ' sec".
-                                strData = "1/" & CStr(CInt(BitConverter.ToInt32(propItem.Value, 4) / BitConverter.ToInt32(propItem.Value, 0)))
+                                ' The rational is read as numerator then denominator. Below one
+                                ' second it is shown reduced, for example 10/1250 gives "1/125
+                                ' sec"; otherwise as a decimal, for example 25/10 gives "2.5 sec".
+                                Dim intExpNumer As Integer = BitConverter.ToInt32(propItem.Value, 0)
+                                Dim intExpDenom As Integer = BitConverter.ToInt32(propItem.Value, 4)
+                                If intExpDenom > 0 And intExpNumer >= intExpDenom Then
+                                    strData = FormatNumber(intExpNumer / intExpDenom, 1)
+                                Else
+                                    strData = ToRationalString(intExpNumer, intExpDenom)
+                                End If
                                 blnDisplayAble = True
                                 strData = strData & " sec"
                             Case &H829D                                 'F-number
