@@ -49,8 +49,9 @@ Namespace Toolkit
             ' Grayscale strip has one column per level, at x = 2 to 257 and y = 100 to 113, so
             ' each level lines up under its histogram bar.
             For graycode As Integer = 0 To 255
-                Dim grayPen As New Pen(Color.FromArgb(graycode, graycode, graycode), 1)
-                histGraphics.DrawLine(grayPen, startX + graycode + 1, startY, startX + graycode + 1, startY + 13)
+                Using grayPen As New Pen(Color.FromArgb(graycode, graycode, graycode), 1)
+                    histGraphics.DrawLine(grayPen, startX + graycode + 1, startY, startX + graycode + 1, startY + 13)
+                End Using
             Next graycode
 
 
@@ -114,8 +115,9 @@ Namespace Toolkit
         ''' 4 to 98, which is exactly the bar area, so the frame and grayscale strip are kept.
         ''' </summary>
         Public Sub Clear(ByVal bgColor As Color)
-            Dim b As Brush = New SolidBrush(bgColor)
-            histGraphics.FillRectangle(b, startX + 1, startY - 96, 256, 95)
+            Using b As Brush = New SolidBrush(bgColor)
+                histGraphics.FillRectangle(b, startX + 1, startY - 96, 256, 95)
+            End Using
         End Sub
 
         Public ReadOnly Property Image() As Bitmap
