@@ -136,38 +136,56 @@ Public Class EmailReferralDialog
 
         Dim activateURL As String = If(ConfigurationManager.AppSettings("ReferralServiceURL"), "http://www.vendor.example/registration/PhotoRiteFXReferral.aspx") & _
                                     "?type=PhotoRiteFXReferral" & _
-                                    "&refererID=" & Me.refererID & _
-                                    "&refererEmail=" & Me.refererEmail & _
-                                    "&refererName=" & Me.refererName & _
+                                    "&refererID=" & Uri.EscapeDataString(Me.refererID) & _
+                                    "&refererEmail=" & Uri.EscapeDataString(Me.refererEmail) & _
+                                    "&refererName=" & Uri.EscapeDataString(Me.refererName) & _
                                     "&lang=" & Multilingual.GetResourcesString("ML_Reg_Lang") & _
-                                    "&sendList=" & Me.sendList
+                                    "&sendList=" & Uri.EscapeDataString(Me.sendList)
 
         Dim myWebRequest As System.Net.WebRequest = System.Net.WebRequest.Create(activateURL)
         myWebRequest.Proxy = System.Net.WebProxy.GetDefaultProxy()
         Dim myResult As String = ""
 
         Try
-            Dim responseStream As Stream = myWebRequest.GetResponse().GetResponseStream()
-            Dim sr As New StreamReader(responseStream)
-            myResult = sr.ReadLine()
-            sr.Close()
+            Dim myWebResponse As System.Net.WebResponse = myWebRequest.GetResponse()
+            Try
+                Dim responseStream As Stream = myWebResponse.GetResponseStream()
+                Dim sr As New StreamReader(responseStream)
+                myResult = sr.ReadLine()
+                sr.Close()
+            Finally
+                myWebResponse.Close()
+            End Try
         Catch ex As Exception
-            SystemFree()
-            ErrorMessage(Me, Multilingual.GetResourcesString("ML_SendReferral_CannotConnectInternet"), Multilingual.GetResourcesString("ML_SendReferral_Title"))
+            FinishReferral("ML_SendReferral_CannotConnectInternet", True)
             Exit Sub
         End Try
 
         ' Only the exact first line "Referral Sent" counts as success; any other reply reports a
         ' send failure.
-        If myResult.Equals("Referral Sent") Then
-            SystemFree()
-            InformationMessage(Me, Multilingual.GetResourcesString("ML_SendReferral_ReferralSent"), Multilingual.GetResourcesString("ML_SendReferral_Title"))
+        If "Referral Sent".Equals(myResult) Then
+            FinishReferral("ML_SendReferral_ReferralSent", False)
+            Exit Sub
+        End If
+
+        FinishReferral("ML_SendReferral_CannotSendEmail", True)
+        Exit Sub
+    End Sub
+
+    Private Delegate Sub FinishReferralCallback(ByVal messageKey As String, ByVal isError As Boolean)
+
+    Private Sub FinishReferral(ByVal messageKey As String, ByVal isError As Boolean)
+        If Me.InvokeRequired Then
+            Me.Invoke(New FinishReferralCallback(AddressOf FinishReferral), New Object() {messageKey, isError})
             Exit Sub
         End If
 
         SystemFree()
-        ErrorMessage(Me, Multilingual.GetResourcesString("ML_SendReferral_CannotSendEmail"), Multilingual.GetResourcesString("ML_SendReferral_Title"))
-        Exit Sub
+        If isError Then
+            ErrorMessage(Me, Multilingual.GetResourcesString(messageKey), Multilingual.GetResourcesString("ML_SendReferral_Title"))
+        Else
+            InformationMessage(Me, Multilingual.GetResourcesString(messageKey), Multilingual.GetResourcesString("ML_SendReferral_Title"))
+        End If
     End Sub
 
 
@@ -184,6 +202,11 @@ Public Class EmailReferralDialog
     End Function
 
     Private Sub SystemBusy()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf SystemBusy))
+            Exit Sub
+        End If
+
         Me.Cursor = Cursors.WaitCursor
 
         Me.btnReset.Enabled = False
