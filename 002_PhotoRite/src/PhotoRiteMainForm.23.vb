@@ -33,7 +33,7 @@ Partial Public Class PhotoRiteMainForm
         Try
             ' APPLICATION_DIR keeps a trailing backslash because later paths append folder names
             ' to it directly. SHARED_DIR below has none, so "\" is inserted each time.
-            APPLICATION_DIR = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\"
+            APPLICATION_DIR = System.Windows.Forms.Application.StartupPath & "\"
         Catch
             APPLICATION_DIR = "C:\"
         End Try
