@@ -620,7 +620,7 @@ Partial Public Class PhotoRiteMainForm
 
         ' Access_Photo_Edit_1_0_9_3 bug fix
         ' This is for ViewLarge a new image after adding a corrupted photo in Single Photo Mode
-        If (successImageCnt = 1 Or successImageCnt = 0 And errorImageCnt = 1) Then
+        If (successImageCnt = 1 And errorImageCnt = 0 Or successImageCnt = 0 And errorImageCnt = 1) Then
             If Not AskSaveDisplayingImage(True) Then
                 Exit Sub
             End If
@@ -697,52 +697,9 @@ Partial Public Class PhotoRiteMainForm
 
             ' If the already opened file is the one on display, it is only scrolled to and
             ' selected, with no save prompt.
-            If Not Me.currentImageInfo Is Nothing Then
-                If Me.currentImageInfo.ImageFilePath.Equals(filename) Then
+            Me.Invoke(New ReopenOpenedFileDelegate(AddressOf ReopenOpenedFile_Action), New Object() {filename})
 
-                    For Each orgFilenameItem In Me.lsvImageFile.Items
-                        If orgFilenameItem.ImageFilePath.Equals(filename) Then
-                            imageFilePathItem = orgFilenameItem
-                            Exit For
-                        End If
-                    Next
-                    ' Selected orginal item in fileList doesn't change at all, so also not reload
-
-                    If Not imageFilePathItem Is Nothing Then
-                        imageFilePathItem.EnsureVisible()
-                        imageFilePathItem.Selected = True
-                    End If
-
-                    ' access photo edit v1.0.9
-                    Me.AFTH.IsAddingFileNow = False
-                    addFileCanWork = True
-
-                    Exit Sub
-                Else
-                    ' Check if the current Image require to save or not
-                    If Not AskSaveDisplayingImage(True) Then
-                        ' When AskSaveDisplayingImage returns False, the current display and
-                        ' selection are kept.
-                        Me.AFTH.IsAddingFileNow = False
-                        addFileCanWork = True
-                        Exit Sub
-                    End If
-                End If
-            End If
-
-            For Each orgFilenameItem In Me.lsvImageFile.Items
-                If orgFilenameItem.ImageFilePath.Equals(filename) Then
-                    imageFilePathItem = orgFilenameItem
-                    Exit For
-                End If
-            Next
-
-            ' Clearing the selection first leaves the reopened file as the only selected item.
-            DeselectedAllItems()
-            lastSelectedImageFilepath = ""
-            imageFilePathItem.EnsureVisible()
-            imageFilePathItem.Selected = True
-
+            ' access photo edit v1.0.9
             Me.AFTH.IsAddingFileNow = False
             addFileCanWork = True
             Exit Sub
@@ -757,6 +714,7 @@ Partial Public Class PhotoRiteMainForm
             ' before adding below.
 
             Dim totalNeedProcessFile As Integer
+            Dim processedFiles As New System.Collections.Hashtable()
 
             For Each filename In filenames  ' for loop filenames
                 ' Checked before every file. Setting addFileCanWork to False elsewhere ends the
@@ -771,7 +729,8 @@ Partial Public Class PhotoRiteMainForm
                     Exit For
                 End If
 
-                If ToBeOpenedFilesHashtable.ContainsKey(filename) Then
+                If ToBeOpenedFilesHashtable.ContainsKey(filename) AndAlso Not processedFiles.ContainsKey(filename) Then
+                    processedFiles.Add(filename, "")
                     Me.processingFileNum += 1
 
                     ' Percentage of requested paths handled so far, with CInt rounding half to
@@ -892,6 +851,58 @@ Partial Public Class PhotoRiteMainForm
         ' errorImageMsg is always empty here.
         Me.Invoke(EAF, New Object() {successImageCnt, errorImageCnt, errorImageMsg})
 
+    End Sub
+
+    Private Delegate Sub ReopenOpenedFileDelegate(ByVal filename As String)
+
+    ''' <summary>
+    ''' Runs on the UI thread through Invoke for a single path that was already opened.
+    ''' </summary>
+    Private Sub ReopenOpenedFile_Action(ByVal filename As String)
+        Dim orgFilenameItem As ComLib.Toolkit.MyListViewItem = Nothing
+        Dim imageFilePathItem As ComLib.Toolkit.MyListViewItem = Nothing
+
+        ' If the already opened file is the one on display, it is only scrolled to and
+        ' selected, with no save prompt.
+        If Not Me.currentImageInfo Is Nothing Then
+            If Me.currentImageInfo.ImageFilePath.Equals(filename) Then
+
+                For Each orgFilenameItem In Me.lsvImageFile.Items
+                    If orgFilenameItem.ImageFilePath.Equals(filename) Then
+                        imageFilePathItem = orgFilenameItem
+                        Exit For
+                    End If
+                Next
+                ' Selected orginal item in fileList doesn't change at all, so also not reload
+
+                If Not imageFilePathItem Is Nothing Then
+                    imageFilePathItem.EnsureVisible()
+                    imageFilePathItem.Selected = True
+                End If
+
+                Exit Sub
+            Else
+                ' Check if the current Image require to save or not
+                If Not AskSaveDisplayingImage(True) Then
+                    ' When AskSaveDisplayingImage returns False, the current display and
+                    ' selection are kept.
+                    Exit Sub
+                End If
+            End If
+        End If
+
+        For Each orgFilenameItem In Me.lsvImageFile.Items
+            If orgFilenameItem.ImageFilePath.Equals(filename) Then
+                imageFilePathItem = orgFilenameItem
+                Exit For
+            End If
+        Next
+
+        ' Clearing the selection first leaves the reopened file as the only selected item.
+        DeselectedAllItems()
+        lastSelectedImageFilepath = ""
+        imageFilePathItem.EnsureVisible()
+        imageFilePathItem.Selected = True
     End Sub
 
     ''' <summary>
