@@ -99,10 +99,10 @@ Partial Public Class PhotoRiteMainForm
         Dim selectedImageList As ListView.SelectedListViewItemCollection = Me.lsvImageFile.SelectedItems
         Dim ex As Exception
 
-        ' With zero or one selected item, CloseSelected acts on the displayed image from
-        ' currentImageInfo, not on the selected item. With nothing displayed it warns and stops.
-        ' Two or more selected items go to the last branch.
-        If selectedImageList.Count <= 1 And deleteMode = CloseFileMode.CloseSelected Then
+        ' With no selected item, or with the displayed one alone selected, CloseSelected acts on
+        ' the displayed image from currentImageInfo. With nothing displayed it warns and stops.
+        ' Any other selection goes to the last branch.
+        If (selectedImageList.Count = 0 OrElse selectedImageList.Count = 1 AndAlso selectedImageList(0) Is Me.currentImageInfo.CurrentListViewItem) And deleteMode = CloseFileMode.CloseSelected Then
             If Not Me.GetParentImageData(ImageAlgorithmNameEnum.None) Is Nothing Then
                 currentWorkingImageInfo = Me.currentImageInfo.CurrentListViewItem
 
@@ -221,7 +221,7 @@ Partial Public Class PhotoRiteMainForm
                 Exit Sub
             End If
 
-            ' The last branch is reached for CloseSelected with two or more selected items, for
+            ' The last branch is reached for CloseSelected with any other selection, for
             ' CloseDisplaying when nothing is displayed, and for any other mode. Each of these
             ' deletes the selected items. The display is cleared whether or not the displayed file
             ' is among them.
@@ -305,6 +305,9 @@ Partial Public Class PhotoRiteMainForm
         ' The suppress flag was cleared just above, so this selection is handled normally. With
         ' nothing selected, the item just above the first removed one is chosen: removing items 3
         ' and 5 selects item 2, and removing item 0 selects the new item 0.
+        If lowestIndex = Integer.MaxValue Then
+            lowestIndex = 0
+        End If
         If Me.lsvImageFile.SelectedIndices.Count <= 0 AndAlso Me.lsvImageFile.Items.Count > 0 Then
             If lowestIndex > 0 Then
                 Me.lsvImageFile.Items(lowestIndex - 1).Selected = True
