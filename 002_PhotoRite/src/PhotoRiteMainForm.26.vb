@@ -395,7 +395,7 @@ Partial Public Class PhotoRiteMainForm
     End Sub
 
     ''' <summary>
-    ''' Returns False only when the user cancels the save prompt. Settings are saved only when
+    ''' Returns False when the user cancels the save prompt or the save does not succeed. Settings are saved only when
     ''' closing goes ahead. currentImageInfo must not be Nothing.
     ''' </summary>
     Private Function FormBeingClosed() As Boolean
@@ -405,7 +405,9 @@ Partial Public Class PhotoRiteMainForm
                 Dim msgResult As DialogResult = MsgBox(Multilingual.GetResourcesString("ML_AskSaveFileMsg") & " " & ShortenedFileDisplayString(currentObject.ImageFilePath) & "?  ", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Exclamation, Multilingual.GetResourcesString("ML_SaveFileDlgTitle"))
                 If msgResult = MsgBoxResult.Yes Then
                     ' Yes opens the Save As dialog rather than saving in place.
-                    SaveFile(True)
+                    If SaveFile(True) <> FileAccessResponse.Success Then
+                        Return False
+                    End If
                     SetFileModified(False, currentObject)
                 ElseIf msgResult = MsgBoxResult.No Then
                     SetFileModified(False, currentObject)
