@@ -68,24 +68,22 @@ Partial Public Class PhotoRiteMainForm
             'Get a list of subdirectories
             While True
 
-                ' The Try wraps the whole pass, so an unreadable directory ends that pass early.
-                ' Directories added before the exception are kept.
-                Try
-
-                    ' Each pass rescans every directory known so far. IndexOf keeps each path in
-                    ' the list only once, so a rescanned directory adds nothing new.
-                    For Each subdirectoryname In subDirectoryArrayList.ToArray()
+                ' Each pass rescans every directory known so far. IndexOf keeps each path in
+                ' the list only once, so a rescanned directory adds nothing new.
+                For Each subdirectoryname In subDirectoryArrayList.ToArray()
+                    ' The Try wraps one directory, so an unreadable directory is skipped and the
+                    ' rest of the pass goes on.
+                    Try
                         For Each subdirectoryfullpath In System.IO.Directory.GetDirectories(subdirectoryname)
                             j = subDirectoryArrayList.IndexOf(subdirectoryfullpath)
                             If j < 0 Then
                                 subDirectoryArrayList.Add(subdirectoryfullpath)
                             End If
                         Next
-                    Next
-
-                Catch ex1
-                    'do nothing, just ignore this subdirectory
-                End Try
+                    Catch ex1
+                        'do nothing, just ignore this subdirectory
+                    End Try
+                Next
 
                 i = subDirectoryArrayList.Count
 
@@ -469,35 +467,40 @@ Partial Public Class PhotoRiteMainForm
 
             largeThumbnailImage = New Bitmap(largeThumbnailW, largeThumbnailH, PixelFormat.Format24bppRgb)
             newG = Graphics.FromImage(largeThumbnailImage)
+            Try
+                newG.InterpolationMode = Drawing2D.InterpolationMode.Bilinear
 
-            newG.InterpolationMode = Drawing2D.InterpolationMode.Bilinear
+                newImageAttribute = New ImageAttributes
+                ' Mirrored wrapping makes bilinear sampling at the image edges read the image's own
+                ' pixels rather than blank ones, so no faint border is blended into the thumbnail.
+                newImageAttribute.SetWrapMode(WrapMode.TileFlipXY)
 
-            newImageAttribute = New ImageAttributes
-            ' Mirrored wrapping makes bilinear sampling at the image edges read the image's own
-            ' pixels rather than blank ones, so no faint border is blended into the thumbnail.
-            newImageAttribute.SetWrapMode(WrapMode.TileFlipXY)
+                ' This fills the whole cell first, so the bars left around a letterboxed image show
+                ' the control colour.
+                newG.FillRectangle(SystemBrushes.Control, 0, 0, largeThumbnailW, largeThumbnailH)
 
-            ' This fills the whole cell first, so the bars left around a letterboxed image show
-            ' the control colour.
-            newG.FillRectangle(SystemBrushes.Control, 0, 0, largeThumbnailW, largeThumbnailH)
-
-            ' This keeps the aspect ratio inside the 105x81 cell. For 4000x3000, 1.333 > 1.296, so
-            ' the height is CInt(78.75) = 79, drawn at top offset (81-79)\2 = 1. For 3000x4000,
-            ' the width is CInt(60.75) = 61, drawn at left offset (105-61)\2 = 22.
-            If (openImage.Width / openImage.Height > largeThumbnailW / largeThumbnailH) Then
-                newLargeThumbnailHeight = CInt(largeThumbnailW * openImage.Height / openImage.Width)
-                newG.DrawImage(DirectCast(thumbnailImage, Image), _
-                               New Rectangle(0, (largeThumbnailH - newLargeThumbnailHeight) \ 2, largeThumbnailW, newLargeThumbnailHeight), _
-                               0, 0, thumbnailImage.Width, thumbnailImage.Height, GraphicsUnit.Pixel, _
-                              newImageAttribute)
-            Else
-                newLargeThumbnailWidth = CInt(largeThumbnailH * openImage.Width / openImage.Height)
-                newG.DrawImage(DirectCast(thumbnailImage, Image), _
-                               New Rectangle((largeThumbnailW - newLargeThumbnailWidth) \ 2, 0, newLargeThumbnailWidth, largeThumbnailH), _
-                               0, 0, thumbnailImage.Width, thumbnailImage.Height, GraphicsUnit.Pixel, _
-                              newImageAttribute)
-            End If
-            newG.Dispose()
+                ' This keeps the aspect ratio inside the 105x81 cell. For 4000x3000, 1.333 > 1.296, so
+                ' the height is CInt(78.75) = 79, drawn at top offset (81-79)\2 = 1. For 3000x4000,
+                ' the width is CInt(60.75) = 61, drawn at left offset (105-61)\2 = 22.
+                If (openImage.Width / openImage.Height > largeThumbnailW / largeThumbnailH) Then
+                    newLargeThumbnailHeight = CInt(largeThumbnailW * openImage.Height / openImage.Width)
+                    newG.DrawImage(DirectCast(thumbnailImage, Image), _
+                                   New Rectangle(0, (largeThumbnailH - newLargeThumbnailHeight) \ 2, largeThumbnailW, newLargeThumbnailHeight), _
+                                   0, 0, thumbnailImage.Width, thumbnailImage.Height, GraphicsUnit.Pixel, _
+                                  newImageAttribute)
+                Else
+                    newLargeThumbnailWidth = CInt(largeThumbnailH * openImage.Width / openImage.Height)
+                    newG.DrawImage(DirectCast(thumbnailImage, Image), _
+                                   New Rectangle((largeThumbnailW - newLargeThumbnailWidth) \ 2, 0, newLargeThumbnailWidth, largeThumbnailH), _
+                                   0, 0, thumbnailImage.Width, thumbnailImage.Height, GraphicsUnit.Pixel, _
+                                  newImageAttribute)
+                End If
+            Finally
+                If newImageAttribute IsNot Nothing Then
+                    newImageAttribute.Dispose()
+                End If
+                newG.Dispose()
+            End Try
         End If
 
         ' These defaults stand if FileInfo fails: an empty name, 0 KB and today's date.
