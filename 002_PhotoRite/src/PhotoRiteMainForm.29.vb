@@ -255,6 +255,7 @@ Private Sub meiHelp_About_PopUp(ByVal sender As Object, ByVal e As System.EventA
 
     aboutBox.UpdateStatus()
     aboutBox.ShowDialog()
+    aboutBox.Dispose()
 End Sub
 
 Private Sub ShowHelpContent()
