@@ -441,12 +441,12 @@ Partial Public Class PhotoRiteMainForm
         End If
         ' OrElse keeps empty text away from CInt. The size must be at least 1 pixel in each
         ' direction.
-        If cobSize_ImageWidth.Text.ToString.Length = 0 OrElse CInt(cobSize_ImageWidth.Text) <= 0 Then
+        If cobSize_ImageWidth.Text.ToString.Length = 0 OrElse Not IsNumeric(cobSize_ImageWidth.Text) OrElse CInt(cobSize_ImageWidth.Text) <= 0 Then
             GlobalFunction.WarningMessage(Me, Multilingual.GetResourcesString("ML_ImageSize_InvalidWidth"), Multilingual.GetResourcesString("ML_ImageSize_Title"))
             Exit Sub
         End If
 
-        If cobSize_ImageHeight.Text.ToString.Length = 0 OrElse CInt(cobSize_ImageHeight.Text) <= 0 Then
+        If cobSize_ImageHeight.Text.ToString.Length = 0 OrElse Not IsNumeric(cobSize_ImageHeight.Text) OrElse CInt(cobSize_ImageHeight.Text) <= 0 Then
             GlobalFunction.WarningMessage(Me, Multilingual.GetResourcesString("ML_ImageSize_InvalidHeight"), Multilingual.GetResourcesString("ML_ImageSize_Title"))
             Exit Sub
         End If
