@@ -440,7 +440,7 @@ Partial Public Class PhotoRiteMainForm
 
     Private Sub WebAlbum()
         If AFTH.IsAddingFileNow Then
-            WarningMessage(Me, Multilingual.GetResourcesString("ML_AddingFileWarningMsg"), Multilingual.GetResourcesString("ML_PrintPhotoTitle"))
+            WarningMessage(Me, Multilingual.GetResourcesString("ML_AddingFileWarningMsg"), Multilingual.GetResourcesString("ML_WebAlbumTitle"))
             Return
         End If
 
@@ -542,6 +542,7 @@ Partial Public Class PhotoRiteMainForm
         ' when no printer exists.
         If printDlg.CheckIfThereIsAnyPrinter() = False Then
             WarningMessage(Me, Multilingual.GetResourcesString("ML_NoPrinterMsg"), Multilingual.GetResourcesString("ML_PrintPhotoTitle"))
+            printDlg.Dispose()
             Return
         End If
 
@@ -565,6 +566,7 @@ Partial Public Class PhotoRiteMainForm
         Next
         If imageFilenameList.Count = 0 Then
             WarningMessage(Me, Multilingual.GetResourcesString("ML_SelectFilePrintPhotoMsg"), Multilingual.GetResourcesString("ML_PrintPhotoTitle"))
+            printDlg.Dispose()
             Return
         End If
 
@@ -572,6 +574,7 @@ Partial Public Class PhotoRiteMainForm
         ' accept one photo without asking.
         If imageFilenameList.Count = 1 And printMode = PrintPhotoDialog.printMode.Thumbnails Then
             If MsgBox(Multilingual.GetResourcesString("ML_JustOnePhotoSelectedMsg"), MsgBoxStyle.Information Or MsgBoxStyle.YesNo, Multilingual.GetResourcesString("ML_PrintPhotoTitle")) <> MsgBoxResult.Yes Then
+                printDlg.Dispose()
                 Return
             End If
         End If
