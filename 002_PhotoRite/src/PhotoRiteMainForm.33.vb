@@ -205,6 +205,7 @@ NextFile:
             Rename_StartValue = renamingDialog.StartValue
             Rename_Ordering = renamingDialog.Ordering
         End If
+        renamingDialog.Dispose()
 
         ' Runs whatever the dialog result, because the displayed image was released above.
         DisplayTheOnlyOneSelectedItem()
@@ -247,6 +248,7 @@ NextFile:
 
                 ans = MsgBox(Multilingual.GetResourcesString("ML_JustOnePhotoSelectedMsg"), vbYesNo Or vbExclamation, Multilingual.GetResourcesString("ML_BatchResizeTitle"))
                 If ans = vbNo Then
+                    Me.DisplayTheOnlyOneSelectedItem()
                     Exit Sub
                 End If
             End If
@@ -277,6 +279,7 @@ NextFile:
                 ' The batch itself starts only after the dialog has closed with OK.
                 BRD.CallProgressDialogStartAction()
             End If
+            BRD.Dispose()
             Me.DisplayTheOnlyOneSelectedItem()
         End If
     End Sub
@@ -316,6 +319,7 @@ NextFile:
 
                 ans = MsgBox(Multilingual.GetResourcesString("ML_JustOnePhotoSelectedMsg"), vbYesNo Or vbExclamation, Multilingual.GetResourcesString("ML_BatchResizeTitle"))
                 If ans = vbNo Then
+                    Me.DisplayTheOnlyOneSelectedItem()
                     Exit Sub
                 End If
             End If
@@ -382,6 +386,8 @@ NextFile:
                 Dim ans As Integer
                 ans = MsgBox(Multilingual.GetResourcesString("ML_JustOnePhotoSelectedMsg"), vbYesNo Or vbExclamation, Multilingual.GetResourcesString("ML_BatchResizeTitle"))
                 If ans = vbNo Then
+                    lsbLogoImage.InitImageList(Me.logoImageFolderName)
+                    Me.DisplayTheOnlyOneSelectedItem()
                     Exit Sub
                 End If
             End If
@@ -459,6 +465,7 @@ NextFile:
 
                 ans = MsgBox(Multilingual.GetResourcesString("ML_JustOnePhotoSelectedMsg"), vbYesNo Or vbExclamation, Multilingual.GetResourcesString("ML_BatchRotateFlip_Title"))
                 If ans = vbNo Then
+                    Me.DisplayTheOnlyOneSelectedItem()
                     Exit Sub
                 End If
             End If
