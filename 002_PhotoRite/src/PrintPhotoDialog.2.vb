@@ -276,6 +276,7 @@ Partial Public Class PrintPhotoDialog
 
                 currentImageIndex += 1
                 If currentImageIndex = totalCol * totalRow Then
+                    thumbnailImage.Dispose()
                     Exit For
                 Else
                     currentColIndex = currentColIndex + 1
