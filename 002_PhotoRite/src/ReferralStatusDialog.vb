@@ -76,8 +76,8 @@ Public Class ReferralStatusDialog
 
         Dim loWebRequest As System.Net.WebRequest = Net.WebRequest.Create(lstrResultCode)
         loWebRequest.Proxy = Net.WebProxy.GetDefaultProxy()
-        Dim loResponseStream As Stream
-        Dim loResponseStreamReader As StreamReader
+        Dim loResponseStream As Stream = Nothing
+        Dim loResponseStreamReader As StreamReader = Nothing
         lstrResultData = ""
         Try
             loResponseStream = loWebRequest.GetResponse().GetResponseStream()
@@ -86,22 +86,25 @@ Public Class ReferralStatusDialog
             loResponseStreamReader.Close()
         Catch ex As Exception
             SystemFree()
-            txtstatus.Text = Multilingual.GetResourcesString("ML_Gallery_CannotConnectInternet")
+            SetStatus(Multilingual.GetResourcesString("ML_Gallery_CannotConnectInternet"))
             Exit Sub
+        Finally
+            If loResponseStreamReader IsNot Nothing Then loResponseStreamReader.Close()
+            If loResponseStream IsNot Nothing Then loResponseStream.Close()
         End Try
 
 
-        If lstrResultData.Trim.Length = 0 Then
+        If lstrResultData Is Nothing OrElse lstrResultData.Trim.Length = 0 Then
             SystemFree()
-            txtstatus.Text = Multilingual.GetResourcesString("ML_ReferralResult_FailRetrieve")
+            SetStatus(Multilingual.GetResourcesString("ML_ReferralResult_FailRetrieve"))
             Exit Sub
         ElseIf lstrResultData.Trim.Equals("No Record") Then
             SystemFree()
-            txtstatus.Text = Multilingual.GetResourcesString("ML_ReferralResult_NoRecord")
+            SetStatus(Multilingual.GetResourcesString("ML_ReferralResult_NoRecord"))
             Exit Sub
         ElseIf lstrResultData.Trim.Equals("Error") Then
             SystemFree()
-            txtstatus.Text = Multilingual.GetResourcesString("ML_ReferralResult_FailRetrieve")
+            SetStatus(Multilingual.GetResourcesString("ML_ReferralResult_FailRetrieve"))
             Exit Sub
         End If
 
@@ -135,18 +138,33 @@ Public Class ReferralStatusDialog
                 End If
             End If
         Next
-        txtstatus.Text = resultData
+        SetStatus(resultData)
 
         SystemFree()
     End Sub
 
     Private Sub SystemBusy()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf SystemBusy))
+            Exit Sub
+        End If
         Me.Cursor = Cursors.WaitCursor
         btnOK.Enabled = False
     End Sub
     Private Sub SystemFree()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf SystemFree))
+            Exit Sub
+        End If
         Me.Cursor = Cursors.Default
         btnOK.Enabled = True
+    End Sub
+    Private Sub SetStatus(ByVal text As String)
+        If txtstatus.InvokeRequired Then
+            txtstatus.Invoke(New Action(Of String)(AddressOf SetStatus), text)
+            Exit Sub
+        End If
+        txtstatus.Text = text
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
