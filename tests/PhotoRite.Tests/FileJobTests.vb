@@ -292,6 +292,11 @@ Public Class FileJobTests
         AnswerMessageBox(DialogResult.Cancel)
         form.meiFile_Exit.PerformClick()
         Assert.True(form.Visible)
+        ' Yes, then cancelling the Save As dialog, keeps the window and the change.
+        AnswerMessageBox(DialogResult.Yes)
+        ChooseFiles()
+        form.meiFile_Exit.PerformClick()
+        Assert.True(form.Visible)
         AnswerMessageBox(DialogResult.No)
         form.meiFile_Exit.PerformClick()
         Assert.True(form.IsDisposed)

@@ -102,9 +102,9 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
-    ''' Answers the next open or save dialog with the files, as if typed in and confirmed. It first
-    ''' gives the dialog's thumbnail thread up to 20 s to end (closing the dialog while it draws
-    ''' them can lock Mono's dialog up).
+    ''' Answers the next open or save dialog with the files, as if typed in and confirmed, or with
+    ''' Cancel when there are none. It first gives the dialog's thumbnail thread up to 20 s to end
+    ''' (closing the dialog while it draws them can lock Mono's dialog up).
     ''' </summary>
     Public Sub ChooseFiles(ByVal ParamArray files As String())
         WhenShown("DialogForm", Sub(f)
@@ -116,7 +116,7 @@ Friend Module TestSupport
                                             c.Text = If(files.Length = 1, files(0), """" & String.Join(""" """, files) & """")
                                         End If
                                     Next
-                                    PressButton(f, "Open", "Save")
+                                    PressButton(f, If(files.Length = 0, {"Cancel"}, {"Open", "Save"}))
                                 End Sub)
     End Sub
 
