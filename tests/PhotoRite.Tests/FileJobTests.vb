@@ -185,6 +185,17 @@ Public Class FileJobTests
         Assert.False(IO.File.Exists(a))
         Assert.Equal({"b.jpg"}, Listed())
         Assert.True(Shows("b.jpg"))
+        ' A file selected alone that cannot be shown is the one deleted, not the one on display.
+        Dim bad As String = Path.Combine(dir, "bad.jpg")
+        IO.File.WriteAllText(bad, "not a photo")
+        form.AddFile({bad})
+        Assert.True(WaitFor(Function() AddingDone(form) AndAlso form.lsvImageFile.Items.Count = 2))
+        form.lsvImageFile.Items(0).Selected = False
+        form.lsvImageFile.Items(1).Selected = True
+        AnswerMessageBox(DialogResult.Yes)
+        form.meiFile_Delete.PerformClick()
+        Assert.False(IO.File.Exists(bad))
+        Assert.True(IO.File.Exists(Path.Combine(dir, "b.jpg")))
     End Sub
 
     <Fact>
