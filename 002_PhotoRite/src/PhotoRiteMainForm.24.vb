@@ -13,11 +13,6 @@ Partial Public Class PhotoRiteMainForm
 
 #Region " Local Constant and Variable "
 
-    ' access photo edit v1.0.9 - for add file phase III
-
-    ' access photo edit v1.0.9 - for add file phase III
-
-    ' access photo edit v1.0.16
     ' reserved as a flag to remember what is lastDisplayTab
     ' lastDisplayTab is used when the fileList is no longer visible
     ' but just appear. In this case, I want to display the last Option Tab
@@ -430,10 +425,8 @@ Partial Public Class PhotoRiteMainForm
 #End Region
 
 #Region "Add File Method"
-    ' access photo edit v1.0.12 -B 
     Private Sub SelectListViewItem_Action(ByVal index As Integer)
 
-        ' v1.0.12
         ' Bug fix on only add corrupted file into ViewLarge filelist
         ' but this file isn't saved to the displaying panel
 
@@ -504,7 +497,6 @@ Partial Public Class PhotoRiteMainForm
         End If
 
     End Sub
-    ' access photo edit v1.0.12 -C 
 
     Private Sub UpdateProgressBarValue(ByVal value As Integer)
         ' Called through UPB with a value from 0 to 100.
@@ -618,7 +610,6 @@ Partial Public Class PhotoRiteMainForm
 
         sbpMainPanelProgressBar.EndUsing(ComLib.CustomControl.ProgressPanel.ProgressBarUser.OpenFile)
 
-        ' Access_Photo_Edit_1_0_9_3 bug fix
         ' This is for ViewLarge a new image after adding a corrupted photo in Single Photo Mode
         If (successImageCnt = 1 And errorImageCnt = 0 Or successImageCnt = 0 And errorImageCnt = 1) Then
             If Not AskSaveDisplayingImage(True) Then
@@ -664,10 +655,8 @@ Partial Public Class PhotoRiteMainForm
             End Try
         Next
 
-        ' Access_Photo_Edit_1_0_9_3 bug fix
         ' Filtering out the illegal character (only for file path case)
 
-        ' access photo edit v1.0.9 - for add file phase III
         Me.AFTH.IsAddingFileNow = True
         ' AFTH.IsAddingFileNow stays True until one of the exits below clears it. Every exit also
         ' resets addFileCanWork, so any new early return must do both.
@@ -699,7 +688,6 @@ Partial Public Class PhotoRiteMainForm
             ' selected, with no save prompt.
             Me.Invoke(New ReopenOpenedFileDelegate(AddressOf ReopenOpenedFile_Action), New Object() {filename})
 
-            ' access photo edit v1.0.9
             Me.AFTH.IsAddingFileNow = False
             addFileCanWork = True
             Exit Sub
@@ -753,12 +741,10 @@ Partial Public Class PhotoRiteMainForm
                         ' Media files are counted as successes but get no list view call. The item
                         ' created by StartAddFile_Action stays as it is.
                         If ComLib.Common.GlobalFunction.IsAcceptableImage_byExtension(fileExtension) Then
-                            ' access photo edit v1.0.9 - for add file phase III
                             Dim myOpenImgBmp As System.Drawing.Bitmap
 
                             Dim myOpenImgFF As ComLib.Common.ConstantDefinition.FileFormatEnum
 
-                            ' access photo edit v1.0.8 - E
                             Try
                                 ' Image.FromFile keeps the file open until the bitmap is disposed.
                                 ' On success the bitmap is handed to AddFileToListView_Action,
@@ -810,7 +796,6 @@ Partial Public Class PhotoRiteMainForm
 
                             ' Add file into the recent file list
 
-                            ' access photo edit v1.0.13 'a1013d'
                             '   put fail file in recent file list (for convenient rename the savefile)
                             successImageCnt += 1
                             Me.RecentFileJoinQueue(filename)
@@ -822,21 +807,17 @@ Partial Public Class PhotoRiteMainForm
                             Me.Invoke(AFLV, New Object() {myOpenImgBmp, filename, AddFileToListViewFileTypeEnum.Photo, myOpenImgFF})
 
                         ElseIf ComLib.Common.GlobalFunction.IsAcceptableMedia_byExtension(fileExtension) = True Then
-                            ' access photo edit v1.0.12 -E
                             successImageCnt += 1
 
-                            ' access photo edit v1.0.13 'a1013d'
                             '   put fail file in recent file list (for convenient rename the savefile)
                             Me.RecentFileJoinQueue(filename)
 
-                            ' access photo edit v1.0.13 'a1013d'
                             '    Set in Orginal Lay ListView Queue, but directly add into lsvImageFile
                             Me.OpenedFilePathHashtable.Add(filename, "")
 
                         End If
 
                     Else
-                        ' access photo edit v1.0.13 'a1013d'
                         '   put fail file in recent file list (for convenient rename the savefile)
                         Me.RecentFileJoinQueue(filename)
                     End If

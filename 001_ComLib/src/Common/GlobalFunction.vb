@@ -232,7 +232,6 @@ Namespace Common
             exifBitmap.Dispose()
 
             ' if the image file is already locked, set unlock it so that we could save file to the same filename
-            ' refer bug list, bug #2
             If outputFilename.ToLower.Equals(theImageInfo.ImageFilePath.ToLower) Then
                 If theImageInfo.CurrentListViewItem.FileLocked Then
                     Dim bitmapForSave As Bitmap
