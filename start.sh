@@ -14,14 +14,14 @@ if [ -n "$need" ]; then
 fi
 pgrep -x cupsd >/dev/null || cupsd
 lpstat -p PDF >/dev/null 2>&1 || { lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_noopt.ppd && lpadmin -d PDF; }
-for p in 002_PhotoRite/src/PhotoRite.vbproj stubs/GalleryService/GalleryService.vbproj stubs/ReferralService/ReferralService.vbproj; do
+for p in PhotoRite/src/PhotoRite.vbproj stubs/GalleryService/GalleryService.vbproj stubs/ReferralService/ReferralService.vbproj; do
     dotnet build -v q "$p" || exit 1
 done
 data="${HOME}/.photorite-standins"
 mkdir -p "$data"
 mono stubs/GalleryService/bin/Debug/net48/GalleryService.exe 8765 "$data/gallery" &
 mono stubs/ReferralService/bin/Debug/net48/ReferralService.exe 8766 &
-config=002_PhotoRite/src/bin/Debug/net48/PhotoRite.exe.config
+config=PhotoRite/src/bin/Debug/net48/PhotoRite.exe.config
 sed -i -E 's#(key="Gallery(Service|Upload)URL" value=")[^"]*#\1http://127.0.0.1:8765/album_remote.php#;
            s#(key="ReferralServiceURL" value=")[^"]*#\1http://127.0.0.1:8766/registration/PhotoRiteFXReferral.aspx#;
            s#(key="RegistrationServiceURL" value=")[^"]*#\1http://127.0.0.1:8766/registration/PhotoRiteFXRegistration.aspx#' "$config"
@@ -32,7 +32,7 @@ if [ -z "${DISPLAY:-}" ]; then
     # A window manager gives the windows their title bars and close boxes.
     matchbox-window-manager -use_titlebar yes >/dev/null 2>&1 &
 fi
-MONO_IOMAP=all mono 002_PhotoRite/src/bin/Debug/net48/PhotoRite.exe "$@"
+MONO_IOMAP=all mono PhotoRite/src/bin/Debug/net48/PhotoRite.exe "$@"
 status=$?
 kill $(jobs -p) 2>/dev/null
 exit $status

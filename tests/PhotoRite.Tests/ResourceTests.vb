@@ -54,16 +54,16 @@ Public Class ResourceTests
     <Fact>
     Public Sub EveryStringTheCodeReadsHasAValue()
         Dim root As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not Directory.Exists(Path.Combine(root.FullName, "002_PhotoRite"))
+        While Not Directory.Exists(Path.Combine(root.FullName, "PhotoRite"))
             root = root.Parent
         End While
         Dim pattern As New Regex("GetResourcesString\(""([^""]+)""\)")
         Dim missing As New List(Of String)
-        For Each project As String In {"001_ComLib", "002_PhotoRite"}
+        For Each project As String In {"ComLib", "PhotoRite"}
             For Each file As String In Directory.GetFiles(Path.Combine(root.FullName, project, "src"), "*.vb", SearchOption.AllDirectories)
                 For Each m As Match In pattern.Matches(IO.File.ReadAllText(file))
                     Dim key As String = m.Groups(1).Value
-                    Dim value As String = If(project = "001_ComLib", ComLib.Common.ConstantDefinition.GetResourcesString(key), PhotoRite.Multilingual.GetResourcesString(key))
+                    Dim value As String = If(project = "ComLib", ComLib.Common.ConstantDefinition.GetResourcesString(key), PhotoRite.Multilingual.GetResourcesString(key))
                     If String.IsNullOrEmpty(value) Then missing.Add(project & ": " & key)
                 Next
             Next
