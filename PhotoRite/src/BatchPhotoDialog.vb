@@ -185,7 +185,7 @@ Public Class BatchPhotoDialog
         For i = 0 To photoFilenames.Count - 1
             If Not canWork Then Exit For
             Dim filename As String = CStr(photoFilenames(i))
-            dlgProgress.SetMessge(GlobalFunction.ShortenedFileDisplayString(filename))
+            dlgProgress.SetMessage(GlobalFunction.ShortenedFileDisplayString(filename))
             dlgProgress.SetProgressValue(i * 100 \ photoFilenames.Count)
             Application.DoEvents()
             If Not ProcessOnePhoto(filename) Then notSaved &= GlobalFunction.ShortenedFileDisplayString(filename) & vbCrLf

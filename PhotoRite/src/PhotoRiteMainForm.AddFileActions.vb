@@ -53,12 +53,12 @@ Partial Public Class PhotoRiteMainForm
 
     'Receives Windows Messages
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' A WndProc2 handler sets irret to True to consume a message, and the base handler then
+        ' A WndProc2 handler sets handled to True to consume a message, and the base handler then
         ' never sees it.
-        Dim irret As Boolean = False
-        RaiseEvent WndProc2(m, irret)
+        Dim handled As Boolean = False
+        RaiseEvent WndProc2(m, handled)
         ' Instance Handler handled the message, do not do propagate the intercepted message.
-        If Not irret Then
+        If Not handled Then
             MyBase.WndProc(m)
         End If
     End Sub

@@ -48,9 +48,9 @@ Partial Public Class PhotoRiteMainForm
         SHARED_PHOTORITE_DIRNAME = "PhotoRite Deluxe"
 
         Try
-            SYSTEM_TEMP_FOLDER = System.Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
+            MY_PICTURES_FOLDER = System.Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
         Catch
-            SYSTEM_TEMP_FOLDER = "C:\"
+            MY_PICTURES_FOLDER = "C:\"
         End Try
 
 
@@ -69,8 +69,8 @@ Partial Public Class PhotoRiteMainForm
 
             Calrenix.PhotoRite.Toolkit.ImageToolkit.ImageProcessor.SetReferenceToProgressPanel(sbpMainPanelProgressBar)
 
-            lastSaveFileDirectory = SYSTEM_TEMP_FOLDER
-            lastSaveClipboardImageDirectory = SYSTEM_TEMP_FOLDER
+            lastSaveFileDirectory = MY_PICTURES_FOLDER
+            lastSaveClipboardImageDirectory = MY_PICTURES_FOLDER
             dlgAddFile = New OpenFileDialog
             Call InitAddFile()
             exif = New ComLib.Toolkit.Exif
@@ -78,20 +78,20 @@ Partial Public Class PhotoRiteMainForm
             appTitleRegistered = Multilingual.GetResourcesString("ML_RegisteredPRTitle")
             appTitleUnregistered = Multilingual.GetResourcesString("ML_UnRegisteredPRTitle")
 
-            lastAddFileDirectory = SYSTEM_TEMP_FOLDER
+            lastAddFileDirectory = MY_PICTURES_FOLDER
 
             Call Twunk16_exe_Removal()
 
-            AcquirePhoto_OutputDir = SYSTEM_TEMP_FOLDER
+            AcquirePhoto_OutputDir = MY_PICTURES_FOLDER
             exifDialog = New MetaDataDialog
             exif.SetListBox = exifDialog.GetExifListBox()
-            IndexImage_OutputDir = SYSTEM_TEMP_FOLDER
+            IndexImage_OutputDir = MY_PICTURES_FOLDER
             histDialog = New HistogramDialog
 
-            BatchResize_OutputDir = SYSTEM_TEMP_FOLDER
-            BatchRotateFlip_OutputDir = SYSTEM_TEMP_FOLDER
-            CopyFiles_OutputDir = SYSTEM_TEMP_FOLDER
-            MoveFiles_OutputDir = SYSTEM_TEMP_FOLDER
+            BatchResize_OutputDir = MY_PICTURES_FOLDER
+            BatchRotateFlip_OutputDir = MY_PICTURES_FOLDER
+            CopyFiles_OutputDir = MY_PICTURES_FOLDER
+            MoveFiles_OutputDir = MY_PICTURES_FOLDER
 
             ' Add instance of the device monitor
 
@@ -500,15 +500,15 @@ Partial Public Class PhotoRiteMainForm
         Return
     End Sub
     Private Sub Twunk16_exe_Removal()
-        Dim localAppDir As String
+        Dim systemDir As String
         Dim localWinDir As String
-        localAppDir = System.Environment.GetFolderPath(Environment.SpecialFolder.System)
+        systemDir = System.Environment.GetFolderPath(Environment.SpecialFolder.System)
         ' The Windows folder is taken as the parent of the System folder, for example
         ' C:\Windows\system32 gives C:\Windows.
         Try
             ' Inside the Try: where the System folder has no backslash (off Windows) there is
             ' nothing to rename.
-            localWinDir = localAppDir.Substring(0, localAppDir.LastIndexOf("\"))
+            localWinDir = systemDir.Substring(0, systemDir.LastIndexOf("\"))
             If System.IO.File.Exists(localWinDir & "\twunk_16.exe") Then
                 ' File.Move throws if the target already exists, so any earlier backup is deleted
                 ' first. Errors such as denied write access to the Windows folder are swallowed

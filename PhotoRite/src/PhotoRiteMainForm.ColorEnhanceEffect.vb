@@ -44,15 +44,15 @@ Partial Public Class PhotoRiteMainForm
                 End If
 
                 ' The toolbar state is backed up before buttons 0 to 2 are released, so
-                ' RestoreImageToolBarCursorFunction in the Else branch has a state to bring
+                ' RestoreImageToolAction in the Else branch has a state to bring
                 ' back.
-                BackupImageToolBarCursorFunction()
+                SaveImageToolAction()
                 tbrImage.Buttons(0).Pushed = False
                 tbrImage.Buttons(1).Pushed = False
                 tbrImage.Buttons(2).Pushed = False
             End If
         Else
-            RestoreImageToolBarCursorFunction()
+            RestoreImageToolAction()
             btnColor_RedEye.Text = Multilingual.GetResourcesString("ML_ButtonText_Start")
         End If
     End Sub
@@ -148,7 +148,7 @@ Partial Public Class PhotoRiteMainForm
             Else
                 btnColor_PurpleFringe.Text = Multilingual.GetResourcesString("ML_ButtonText_Stop")
 
-                BackupImageToolBarCursorFunction()
+                SaveImageToolAction()
                 tbrImage.Buttons(0).Pushed = False
                 tbrImage.Buttons(1).Pushed = False
                 tbrImage.Buttons(2).Pushed = False
@@ -161,7 +161,7 @@ Partial Public Class PhotoRiteMainForm
                 pipImagePanel.SetCursor = Cursors.Cross
             End If
         Else
-            RestoreImageToolBarCursorFunction()
+            RestoreImageToolAction()
             btnColor_PurpleFringe.Text = Multilingual.GetResourcesString("ML_ButtonText_Start")
         End If
     End Sub
@@ -169,7 +169,7 @@ Partial Public Class PhotoRiteMainForm
     Private Sub ClearPurpleFringeFunction()
         If btnColor_PurpleFringe.CheckState = CheckState.Checked Then
             btnColor_PurpleFringe.Checked = False
-            RestoreImageToolBarCursorFunction()
+            RestoreImageToolAction()
             btnColor_PurpleFringe.Text = Multilingual.GetResourcesString("ML_ButtonText_Start")
         End If
     End Sub
@@ -645,29 +645,29 @@ Partial Public Class PhotoRiteMainForm
 
             SystemBusy()
 
-            Dim slectedArgument As ConstantDefinition.SoftLensEffectArgument
+            Dim selectedArgument As ConstantDefinition.SoftLensEffectArgument
 
             ' Slider values 1 to 6 pick a level. Any other value, 0 included, steps back with
             ' Undo and applies no effect.
             If trbTabEffect_SoftLensEffect.Value = 1 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument._3x3
+                selectedArgument = ConstantDefinition.SoftLensEffectArgument._3x3
             ElseIf trbTabEffect_SoftLensEffect.Value = 2 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument._5x5
+                selectedArgument = ConstantDefinition.SoftLensEffectArgument._5x5
             ElseIf trbTabEffect_SoftLensEffect.Value = 3 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument._7x7
+                selectedArgument = ConstantDefinition.SoftLensEffectArgument._7x7
             ElseIf trbTabEffect_SoftLensEffect.Value = 4 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument._9x9
+                selectedArgument = ConstantDefinition.SoftLensEffectArgument._9x9
             ElseIf trbTabEffect_SoftLensEffect.Value = 5 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument._11x11
+                selectedArgument = ConstantDefinition.SoftLensEffectArgument._11x11
             ElseIf trbTabEffect_SoftLensEffect.Value = 6 Then
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument._13x13
+                selectedArgument = ConstantDefinition.SoftLensEffectArgument._13x13
             Else
-                slectedArgument = ConstantDefinition.SoftLensEffectArgument._Nothing
+                selectedArgument = ConstantDefinition.SoftLensEffectArgument._Nothing
                 Undo()
                 Exit Sub
             End If
 
-            softLensEffectBitmap = ImageProcessor.SoftLensEffect(GetParentImageData(ImageAlgorithmNameEnum.SoftLensEffect), slectedArgument, "YOUR_LICENSE_KEY")
+            softLensEffectBitmap = ImageProcessor.SoftLensEffect(GetParentImageData(ImageAlgorithmNameEnum.SoftLensEffect), selectedArgument, "YOUR_LICENSE_KEY")
             CreateAddHistory(softLensEffectBitmap, ImageAlgorithmNameEnum.SoftLensEffect)
         End If
     End Sub
@@ -729,7 +729,7 @@ Partial Public Class PhotoRiteMainForm
 
                 ' Same arming sequence as red-eye: back up the toolbar, release buttons 0 to
                 ' 2, then set the cursor.
-                BackupImageToolBarCursorFunction()
+                SaveImageToolAction()
                 tbrImage.Buttons(0).Pushed = False
                 tbrImage.Buttons(1).Pushed = False
                 tbrImage.Buttons(2).Pushed = False
@@ -737,7 +737,7 @@ Partial Public Class PhotoRiteMainForm
                 pipImagePanel.SetCursor = targetCursor
             End If
         Else
-            RestoreImageToolBarCursorFunction()
+            RestoreImageToolAction()
             btnEffect_SlimUp.Text = Multilingual.GetResourcesString("ML_ButtonText_Start")
         End If
     End Sub
@@ -749,7 +749,7 @@ Partial Public Class PhotoRiteMainForm
     Private Sub ClearSlimUpFunction()
         If btnEffect_SlimUp.CheckState = CheckState.Checked Then
             btnEffect_SlimUp.Checked = False
-            RestoreImageToolBarCursorFunction()
+            RestoreImageToolAction()
             btnEffect_SlimUp.Text = Multilingual.GetResourcesString("ML_ButtonText_Start")
         End If
     End Sub

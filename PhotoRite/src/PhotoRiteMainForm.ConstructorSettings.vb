@@ -544,12 +544,12 @@ Partial Public Class PhotoRiteMainForm
 
     Private Sub ClearFreeCropFunction()
         If Not IsFreeCropEnabled() Then Exit Sub
-        pipImagePanel.SetRectTackerEnable(False)
+        pipImagePanel.SetRectTrackerEnable(False)
         pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.NoAction)
         pipImagePanel.ContextMenu = ctmImagePanel
         btnSize_FreeCrop_StartStop.Text = Multilingual.GetResourcesString("ML_ButtonText_Start")
         btnSize_FreeCrop_Crop.Enabled = False
-        RestoreImageToolBarCursorFunction()
+        RestoreImageToolAction()
     End Sub
 
     ''' <summary>

@@ -203,7 +203,7 @@ Partial Public Class PhotoRiteMainForm
             NoImageWarning()
             Exit Sub
         End If
-        BackupImageToolBarCursorFunction()
+        SaveImageToolAction()
         ResetAllImageToolbarButtons()
         pipImagePanel.SetActionType(PCImagePanel.PictureBoxActionType.RectTracker)
         SetCropStyleFromOptions()
@@ -232,7 +232,7 @@ Partial Public Class PhotoRiteMainForm
         Next
         pipImagePanel.SetCropStyle(style)
         pipImagePanel.SetCustomCropRatio(CInt(nudSize_FreeCrop_W.Value), CInt(nudSize_FreeCrop_H.Value))
-        pipImagePanel.SetRectTackerEnable(True)
+        pipImagePanel.SetRectTrackerEnable(True)
         pipImagePanel.ContextMenu = ctmFreeCrop
     End Sub
 

@@ -320,26 +320,26 @@ Partial Public Class PhotoRiteMainForm
     ''' <summary>
     ''' Button 0 maps to NoAction, 1 to HandTool and 2 to Zoom. If none is pushed, NoAction is recorded.
     ''' </summary>
-    Private Sub BackupImageToolBarCursorFunction()
+    Private Sub SaveImageToolAction()
         If tbrImage.Buttons(0).Pushed = True Then
-            BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction
+            savedImageToolAction = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction
         ElseIf tbrImage.Buttons(1).Pushed = True Then
-            BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.HandTool
+            savedImageToolAction = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.HandTool
         ElseIf tbrImage.Buttons(2).Pushed = True Then
-            BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Zoom
+            savedImageToolAction = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Zoom
         Else
-            BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction
+            savedImageToolAction = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction
         End If
     End Sub
 
-    Private Sub RestoreImageToolBarCursorFunction()
+    Private Sub RestoreImageToolAction()
         pipImagePanel.SetActionType(ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction)
         ' Restores only when no image tool is pushed, so a choice made in the meantime is kept.
         If tbrImage.Buttons(0).Pushed = False And tbrImage.Buttons(1).Pushed = False And tbrImage.Buttons(2).Pushed = False Then
-            If BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.HandTool Then
+            If savedImageToolAction = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.HandTool Then
                 pipImagePanel.SetCursor = handUpCursor
                 tbrImage.Buttons(1).Pushed = True
-            ElseIf BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Zoom Then
+            ElseIf savedImageToolAction = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.Zoom Then
                 pipImagePanel.SetCursor = zoomCursor
                 tbrImage.Buttons(2).Pushed = True
             Else
@@ -349,7 +349,7 @@ Partial Public Class PhotoRiteMainForm
         End If
 
         ' Reset so that a second restore does not reapply the same tool.
-        BackupImageToolBarCursor = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction
+        savedImageToolAction = ComLib.CustomControl.PCImagePanel.PictureBoxActionType.NoAction
     End Sub
 
     Private Sub UpdateStatusbarFileInfo(ByVal item As ComLib.Toolkit.MyListViewItem)

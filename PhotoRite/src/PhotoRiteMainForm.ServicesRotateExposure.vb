@@ -148,11 +148,11 @@ End Sub
 Private Sub meiService_ChangeEng_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiService_ChangeEng.Click
     Dim configFile As String = "PhotoRite_Language.config"
 
-    Dim regkey As Toolkit.AppSettingsWriter
+    Dim languageConfig As Toolkit.AppSettingsWriter
     Try
         ' The writer is opened before the question, so an unusable config file is reported and the
         ' user is never asked.
-        regkey = New Toolkit.AppSettingsWriter(configFile)
+        languageConfig = New Toolkit.AppSettingsWriter(configFile)
     Catch ex As Exception
         ErrorMessage(Me, Multilingual.GetResourcesString("ML_SaveConfig_CannotSaveFile") & " ", "PhotoRite FX")
         Exit Sub
@@ -161,17 +161,17 @@ Private Sub meiService_ChangeEng_Click(ByVal sender As Object, ByVal e As System
     ' MessageBox.Show returns a DialogResult, and Yes and No share their numeric values with
     ' MsgBoxResult, so the comparisons below hold. Yes saves and closes the window, No only saves,
     ' and Cancel leaves the file untouched.
-    Dim langx As MsgBoxResult = MessageBox.Show((Me), (Multilingual.GetResourcesString("ML_Change_Language") & vbCrLf & vbCrLf & Multilingual.GetResourcesString("ML_Change_Language2")), Multilingual.GetResourcesString("ML_Change_Language_Title"), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Information)
-    If langx = MsgBoxResult.Yes Then
+    Dim languageAnswer As MsgBoxResult = MessageBox.Show((Me), (Multilingual.GetResourcesString("ML_Change_Language") & vbCrLf & vbCrLf & Multilingual.GetResourcesString("ML_Change_Language2")), Multilingual.GetResourcesString("ML_Change_Language_Title"), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Information)
+    If languageAnswer = MsgBoxResult.Yes Then
         ' save new config and close
-        regkey("language") = "en-US"
-        regkey.SaveFile()
+        languageConfig("language") = "en-US"
+        languageConfig.SaveFile()
         Me.Close()
 
-    ElseIf langx = MsgBoxResult.No Then
+    ElseIf languageAnswer = MsgBoxResult.No Then
         ' save new config and not close
-        regkey("language") = "en-US"
-        regkey.SaveFile()
+        languageConfig("language") = "en-US"
+        languageConfig.SaveFile()
     End If
 End Sub
 
@@ -179,9 +179,9 @@ End Sub
 Private Sub meiService_ChangeCHS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiService_ChangeCHS.Click
     Dim configFile As String = "PhotoRite_Language.config"
 
-    Dim regkey As Toolkit.AppSettingsWriter
+    Dim languageConfig As Toolkit.AppSettingsWriter
     Try
-        regkey = New Toolkit.AppSettingsWriter(configFile)
+        languageConfig = New Toolkit.AppSettingsWriter(configFile)
     Catch ex As Exception
         ErrorMessage(Me, Multilingual.GetResourcesString("ML_SaveConfig_CannotSaveFile") & " ", "PhotoRite FX")
         Exit Sub
@@ -189,26 +189,26 @@ Private Sub meiService_ChangeCHS_Click(ByVal sender As Object, ByVal e As System
 
     ' This is the same flow as the English handler. Only the culture name written to the file
     ' differs.
-    Dim langx As MsgBoxResult = MessageBox.Show((Me), (Multilingual.GetResourcesString("ML_Change_Language") & vbCrLf & vbCrLf & Multilingual.GetResourcesString("ML_Change_Language2")), Multilingual.GetResourcesString("ML_Change_Language_Title"), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Information)
-    If langx = MsgBoxResult.Yes Then
+    Dim languageAnswer As MsgBoxResult = MessageBox.Show((Me), (Multilingual.GetResourcesString("ML_Change_Language") & vbCrLf & vbCrLf & Multilingual.GetResourcesString("ML_Change_Language2")), Multilingual.GetResourcesString("ML_Change_Language_Title"), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Information)
+    If languageAnswer = MsgBoxResult.Yes Then
         ' save new config and close
-        regkey("language") = "zh-CN"
-        regkey.SaveFile()
+        languageConfig("language") = "zh-CN"
+        languageConfig.SaveFile()
         Me.Close()
 
-	ElseIf langx = MsgBoxResult.No Then
+	ElseIf languageAnswer = MsgBoxResult.No Then
 		' save new config and not close
-		regkey("language") = "zh-CN"
-		regkey.SaveFile()
+		languageConfig("language") = "zh-CN"
+		languageConfig.SaveFile()
 	End If
 End Sub
 
 Private Sub meiService_ChangeCHT_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles meiService_ChangeCHT.Click
     Dim configFile As String = "PhotoRite_Language.config"
 
-    Dim regkey As Toolkit.AppSettingsWriter
+    Dim languageConfig As Toolkit.AppSettingsWriter
     Try
-        regkey = New Toolkit.AppSettingsWriter(configFile)
+        languageConfig = New Toolkit.AppSettingsWriter(configFile)
     Catch ex As Exception
         ErrorMessage(Me, Multilingual.GetResourcesString("ML_SaveConfig_CannotSaveFile") & " ", "PhotoRite FX")
         Exit Sub
@@ -216,17 +216,17 @@ Private Sub meiService_ChangeCHT_Click(ByVal sender As Object, ByVal e As System
 
     ' This is the same flow as the English handler. Only the culture name written to the file
     ' differs.
-    Dim langx As MsgBoxResult = MessageBox.Show((Me), (Multilingual.GetResourcesString("ML_Change_Language") & vbCrLf & vbCrLf & Multilingual.GetResourcesString("ML_Change_Language2")), Multilingual.GetResourcesString("ML_Change_Language_Title"), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Information)
-    If langx = MsgBoxResult.Yes Then
+    Dim languageAnswer As MsgBoxResult = MessageBox.Show((Me), (Multilingual.GetResourcesString("ML_Change_Language") & vbCrLf & vbCrLf & Multilingual.GetResourcesString("ML_Change_Language2")), Multilingual.GetResourcesString("ML_Change_Language_Title"), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Information)
+    If languageAnswer = MsgBoxResult.Yes Then
         ' save new config and close
-        regkey("language") = "zh-HK"
-        regkey.SaveFile()
+        languageConfig("language") = "zh-HK"
+        languageConfig.SaveFile()
         Me.Close()
 
- 	ElseIf langx = MsgBoxResult.No Then
+ 	ElseIf languageAnswer = MsgBoxResult.No Then
 		' save new config and not close
-		regkey("language") = "zh-HK"
-		regkey.SaveFile()
+		languageConfig("language") = "zh-HK"
+		languageConfig.SaveFile()
 	End If
 End Sub
 

@@ -66,7 +66,7 @@ Partial Public Class PhotoRiteMainForm
 
             ' The toolbar and cursor state is saved before the buttons are released, so the Else
             ' branch can restore it when the effect is stopped.
-            BackupImageToolBarCursorFunction()
+            SaveImageToolAction()
             ' The first three toolbar buttons are released so that none stays pushed while the
             ' effect cursor is in use.
             tbrImage.Buttons(0).Pushed = False
@@ -77,7 +77,7 @@ Partial Public Class PhotoRiteMainForm
             pipImagePanel.SetCursor = targetCursor
 
         Else
-            RestoreImageToolBarCursorFunction()
+            RestoreImageToolAction()
             btnEffect_BodyReshape.Text = Multilingual.GetResourcesString("ML_ButtonText_Start")
         End If
     End Sub
@@ -87,7 +87,7 @@ Partial Public Class PhotoRiteMainForm
         ' runs its own Else branch as well.
         If btnEffect_BodyReshape.CheckState = CheckState.Checked Then
             btnEffect_BodyReshape.Checked = False
-            RestoreImageToolBarCursorFunction()
+            RestoreImageToolAction()
             btnEffect_BodyReshape.Text = Multilingual.GetResourcesString("ML_ButtonText_Start")
         End If
     End Sub
@@ -136,7 +136,7 @@ Partial Public Class PhotoRiteMainForm
             End If
             btnEffect_SkinCleaner.Text = Multilingual.GetResourcesString("ML_ButtonText_Stop")
 
-            BackupImageToolBarCursorFunction()
+            SaveImageToolAction()
             tbrImage.Buttons(0).Pushed = False
             tbrImage.Buttons(1).Pushed = False
             tbrImage.Buttons(2).Pushed = False
@@ -144,7 +144,7 @@ Partial Public Class PhotoRiteMainForm
             pipImagePanel.SetCursor = targetCursor
 
         Else
-            RestoreImageToolBarCursorFunction()
+            RestoreImageToolAction()
             btnEffect_SkinCleaner.Text = Multilingual.GetResourcesString("ML_ButtonText_Start")
         End If
     End Sub
@@ -152,7 +152,7 @@ Partial Public Class PhotoRiteMainForm
     Private Sub ClearSkinCleanerFunction()
         If btnEffect_SkinCleaner.CheckState = CheckState.Checked Then
             btnEffect_SkinCleaner.Checked = False
-            RestoreImageToolBarCursorFunction()
+            RestoreImageToolAction()
             btnEffect_SkinCleaner.Text = Multilingual.GetResourcesString("ML_ButtonText_Start")
         End If
     End Sub
@@ -181,18 +181,18 @@ Partial Public Class PhotoRiteMainForm
             Exit Sub
         End If
 
-        Dim halfWidth As Integer
+        Dim squareSide As Integer
         ' The side length follows the longer edge of the image, whichever way it is oriented.
         If chosenImage.ImageBitmap.Width > chosenImage.ImageBitmap.Height Then
-            halfWidth = CInt(chosenImage.ImageBitmap.Width / 15)
+            squareSide = CInt(chosenImage.ImageBitmap.Width / 15)
         Else
-            halfWidth = CInt(chosenImage.ImageBitmap.Height / 15)
+            squareSide = CInt(chosenImage.ImageBitmap.Height / 15)
         End If
-        ' The square's side is halfWidth, not twice it, and it is centred on the click. For a
-        ' 1500x1000 image, halfWidth is 100, so a click at (400, 300) gives the square (350, 250,
+        ' The square is centred on the click. For a
+        ' 1500x1000 image, squareSide is 100, so a click at (400, 300) gives the square (350, 250,
         ' 100, 100). The rectangle is not clamped here, so a click near an edge gives negative X
         ' or Y.
-        processedImage = ImageToolkit.ImageProcessor.SkinCleaner(chosenImage, New Rectangle(CInt(startPoint.X - halfWidth / 2), CInt(startPoint.Y - halfWidth / 2), halfWidth, halfWidth), "LICENSE_CODE_PLACEHOLDER")
+        processedImage = ImageToolkit.ImageProcessor.SkinCleaner(chosenImage, New Rectangle(CInt(startPoint.X - squareSide / 2), CInt(startPoint.Y - squareSide / 2), squareSide, squareSide), "LICENSE_CODE_PLACEHOLDER")
         CreateAddHistory(processedImage, ConstantDefinition.ImageAlgorithmNameEnum.SkinCleaner)
 
         SystemFree()
@@ -569,7 +569,7 @@ Partial Public Class PhotoRiteMainForm
         Dim anchorSelectedValue As Integer = Me.dibSize_Anchor.GetSelectedDirectionButton
 
         SystemBusy()
-        processedImage = ImageToolkit.ImageProcessor.CavasSize(Me.GetParentImageData(ConstantDefinition.ImageAlgorithmNameEnum.CanvasSize), Convert.ToInt32(nudSize_CanvasWidth.Value), Convert.ToInt32(nudSize_CanvasHeight.Value), anchorSelectedValue)
+        processedImage = ImageToolkit.ImageProcessor.CanvasSize(Me.GetParentImageData(ConstantDefinition.ImageAlgorithmNameEnum.CanvasSize), Convert.ToInt32(nudSize_CanvasWidth.Value), Convert.ToInt32(nudSize_CanvasHeight.Value), anchorSelectedValue)
 
         CreateAddHistory(processedImage, ConstantDefinition.ImageAlgorithmNameEnum.CanvasSize)
         ' The image size fields follow the new canvas size. Their TextChanged handlers run, and

@@ -391,11 +391,11 @@ Partial Public Class PhotoRiteMainForm
     Private exif As ComLib.Toolkit.Exif
     Private noEXIFBitmap As Bitmap
     ''' <summary>
-    ''' Despite their constant-style names, SYSTEM_TEMP_FOLDER, APPLICATION_DIR, SHARED_DIR,
+    ''' Despite their constant-style names, MY_PICTURES_FOLDER, APPLICATION_DIR, SHARED_DIR,
     ''' SHARED_PHOTORITE_DIRNAME and AUTOFIX_EXPORT_DIR are ordinary String fields. They are Nothing
     ''' until assigned and can change at run time.
     ''' </summary>
-    Private SYSTEM_TEMP_FOLDER As String
+    Private MY_PICTURES_FOLDER As String
     ''' <summary>
     ''' A Bitmap holds unmanaged GDI+ memory, which is released only by Dispose or finalization.
     ''' Whoever points this field at a new image decides whether the previous bitmap is still
@@ -583,8 +583,8 @@ Partial Public Class PhotoRiteMainForm
     ''' A SolidBrush and a Pen each hold a GDI+ handle. Whoever replaces either one disposes the old
     ''' object, and both are disposed when the form goes away.
     ''' </summary>
-    Private thumnbailShadowBrush As SolidBrush
-    Private thumnbailBorderPen As Pen
+    Private thumbnailShadowBrush As SolidBrush
+    Private thumbnailBorderPen As Pen
     Private SLVI As SelectListViewItem
     Private AFLV As AddFileToListView
     Private UPB As UpdateProgressBar
@@ -614,10 +614,9 @@ Partial Public Class PhotoRiteMainForm
     Private FullScreenDisplay_Backup_WindowLocation As Point
     Private FullScreenDisplay_IsFullScreenNow As Boolean
     ''' <summary>
-    ''' The type is PCImagePanel.PictureBoxActionType, not Cursor. Despite its name, this field
-    ''' stores one of the image panel's action values, not a cursor object.
+    ''' The image panel's action while the image toolbar's tool is put aside.
     ''' </summary>
-    Private BackupImageToolBarCursor As ComLib.CustomControl.PCImagePanel.PictureBoxActionType
+    Private savedImageToolAction As ComLib.CustomControl.PCImagePanel.PictureBoxActionType
     Private lastSelectedImageFilepath As String
     Private disableLsvImageFileSelectedOneIndexEvent As Boolean
     Private isMediaPlayerUsing As Boolean

@@ -303,7 +303,7 @@ Partial Public Class WebAlbumUploadDialog
     End Sub
 
     Private Sub UpdateProgressText_Action(ByVal value As String)
-        dlgProgress.SetMessge(value)
+        dlgProgress.SetMessage(value)
     End Sub
 
     Private Sub PopInfoMessage_Action(ByVal value As Integer)

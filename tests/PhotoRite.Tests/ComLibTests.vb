@@ -67,7 +67,7 @@ Public Class CropHelperTests
             panel.SetZoomValue(0.5F)
             panel.SetActionType(PCImagePanel.PictureBoxActionType.RectTracker)
             panel.SetCropStyle(CropHelper.CropStyle._4to3)
-            panel.SetRectTackerEnable(True)
+            panel.SetRectTrackerEnable(True)
             Dim r As Rectangle = panel.GetCropImageRectangle()
             Assert.Equal(4.0 / 3.0, r.Width / r.Height, 1)
             Assert.True(r.Width > 0 And r.Right <= 800 And r.Bottom <= 400)

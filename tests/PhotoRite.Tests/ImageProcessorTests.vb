@@ -134,7 +134,7 @@ Public Class ImageProcessorTests
         For Each c As Object() In {New Object() {3, New Point(19, 0), New Point(0, 15)},
                                    New Object() {7, New Point(0, 15), New Point(19, 0)},
                                    New Object() {5, New Point(10, 8), New Point(0, 0)}}
-            Dim b As Bitmap = ImageProcessor.CavasSize(Data(src), 20, 16, c(0))
+            Dim b As Bitmap = ImageProcessor.CanvasSize(Data(src), 20, 16, c(0))
             Assert.Equal(New Size(20, 16), b.Size)
             Assert.Equal(Color.Blue.ToArgb, b.GetPixel(c(1).X, c(1).Y).ToArgb)
             Assert.Equal(Color.White.ToArgb, b.GetPixel(c(2).X, c(2).Y).ToArgb)

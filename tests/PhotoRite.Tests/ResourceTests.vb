@@ -30,7 +30,7 @@ Public Class ResourceTests
         End Using
 
         Using progress As New IxreDex.ProgressDialog()
-            progress.SetCallBack(Sub() progress.SetMessge("Uploading photo.jpg"), Sub() Return)
+            progress.SetCallBack(Sub() progress.SetMessage("Uploading photo.jpg"), Sub() Return)
             progress.Show()
             AssertShown(progress)
             progress.Finish("Done", True)

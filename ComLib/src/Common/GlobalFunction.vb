@@ -6,7 +6,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
 Namespace Common
 
     Public Module GlobalFunction
-        Private WINDOWS_FOLDER As String = Environment.GetFolderPath(Environment.SpecialFolder.System)
+        Private SYSTEM_FOLDER As String = Environment.GetFolderPath(Environment.SpecialFolder.System)
         Private proxyAddress As String
         Private proxyPort As String
         Private proxyUsername As String
@@ -132,12 +132,12 @@ Namespace Common
             Return obj
         End Function
 
-        Public Function WriteObjectToFile(ByVal outputFilename As String, ByRef obj As Object, ByVal promoptOverwrite As Boolean) As FileAccessResponse
+        Public Function WriteObjectToFile(ByVal outputFilename As String, ByRef obj As Object, ByVal promptOverwrite As Boolean) As FileAccessResponse
             Dim fstream As System.IO.FileStream = Nothing
             Try
                 fstream = New System.IO.FileStream(outputFilename, System.IO.FileMode.CreateNew, IO.FileAccess.Write)
             Catch ex As System.IO.IOException
-                If promoptOverwrite Then
+                If promptOverwrite Then
                     Dim response As MsgBoxResult = MsgBox(GetResourcesString("ML_Save_Overwrite") + " " + ShortenedFileDisplayString(outputFilename) + "?", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, GetResourcesString("ML_Save_SaveTitle"))
                     If response = MsgBoxResult.Yes Then
                         Try
@@ -186,7 +186,7 @@ Namespace Common
 #Region " Image IO "
         Public Function SaveImageToFile(ByRef theImageInfo As Toolkit.ImageInfo, ByVal currentHistoryIndex As Integer, ByVal outputFilename As String, ByVal imageQuality As Integer, ByVal overwrite As Boolean, ByRef pipImagePanel As CustomControl.PCImagePanel) As FileAccessResponse
             Dim fstream As System.IO.FileStream
-            Dim JgeEncoder() As System.Drawing.Imaging.ImageCodecInfo
+            Dim imageEncoders() As System.Drawing.Imaging.ImageCodecInfo
             Dim params As System.Drawing.Imaging.EncoderParameters
             Dim param As System.Drawing.Imaging.EncoderParameter
             Dim dateTime As String
@@ -207,18 +207,18 @@ Namespace Common
                 'transfer resolution from original
                 srcBitmap.SetResolution(oriBitmap.HorizontalResolution, oriBitmap.VerticalResolution)
 
-                For Each exifi As System.Drawing.Imaging.PropertyItem In oriBitmap.PropertyItems
-                    If Not exifi Is Nothing Then
+                For Each exifItem As System.Drawing.Imaging.PropertyItem In oriBitmap.PropertyItems
+                    If Not exifItem Is Nothing Then
                         Try
-                            If exifi.Id = &H501B Or exifi.Id = &H5023 Or exifi.Id = &H502D Or exifi.Id = &H502E Or exifi.Id = &H5030 Then
+                            If exifItem.Id = &H501B Or exifItem.Id = &H5023 Or exifItem.Id = &H502D Or exifItem.Id = &H502E Or exifItem.Id = &H5030 Then
                                 Continue For
                             End If
 
-                            If exifi.Id = &H112 AndAlso theImageInfo.IsAlreadyRotated(currentHistoryIndex) Then
-                                exifi.Len = 2
-                                exifi.Value = BitConverter.GetBytes(1)
+                            If exifItem.Id = &H112 AndAlso theImageInfo.IsAlreadyRotated(currentHistoryIndex) Then
+                                exifItem.Len = 2
+                                exifItem.Value = BitConverter.GetBytes(1)
                             End If
-                            exifBitmap.SetPropertyItem(exifi)
+                            exifBitmap.SetPropertyItem(exifItem)
                         Catch
 
                         End Try
@@ -251,7 +251,7 @@ Namespace Common
             End If
 
             ' get image encoder
-            JgeEncoder = System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
+            imageEncoders = System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
             params = New System.Drawing.Imaging.EncoderParameters(1)
             param = New System.Drawing.Imaging.EncoderParameter(System.Drawing.Imaging.Encoder.Quality, imageQuality)
             params.Param(0) = param
@@ -341,7 +341,7 @@ Namespace Common
             Try
                 ext = System.IO.Path.GetExtension(outputFilename).Remove(0, 1)
                 If IsAcceptableJPEG_byExtension(ext) Then
-                    bitmapToSave.Save(fstream, JgeEncoder(1), params)
+                    bitmapToSave.Save(fstream, imageEncoders(1), params)
                 ElseIf IsAcceptableBMP_byExtension(ext) Then
                     bitmapToSave.Save(fstream, System.Drawing.Imaging.ImageFormat.Bmp)
                 ElseIf IsAcceptableTIFF_byExtension(ext) Then
@@ -367,7 +367,7 @@ Namespace Common
 
         Public Function SaveImageToFile(ByRef srcBitmap As System.Drawing.Bitmap, ByVal outputFilename As String, ByVal imageQuality As Integer, ByVal overwrite As Boolean, ByRef exifBitmap As System.Drawing.Bitmap, ByVal forceEXIFtoAutoFixed As Boolean) As FileAccessResponse
             Dim fstream As System.IO.FileStream
-            Dim JgeEncoder() As System.Drawing.Imaging.ImageCodecInfo
+            Dim imageEncoders() As System.Drawing.Imaging.ImageCodecInfo
             Dim params As System.Drawing.Imaging.EncoderParameters
             Dim param As System.Drawing.Imaging.EncoderParameter
             Dim dateTime As String
@@ -379,7 +379,7 @@ Namespace Common
             Dim arrProp() As System.Drawing.Imaging.PropertyItem = exifBitmap.PropertyItems
 
             ' get image encoder
-            JgeEncoder = System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
+            imageEncoders = System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
             params = New System.Drawing.Imaging.EncoderParameters(1)
             param = New System.Drawing.Imaging.EncoderParameter(System.Drawing.Imaging.Encoder.Quality, imageQuality)
             params.Param(0) = param
@@ -472,7 +472,7 @@ Namespace Common
             Try
                 ext = System.IO.Path.GetExtension(outputFilename).Remove(0, 1)
                 If IsAcceptableJPEG_byExtension(ext) Then
-                    bitmapToSave.Save(fstream, JgeEncoder(1), params)
+                    bitmapToSave.Save(fstream, imageEncoders(1), params)
                 ElseIf IsAcceptableBMP_byExtension(ext) Then
                     bitmapToSave.Save(fstream, System.Drawing.Imaging.ImageFormat.Bmp)
                 ElseIf IsAcceptableTIFF_byExtension(ext) Then
@@ -496,7 +496,7 @@ Namespace Common
             Return FileAccessResponse.Success
         End Function
 
-        Public Function AcceptableJPEGPixelFotmat(ByVal pf As System.Drawing.Imaging.PixelFormat) As Boolean
+        Public Function AcceptableJPEGPixelFormat(ByVal pf As System.Drawing.Imaging.PixelFormat) As Boolean
             Return (pf = System.Drawing.Imaging.PixelFormat.Format24bppRgb)
         End Function
 

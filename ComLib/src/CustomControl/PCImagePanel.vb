@@ -305,7 +305,7 @@ Namespace CustomControl
         Private Sub PCImagePanel_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
             If actionType = PictureBoxActionType.RectTracker Then
                 RaiseEvent PCImagePanelResized()
-                SetRectTackerEnable(False)
+                SetRectTrackerEnable(False)
             End If
             Invalidate()
         End Sub
@@ -512,7 +512,7 @@ Namespace CustomControl
         ''' Enabling reads im.Width, so an image must be set first. Bounds are recomputed the same
         ''' way as in OnPaint, in client coordinates.
         ''' </summary>
-        Public Sub SetRectTackerEnable(ByVal enable As Boolean)
+        Public Sub SetRectTrackerEnable(ByVal enable As Boolean)
             If enable = True Then
                 _cropHelper.OriginalPhotoSize = New Size(im.Width, im.Height)
                 If vScrollVisible = True Then

@@ -76,7 +76,7 @@ Namespace Toolkit
         ''' or "Gray", or no pen is chosen.
         ''' </summary>
         Sub PlotHistogram(ByRef channel() As Integer, ByVal lineColor As String)
-            Dim maxa As Integer
+            Dim maxCount As Integer
             Dim height As Integer
 
             Dim lineColorPen As Pen
@@ -92,18 +92,18 @@ Namespace Toolkit
             End If
 
             For i As Integer = 0 To 255
-                If channel(i) > maxa Then
-                    maxa = channel(i)
+                If channel(i) > maxCount Then
+                    maxCount = channel(i)
                 End If
             Next
             ' An all-zero channel draws nothing, which also avoids dividing by zero below.
-            If maxa = 0 Then
+            If maxCount = 0 Then
                 Return
             End If
             For i As Integer = 0 To 255
                 ' Bars are scaled so the largest count is 94 pixels tall. For example, a count of
                 ' 50 with a maximum of 200 gives 23.5, which is stored as 24.
-                height = (channel(i) * (startY - startY + 94)) / maxa
+                height = (channel(i) * (startY - startY + 94)) / maxCount
                 ' Each bar runs up from y = 98, so the bars cover y = 4 to 98 inside the frame.
                 histGraphics.DrawLine(lineColorPen, startX + 1 + i, startY - 2, startX + 1 + i, startY - height - gap - 2)
             Next

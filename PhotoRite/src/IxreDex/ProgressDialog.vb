@@ -18,7 +18,7 @@ Public Class ProgressDialog
     Dim sw As StartWorking
     Dim stopw As StopWorking
 
-    Public Sub SetMessge(ByVal str As String)
+    Public Sub SetMessage(ByVal str As String)
         lblMessage.Text = str
     End Sub
     Public Sub SetProgressValue(ByVal val As Integer)

@@ -377,7 +377,7 @@ Namespace Global.Calrenix.PhotoRite.Toolkit.ImageToolkit
         ''' pressed on DirectionButtons: 1 to 9 from top left to bottom right, 5 (or 0, before the
         ''' buttons have loaded) in the middle. A smaller canvas crops the photo the same way.
         ''' </summary>
-        Public Shared Function CavasSize(ByVal data As ImageData, ByVal width As Integer, ByVal height As Integer, ByVal anchor As Integer) As Bitmap
+        Public Shared Function CanvasSize(ByVal data As ImageData, ByVal width As Integer, ByVal height As Integer, ByVal anchor As Integer) As Bitmap
             Dim src As Bitmap = data.ImageBitmap
             If anchor < 1 Or anchor > 9 Then anchor = 5
             Dim left As Integer = ((anchor - 1) Mod 3) * (width - src.Width) \ 2
