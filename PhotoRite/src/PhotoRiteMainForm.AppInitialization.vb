@@ -55,8 +55,8 @@ Partial Public Class PhotoRiteMainForm
 
 
         ' Any exception in this block skips every later assignment in it, leaving those fields
-        ' Nothing. The order matters: exif (77) and exifDialog (87) must exist before the list box
-        ' link at 88.
+        ' Nothing. The order matters: exif and exifDialog must exist before the list box link
+        ' that follows them.
         Try
             printingThumbnailList = New ArrayList
 
@@ -103,7 +103,7 @@ Partial Public Class PhotoRiteMainForm
 
         Call Me.InitMediaPlayer()
 
-        ' Depends on histDialog, created at 90 inside the block above. If that block failed before
+        ' Depends on histDialog, created inside the block above. If that block failed before
         ' then, this line throws outside any handler.
         ComLib.Common.ConstantDefinition.exifSrc = histDialog.GetHiddenExifSrcBitmap()
 
