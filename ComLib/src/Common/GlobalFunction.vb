@@ -17,6 +17,16 @@ Namespace Common
             parentForm = parent
         End Sub
 
+        Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
+
+        ''' <summary>
+        ''' Frees an icon handle made by Bitmap.GetHicon, which Icon.FromHandle does not own. user32
+        ''' exists only on Windows; elsewhere nothing is freed.
+        ''' </summary>
+        Friend Sub DestroyIconHandle(ByVal hIcon As IntPtr)
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon)
+        End Sub
+
         Public Function IsPhotoFixedBeforeByEXIF(ByRef b As System.Drawing.Bitmap) As Boolean
             Dim enc As System.Text.ASCIIEncoding
             Dim pItem As System.Drawing.Imaging.PropertyItem

@@ -16,11 +16,9 @@ Namespace CustomControl
         Dim anIcon As System.Drawing.Icon
         Dim normalFont As Font = New Font("Arial", 8.25, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
 
-        Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
-
         Private Sub AlignmentComboBox_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
             For Each ico As System.Drawing.Icon In iconArray
-                If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(ico.Handle) ' user32 exists only on Windows.
+                Common.GlobalFunction.DestroyIconHandle(ico.Handle)
                 ico.Dispose()
             Next
             iconArray.Clear()

@@ -22,8 +22,6 @@ Public Class LogoImageListBox
     Dim iconArray As New ArrayList
     Dim anIcon As Icon
 
-    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
-
     Const ThumbnailW As Integer = 80
     Const ThumbnailH As Integer = 80
 
@@ -142,7 +140,7 @@ Public Class LogoImageListBox
             Dim tempIcon As Icon = Icon.FromHandle(hIcon)
             iconArray.Insert(0, CType(tempIcon.Clone(), Icon))
             tempIcon.Dispose()
-            If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon) ' user32 exists only on Windows.
+            Common.GlobalFunction.DestroyIconHandle(hIcon)
             NewBMP.Dispose()
             Me.Items.Insert(0, filename2Write)
             If needCopy Then

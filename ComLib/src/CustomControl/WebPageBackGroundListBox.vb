@@ -82,7 +82,7 @@ Public Class WebPageBackGroundListBox
                     ' thumbnail by item index.
                     Dim hIcon As IntPtr = thumbnail.GetHicon
                     iconArray.Add(CType(Icon.FromHandle(hIcon).Clone(), Icon))
-                    If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon) ' user32 exists only on Windows.
+                    Common.GlobalFunction.DestroyIconHandle(hIcon)
                     thumbnail.Dispose()
                     Me.Items.Add(System.IO.Path.GetFileName(currentfile))
 
@@ -115,8 +115,6 @@ Public Class WebPageBackGroundListBox
     End Sub
 
     Private iconArray As New ArrayList()
-
-    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
 
     Private anIcon As Icon
 
