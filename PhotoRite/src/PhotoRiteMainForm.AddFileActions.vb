@@ -669,8 +669,6 @@ Partial Public Class PhotoRiteMainForm
         Dim errorImageMsg As String = ""
         Dim errorImageCnt As Integer = 0
         Dim successImageCnt As Integer = 0
-        Dim orgFilenameItem As ComLib.Toolkit.MyListViewItem = Nothing
-        Dim imageFilePathItem As ComLib.Toolkit.MyListViewItem = Nothing
 
         filename = filenames(0)
 

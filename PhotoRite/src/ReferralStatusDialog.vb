@@ -83,7 +83,6 @@ Public Class ReferralStatusDialog
             loResponseStream = loWebRequest.GetResponse().GetResponseStream()
             loResponseStreamReader = New StreamReader(loResponseStream)
             lstrResultData = loResponseStreamReader.ReadLine()
-            loResponseStreamReader.Close()
         Catch ex As Exception
             SystemFree()
             SetStatus(Multilingual.GetResourcesString("ML_Gallery_CannotConnectInternet"))
