@@ -664,11 +664,14 @@ Partial Public Class PhotoRiteMainForm
             Else
                 selectedArgument = ConstantDefinition.SoftLensEffectArgument._Nothing
                 Undo()
+                SystemFree()
                 Exit Sub
             End If
 
             softLensEffectBitmap = ImageProcessor.SoftLensEffect(GetParentImageData(ImageAlgorithmNameEnum.SoftLensEffect), selectedArgument, "YOUR_LICENSE_KEY")
             CreateAddHistory(softLensEffectBitmap, ImageAlgorithmNameEnum.SoftLensEffect)
+
+            SystemFree()
         End If
     End Sub
 

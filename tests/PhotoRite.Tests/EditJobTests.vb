@@ -322,6 +322,12 @@ Public Class EditJobTests
         Drag(form.trbTabEffect_SoftLensEffect, 3)
         Dim soft As Bitmap = MainWindowEditTests.Displayed(form)
         Assert.True(Sum(soft.GetPixel(50, 20)) < Sum(bg) - 30 And Sum(soft.GetPixel(49, 20)) > 30, "soft " & soft.GetPixel(50, 20).ToString() & soft.GetPixel(49, 20).ToString())
+        ' With the soft lens undone from the menu, zero on the slider finds nothing to undo and
+        ' still ends the busy cursor.
+        form.meiEdit_Undo.PerformClick()
+        Drag(form.trbTabEffect_SoftLensEffect, 0)
+        Assert.Same(before, MainWindowEditTests.Displayed(form))
+        Assert.Same(Cursors.Default, form.Cursor)
     End Sub
 
     <Fact>
