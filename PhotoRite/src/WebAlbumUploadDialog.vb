@@ -291,7 +291,7 @@ Partial Public Class WebAlbumUploadDialog
         ' rotate again.
         values("auto_rotate") = "no"
         ' The cookies container carries the session set up by the login request.
-        Return HTTPFileUpload.UploadFileEx(path, If(System.Configuration.ConfigurationManager.AppSettings("GalleryUploadURL"), "http://www.photoalbum.example/album_remote.php"), "userfile", "image/pjpeg", values, cookies)
+        Return HTTPFileUpload.UploadFileEx(path, If(System.Configuration.ConfigurationManager.AppSettings("GalleryUploadURL"), "https://www.photoalbum.example/album_remote.php"), "userfile", "image/pjpeg", values, cookies)
     End Function
 
     Private Sub FinishProgress_Action(ByVal str As String, ByVal finish As Boolean)

@@ -603,7 +603,7 @@ Namespace Common
         End Sub
         Public Function HTTP_POST_Request(ByVal inputData As String, ByRef cookies As System.Net.CookieContainer) As String
             Try
-                Dim serverURL As String = If(System.Configuration.ConfigurationManager.AppSettings("GalleryServiceURL"), "http://www.photoalbum-service.example/album_remote.php")
+                Dim serverURL As String = If(System.Configuration.ConfigurationManager.AppSettings("GalleryServiceURL"), "https://www.photoalbum-service.example/album_remote.php")
                 Dim request As HttpWebRequest = CType(HttpWebRequest.Create(serverURL), HttpWebRequest)
                 request.Method = "POST"
                 request.Timeout = 30000
